@@ -1,0 +1,6 @@
+Partial Public Class DS_PeriodicCheckHistory
+    Partial Public Class DS_PeriodicCheckHistoryDataTable
+
+    End Class
+
+End Class

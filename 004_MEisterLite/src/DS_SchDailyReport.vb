@@ -1,0 +1,2 @@
+Partial Public Class DS_SchDailyReport
+End Class

@@ -1,0 +1,73 @@
+Partial Class frmCatalogEntry
+    Inherits System.Windows.Forms.Form
+#Region "Windows フォーム デザイナで生成されたコード "
+
+    Friend WithEvents optMainte As System.Windows.Forms.RadioButton
+    Friend WithEvents optMainte_None As System.Windows.Forms.RadioButton
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents txtContractCost As System.Windows.Forms.TextBox
+    Friend WithEvents nudContract As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents lblPeriodicCheckA As System.Windows.Forms.Label
+    Friend WithEvents nudPeriodicCheckA As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents nudPeriodicCheckB As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lblPeriodicCheckB As System.Windows.Forms.Label
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents txtCapacitance As System.Windows.Forms.TextBox
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents cboEXMainteDiv As System.Windows.Forms.ComboBox
+    Friend WithEvents lblEXMainteDivInfo As System.Windows.Forms.Label
+    Friend WithEvents lblClassDivInfo As System.Windows.Forms.Label
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents cboClassDiv As System.Windows.Forms.ComboBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents lblEquipsCount As System.Windows.Forms.Label
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label22 As System.Windows.Forms.Label
+    Friend WithEvents cboCategorySub1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cboCategorySub2 As System.Windows.Forms.ComboBox
+    Friend WithEvents tabInfos As System.Windows.Forms.TabControl
+    Friend WithEvents tbpSalesInfo As System.Windows.Forms.TabPage
+    Friend WithEvents tbpMainteInfo As System.Windows.Forms.TabPage
+    Friend WithEvents tbpOtherInfo As System.Windows.Forms.TabPage
+    Friend WithEvents btnBoughtEquips As System.Windows.Forms.ToolBarButton
+    Friend WithEvents lvDocuments As System.Windows.Forms.ListView
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents cmnuListView As System.Windows.Forms.ContextMenu
+    Friend WithEvents MenuItem8 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem9 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem6 As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem11 As System.Windows.Forms.MenuItem
+    Friend WithEvents miAttachedFile As System.Windows.Forms.MenuItem
+    Friend WithEvents miATFAdd As System.Windows.Forms.MenuItem
+    Friend WithEvents miATFOpenByApp As System.Windows.Forms.MenuItem
+    Friend WithEvents miATFOpen As System.Windows.Forms.MenuItem
+    Friend WithEvents miATFDelete As System.Windows.Forms.MenuItem
+    Friend WithEvents cmiATFAdd As System.Windows.Forms.MenuItem
+    Friend WithEvents cmiATFOpenByApp As System.Windows.Forms.MenuItem
+    Friend WithEvents cmiATFOpen As System.Windows.Forms.MenuItem
+    Friend WithEvents cmiATFDelete As System.Windows.Forms.MenuItem
+    Friend WithEvents ToolBarButton3 As System.Windows.Forms.ToolBarButton
+    Friend WithEvents btnATFAddNew As System.Windows.Forms.ToolBarButton
+    Friend WithEvents btnATFOpenByApp As System.Windows.Forms.ToolBarButton
+    Friend WithEvents btnATFOpen As System.Windows.Forms.ToolBarButton
+    Friend WithEvents btnATFDelete As System.Windows.Forms.ToolBarButton
+    Friend WithEvents cmnuComboBox As System.Windows.Forms.ContextMenu
+    Friend WithEvents cmiAddNew As System.Windows.Forms.MenuItem
+    Friend WithEvents MenuItem2 As System.Windows.Forms.MenuItem
+    Friend WithEvents tbpPeriodicCheck As System.Windows.Forms.TabPage
+    Friend WithEvents Label24 As System.Windows.Forms.Label
+    Friend WithEvents cmdInterval_Add As System.Windows.Forms.Button
+    Friend WithEvents pnlIntervalParent As System.Windows.Forms.Panel
+    Friend WithEvents pnlInterval0 As System.Windows.Forms.Panel
+    Friend WithEvents cmdInterval_Delete0 As System.Windows.Forms.Button
+    Friend WithEvents nudInterval0 As System.Windows.Forms.NumericUpDown
+    Friend WithEvents line0 As System.Windows.Forms.Label
+    Friend WithEvents lblDescriptionA0 As System.Windows.Forms.Label
+    Friend WithEvents cboDescription0 As System.Windows.Forms.ComboBox
+    Friend WithEvents lblDescriptionB0 As System.Windows.Forms.Label
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+#End Region
+
+End Class

@@ -1,0 +1,60 @@
+Partial Class frmEquipCard
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents miFile As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miPrint_Karte As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miPreview_Karte As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miPrintBarcode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miPreviewBarcode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents miSave As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator2 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents miDelete As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents miClose As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miBrowse As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miUndo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miAttachedFile2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miATFAdd3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents miATFOpenByApp2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miATFOpen2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents miATFDelete2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents miSpellCheck As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miSchPict As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents miShowCatalog As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miImportCatalog As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents miBrowseStatusHistory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miBrowseStandbyHistory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miBrowsePeriodicHistory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miBrowseRepairHistory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents miBrowseRentHistory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
+    Friend WithEvents btnSave As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnDelete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnUndo As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Print_Karte2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Preview_Karte2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnPrint_Karte As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnPreview_Karte As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnPrint_Label As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnSpellCheck As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnAddNewFromCatalog As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnATFAddNew As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnATFOpenByApp As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnATFOpen As System.Windows.Forms.ToolStripButton
+    Friend WithEvents btnATFDelete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+
+End Class

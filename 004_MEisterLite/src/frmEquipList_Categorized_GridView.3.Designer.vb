@@ -1,0 +1,55 @@
+Partial Class frmEquipList_Categorized_GridView
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbMain_find As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbMain_Status_DailyCheck As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbMain_Status_Periodic As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbMain_Status_Repair As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbMain_Status_Abandon As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbMain_History As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents tsmiHistory_Standby_tbb As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiHistory_Periodic_tbb As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiHistory_Mainte_tbb As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbMain_Delete As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStrip2 As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbAddNew As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tscboPost As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents tsbPost_Home As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbPost_All As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tscboQuery As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsbSearchFree As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tscboStatus As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents tscboAsset As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents pnlGrid As System.Windows.Forms.Panel
+    Friend WithEvents tscboSubCategory As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents tscboStatus1 As System.Windows.Forms.ToolStripComboBox
+    Friend WithEvents cmnuListView As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents cmiOpen As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiListView_ViewMode As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiRefresh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmiListView_Tiling As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiListView_Icon As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiListView_List As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiListView_Detail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiResetSorting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmiChangeStatus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiChangeStatus_Wait As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiChangeStatus_Standby As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiChangeStatus_PeriodicChecking As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiChangeStatus_Using As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiChangeStatus_Mainte As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiChangeStatus_Abandon As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmiRentReturn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiMove2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+End Class

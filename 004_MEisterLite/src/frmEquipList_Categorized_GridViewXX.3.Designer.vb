@@ -1,0 +1,56 @@
+Partial Class frmEquipList_Categorized_GridViewXX
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripSeparator9 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmiResetSorting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiChangeStatus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiChangeStatus_Wait As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiChangeStatus_Standby As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiChangeStatus_PeriodicChecking As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiChangeStatus_Using As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiChangeStatus_Mainte As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiChangeStatus_Abandon As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmiRentReturn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiMove2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator11 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmiMove As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator12 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmiHistory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiHistory_Status As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiHistory_Standby As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiHistory_Periodic As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiHistory_Mainte As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiHistory_RentReturn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator13 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmiCopy_EquipNo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator14 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents cmiMakeCatalog As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiEquipDuplicate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents cmiProperty As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiPreview As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiLabelsPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiCardsPrint As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator15 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 表示VToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiRefresh As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiResetSorting As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator16 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiHistory As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiHistory_Status As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiHistory_Standby As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiHistory_Periodic As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiHistory_Mainte As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiHistory_RentReturn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator17 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents tsmiShowTiling As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiShowIcon As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiShowSmallIcon As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiShowDetail As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiChangeStatus As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiChangeStatus_Wait As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiChangeStatus_Standby As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiChangeStatus_PeriodicChecking As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tsmiChangeStatus_Using As System.Windows.Forms.ToolStripMenuItem
+End Class
