@@ -31,7 +31,7 @@ Public Module REG
   End Sub
   Private Sub GenerateRegFile(valueName As String, value As String, systemKeyName As String)
     ' Root of the system drive, for example "C:\", so the file goes to C:\MEister.
-    Dim path As String = System.IO.Path.GetPathRoot(Environment.GetFolderPath(Environment.SpecialFolder.System))
+    Dim path As String = System.IO.Path.GetPathRoot(Environment.GetFolderPath(Environment.SpecialFolder.System) & IO.Path.DirectorySeparatorChar)
 
     path = System.IO.Path.Combine(path, "MEister")
     ' A GUID file name keeps saves from overwriting each other's .reg file.
@@ -330,7 +330,7 @@ Public Module XML
   ''' separator on the root.
   ''' </summary>
   Public Function GetFilename_FirstBootLog(CreateDirectory As Boolean) As String
-    Dim paths As String = System.IO.Path.GetPathRoot(Environment.GetFolderPath(Environment.SpecialFolder.System))
+    Dim paths As String = System.IO.Path.GetPathRoot(Environment.GetFolderPath(Environment.SpecialFolder.System) & IO.Path.DirectorySeparatorChar)
     Dim fn As String
     If paths(paths.Length - 1) = IO.Path.DirectorySeparatorChar Then
       fn = paths & "MEister\_bootlog(MEisterLE).xml"

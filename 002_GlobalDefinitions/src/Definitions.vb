@@ -75,6 +75,11 @@ Public Module Definitions
         CRRuntime_x86
         BPAC
         Defalt_png
+        MEisterDBDump = db_medb
+        MSSqlServerSetupEXE = MSSQL_MSSQL
+        SSMS_2014_Setup = MSSQL_SSMS_x86
+        SSMS_2017_Setup = MSSQL_SSMS_x64
+        ReportX32 = CRRuntime_x86
     End Enum
     ''--------------------------------------------------------------------
     ''------- MEister
@@ -1264,7 +1269,7 @@ Public Module Definitions
     ''' "_setting(MEisterLE).xml" and SETTINGFILE is "C:\MEister\_setting(MEisterLE).xml".
     ''' </summary>
     Public Sub Definitions_DetermineConfigFileName()
-        SYSTEMDRIVE = System.IO.Path.GetPathRoot(Environment.GetFolderPath(Environment.SpecialFolder.System))
+        SYSTEMDRIVE = System.IO.Path.GetPathRoot(Environment.GetFolderPath(Environment.SpecialFolder.System) & IO.Path.DirectorySeparatorChar)
         SETTINGXML = "_setting(" & Definitions.SYSTEMNAME & ")" & ".xml"
         SETTINGFILE = System.IO.Path.Combine(SYSTEMDRIVE, "MEister", SETTINGXML)
     End Sub

@@ -601,9 +601,9 @@ Public Class EnvironmentSetting
     _UID_SPDDB = ""
     _PWD_SPDDB = ""
 
-    ' The shared folder comes from the DefaultSharedDir resource. The picture, attachment and
+    ' The shared folder comes from Properties.DefaultSharedDir. The picture, attachment and
     ' check-list folders stay empty instead of being derived from it, unlike in ENV.
-    _SharedDir = My.Resources.DefaultSharedDir
+    _SharedDir = Properties.DefaultSharedDir
 
     _EquipPictDir = ""
     _DefaultPict = ""

@@ -3,7 +3,7 @@ Public Class Properties
         Get
             ' The system folder is like C:\Windows\System32, so GetPathRoot yields "C:\".
             Dim windowsDir = Environment.GetFolderPath(Environment.SpecialFolder.System)
-            Return System.IO.Path.GetPathRoot(windowsDir)
+            Return System.IO.Path.GetPathRoot(windowsDir & IO.Path.DirectorySeparatorChar)
         End Get
     End Property
 
