@@ -80,6 +80,7 @@ Public Module Definitions
         SSMS_2014_Setup = MSSQL_SSMS_x86
         SSMS_2017_Setup = MSSQL_SSMS_x64
         ReportX32 = CRRuntime_x86
+        ' Names the callers in 004 and 006 use, with the values they stand for.
     End Enum
     ''--------------------------------------------------------------------
     ''------- MEister
@@ -304,6 +305,11 @@ Public Module Definitions
     Public Enum DropDownHeightMode
         Auto
         Manual
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        IntegralHeight = Auto
+        AutoAdjust = Auto
+        [Default] = Auto
+        FixedNumber = Manual
     End Enum
 
     ''' <summary>
@@ -463,6 +469,9 @@ Public Module Definitions
         None = -1
         OK = 0    '"良"
         NG = 1    '"否"
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        INI = None
+        未評価 = None
     End Enum
 
     Public Enum enm完了区分 As Integer
@@ -474,6 +483,8 @@ Public Module Definitions
     Public Enum enm範囲
         管理機器 = 0
         配備機器 = 1
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        管理部署の全て = 管理機器
     End Enum
 
     ''' <summary>
@@ -483,19 +494,34 @@ Public Module Definitions
     Public Enum enm機器範囲
         管理機器 = 0
         配備機器 = 1
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        貸出対象 = 2
     End Enum
 #End Region
 
 #Region " Enumerator "
 
+    ''' <summary>ADO.ChkLogin's answers besides 0 (logged in) and -1 (error).</summary>
+    Public Enum LOGINERR
+        ログインIDが見つからない = 1
+        パスワードが一致しない = 2
+    End Enum
+
     Public Enum AuthoMode
         SQLAuthorize = 0
         WindowsAuthorize = 1
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        SQL = SQLAuthorize
+        SQLServerAcount = SQLAuthorize
     End Enum
 
     Public Enum SortedBy
         Automatic = 0
         Manual = 1
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        By_Code = 2
+        byJIS = 3
+        DisplayOrder = Manual
     End Enum
 
     ''' <summary>
@@ -509,6 +535,8 @@ Public Module Definitions
         Tiling = 3
         Thumbnail100 = 4
         Thumbnail160 = 5
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        MultiColumnWithCheckBox = 6
     End Enum
 
     ''' <summary>
@@ -524,10 +552,30 @@ Public Module Definitions
         Equipment = 5
         Catalog = 6
         MEEntry = 7
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        None = [Nothing]
+        NotRelational = [Nothing]
+        marHistory = RepairHistory
+        定期点検 = PeriodicCheckHistory
+        日常点検 = DailyCheckHistory
+        機器 = Equipment
+        DailyInspection = DailyCheckHistory
+        ManagementNumber = Equipment
+        OrganEquipment = RepairHistory
+        Periodic_Check = PeriodicCheckHistory
+        各種書類 = Category
+        履歴 = StandbyHistory
+        指定なし = [Nothing]
+        機種データ = Catalog
+        研修 = 20
+        設備 = MEEntry
     End Enum
 
     Public Enum DataSource
         機器マスタ一覧 = 0
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        MsAccess07 = 機器マスタ一覧
+        機器台帳 = 機器マスタ一覧
     End Enum
 
     Public Enum FileFormat
@@ -547,11 +595,19 @@ Public Module Definitions
     Public Enum PTouchLabel
         Width24 = 24
         Width36 = 36
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        W24 = Width24
+        _24mm = Width24
     End Enum
 
     Public Enum enmPeriodicCheckIntervalMaster
         M_Equipment = 0
         M_Catalog = 1
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        enmCatalogCode = M_Catalog
+        enmEquipNo = M_Equipment
+        n月毎点検 = M_Equipment
+        管理Noにより選択 = M_Equipment
     End Enum
 
     Public Enum スタートアップウィンドウ
@@ -575,17 +631,23 @@ Public Module Definitions
         返却予定日超過リスト
         耐用年数超過リスト
         レンタル期限超過リスト
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        機能選択画面 = なし
     End Enum
 
     Public Enum 貸出伝票
         なし = 0
         納品書のみ
         納品書と受領書
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        保管期間10年 = 3
     End Enum
 
     Public Enum 定期点検済ラベル
         出力しない = 0
         出力する
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        メーカー名 = 出力する
     End Enum
 
     Public Enum 日常点検済ラベル
@@ -609,12 +671,23 @@ Public Module Definitions
         一般 = 2
         制限ユーザ = 3
         貸出返却専用ユーザ = 999
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        MEセンター = パワーユーザ
+        MEセンター責任者 = 管理者
+        スーパーバイザー = 開発者
+        ツール管理者 = 一般
+        一般ユーザ = 制限ユーザ
+        管理限定ユーザ = 貸出返却専用ユーザ
     End Enum
 
 
     Public Enum 文字列切り出し
         FromLeft = 0
         FromRight
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        From_Left = FromLeft
+        From_Right = FromRight
+        数字取り出し = 2
     End Enum
 
     ''' <summary>
@@ -627,6 +700,10 @@ Public Module Definitions
         一定期間毎点検 = 102
         全て = -100
         日常点検 = 201
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        一定運転時間毎時間 = 一定運転時間毎点検
+        予定 = 1
+        終了 = 2
     End Enum
 
     Public Enum enm予実区分 As Integer
@@ -640,6 +717,12 @@ Public Module Definitions
         ユーザ情報
         日常点検情報
         廃棄情報
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        ユーザー証 = ユーザ情報
+        始業前点検票情報 = 日常点検情報
+        廃棄済み機器情報 = 廃棄情報
+        点検予定票情報 = 定期点検情報
+        装置情報 = 機器情報
     End Enum
 
     ''' <summary>
@@ -658,6 +741,46 @@ Public Module Definitions
         貸出中 = 6
         借用中 = 7
         メーカー修理中 = 8
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        ステータス_保守中 = 修理中
+        ステータス_点検中 = 定期点検中
+        ステータス_稼働中 = 使用中
+        見直し = 100
+        休止 = 101
+        ステータス_休止中 = 休止
+        ステータス_待機中 = 待機中
+        受入検査 = 102
+        未点検 = 準備中
+        通常運用 = 待機中
+        保守中 = 修理中
+        定期点検依頼中 = 103
+        廃棄 = 廃棄済
+        廃棄待ち = 104
+        搬入設置 = 105
+        棚卸不明 = 106
+        ALL = 全件
+        UnUsable = 準備中
+        すべて = 全件
+        スタンバイ = 107
+        不明 = 108
+        予備品 = 109
+        付属品待ち = 110
+        修理 = 修理中
+        修理中メーカ = メーカー修理中
+        修理完了_検収済 = 待機中
+        修理完了_検収済み = 待機中
+        修理待 = 111
+        全て = 全件
+        完了 = 待機中
+        廃棄処分 = 廃棄済
+        待機 = 待機中
+        点検 = 定期点検中
+        点検中 = 定期点検中
+        現用 = 使用中
+        稼働 = 使用中
+        稼働中 = 使用中
+        進行中 = 修理中
+        ｳｨｰﾄﾞ倉庫 = 準備中
     End Enum
 
     ''' <summary>
@@ -784,6 +907,71 @@ Public Module Definitions
         メーカーフォルダ = 85
         型式フォルダ = 86
         ルートフォルダ = 87
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        廃棄済_定期点検_管理 = 20
+        使用中_定期点検 = 3
+        使用中_定期点検_注意 = 24
+        使用中_定期点検_注意_管理 = 38
+        使用中_定期点検_注意_貸出 = 31
+        使用中_定期点検_管理 = 17
+        使用中_定期点検_警告 = 45
+        使用中_定期点検_警告_管理 = 59
+        使用中_定期点検_警告_貸出 = 52
+        使用中_定期点検_貸出 = 10
+        使用中_定期点検_違反 = 66
+        使用中_定期点検_違反_管理 = 80
+        使用中_定期点検_違反_貸出 = 73
+        修理中_定期点検 = 4
+        修理中_定期点検_メーカー = 5
+        修理中_定期点検_注意 = 25
+        修理中_定期点検_注意_メーカー = 26
+        修理中_定期点検_注意_管理 = 39
+        修理中_定期点検_注意_管理_メーカー = 40
+        修理中_定期点検_注意_貸出 = 32
+        修理中_定期点検_注意_貸出_メーカー = 33
+        修理中_定期点検_管理 = 18
+        修理中_定期点検_管理_メーカー = 19
+        修理中_定期点検_警告 = 46
+        修理中_定期点検_警告_メーカー = 47
+        修理中_定期点検_警告_管理 = 60
+        修理中_定期点検_警告_管理_メーカー = 61
+        修理中_定期点検_警告_貸出 = 53
+        修理中_定期点検_警告_貸出_メーカー = 54
+        修理中_定期点検_貸出 = 11
+        修理中_定期点検_貸出_メーカー = 12
+        修理中_定期点検_違反 = 67
+        修理中_定期点検_違反_メーカー = 68
+        修理中_定期点検_違反_管理 = 81
+        修理中_定期点検_違反_管理_メーカー = 82
+        修理中_定期点検_違反_貸出 = 74
+        修理中_定期点検_違反_貸出_メーカー = 75
+        定期点検中 = 2
+        定期点検中_管理 = 16
+        定期点検中_貸出 = 9
+        待機中_定期点検 = 0
+        待機中_定期点検_注意 = 21
+        待機中_定期点検_注意_管理 = 35
+        待機中_定期点検_注意_貸出 = 28
+        待機中_定期点検_管理 = 14
+        待機中_定期点検_警告 = 42
+        待機中_定期点検_警告_管理 = 56
+        待機中_定期点検_警告_貸出 = 49
+        待機中_定期点検_貸出 = 7
+        待機中_定期点検_違反 = 63
+        待機中_定期点検_違反_管理 = 77
+        待機中_定期点検_違反_貸出 = 70
+        未点検_定期点検 = 1
+        未点検_定期点検_注意 = 22
+        未点検_定期点検_注意_管理 = 36
+        未点検_定期点検_注意_貸出 = 29
+        未点検_定期点検_管理 = 15
+        未点検_定期点検_警告 = 43
+        未点検_定期点検_警告_管理 = 57
+        未点検_定期点検_警告_貸出 = 50
+        未点検_定期点検_貸出 = 8
+        未点検_定期点検_違反 = 64
+        未点検_定期点検_違反_管理 = 78
+        未点検_定期点検_違反_貸出 = 71
     End Enum
 
     Public Enum enmMessageType
@@ -796,6 +984,17 @@ Public Module Definitions
         点検時期接近 = 1
         点検時期到来 = 2
         点検時期超過 = 3
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        なし = アラートなし
+        注意 = 点検時期接近
+        警告 = 点検時期到来
+        違反 = 点検時期超過
+        期限超過 = 点検時期超過
+        本日 = 点検時期到来
+        期限間近 = 点検時期接近
+        まもなく点検時期到来 = 点検時期接近
+        点検時期半ば到来 = 4
+        INI = アラートなし
     End Enum
 
     Public Enum enm貸出処理
@@ -918,6 +1117,15 @@ Public Module Definitions
         仕入先マスタ = 9102
         部署マスタ = 9103
         エラーログ = 9999
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        機器ラベル = 機器バーコードラベル
+        CatalogList = カタログ機器一覧
+        _11_3_17_1_定期健診作業診断名Ａ票 = 定期点検カード
+        利用者カード = ユーザラベル
+        定期点検情報ラベル = 定期点検済証
+        廃棄情報ラベル = 廃棄済証
+        日常点検情報ラベル = 日常点検済証
+        機器リスト_カテゴリ別 = サブカテゴリ別機器管理台帳
     End Enum
 
     Public Enum enm定期報告書
@@ -955,6 +1163,28 @@ Public Module Definitions
         日常点検実績_NG = 132
         日常点検実績_未評価 = 133
         新規登録機器台数 = 999
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        BatchProcess_CheckPeriodicB = 定期点検実績
+        BatchProcess_Rent = 貸出実績
+        BatchProcess_CheckDaily = 日常点検実績
+        BatchProcess_CheckDailyNG = 日常点検実績_NG
+        BatchProcess_CheckDailyNone = 日常点検実績_未評価
+        BatchProcess_CheckDailyOK = 日常点検実績_OK
+        BatchProcess_CheckPeriodicA = 定時点検実績
+        BatchProcess_CheckPeriodicANG = 定時点検実績_NG
+        BatchProcess_CheckPeriodicANone = 定時点検実績_未評価
+        BatchProcess_CheckPeriodicAOK = 定時点検実績_OK
+        BatchProcess_CheckPeriodicBNG = 定期点検実績_NG
+        BatchProcess_CheckPeriodicBNone = 定期点検実績_未評価
+        BatchProcess_CheckPeriodicBOK = 定期点検実績_OK
+        BatchProcess_Info = 新規登録機器台数
+        BatchProcess_Repair = 修理実績
+        BatchProcess_RepairMaker = メーカ修理実績
+        BatchProcess_RepairMakerCost = メーカ修理費用
+        BatchProcess_RepairMakerEstimate = メーカ見積費用
+        BatchProcess_RepairSelfCost_Other = 自家修理費用_その他
+        BatchProcess_RepairSelfCost_Parts = 自家修理費用_部品
+        BatchProcess_Return = 返却実績
     End Enum
 
     Public Enum enm部署別機器一覧取得 As Integer
@@ -970,6 +1200,14 @@ Public Module Definitions
         貸出開始 = 1
         貸出終了 = 10
         貸出終了及び貸出開始 = 11
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        EndAndNewStart_and_Again = 貸出終了及び貸出開始
+        なし = 変化なし
+        Noop = 変化なし
+        Rent = 貸出開始
+        [Return] = 貸出終了
+        新規作成 = 変化なし
+        遷移なし = 変化なし
     End Enum
 
     ''' <summary>
@@ -998,6 +1236,46 @@ Public Module Definitions
         日常点検履歴 = 11
 
 
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        状態履歴 = ステータス履歴
+        修理 = 修理履歴
+        修理部品 = 修理履歴_部品
+        点検 = 定期点検履歴
+        PeriodicCheck = 定期点検履歴
+        Rental = 貸出履歴
+        Repair = 修理履歴
+        定期点検 = 定期点検履歴
+        点検部品 = 定期点検履歴_部品
+        点検２ = 日常点検履歴
+        日常点検 = 日常点検履歴
+        貸出 = 貸出履歴
+        Abandoned = 廃棄履歴
+        Equip = 100
+        ステータス = ステータス履歴
+        メンテナンス履歴 = 修理履歴
+        メンテナンス履歴_部品 = 修理履歴_部品
+        休止履歴 = 待機履歴
+        作成 = 101
+        作業記録 = 102
+        使用前点検 = 103
+        使用後点検 = 104
+        保守測定結果 = 105
+        始業点検履歴 = 日常点検履歴
+        定期保守履歴 = 定期点検履歴
+        定期保守部品履歴 = 定期点検履歴_部品
+        定期点検STemp = 定期点検履歴_Excelからの読込
+        定期点検STemp2Real = 定期点検履歴_Excel読込一時テーブルから本テーブル
+        故障記録 = 106
+        日報 = 日報履歴
+        更新履歴 = 107
+        月報 = 月報履歴
+        月間点検 = 月報履歴
+        状態変更履歴 = ステータス履歴
+        現場呼出一覧 = 108
+        管理 = 109
+        設置状況 = 110
+        貸出TEMP = 貸出履歴_Excelからの読込
+        貸出TEMP2Real = 貸出履歴_Excel読込一時テーブルから本テーブル
     End Enum
 
     Public Enum enm保守モード
@@ -1024,6 +1302,9 @@ Public Module Definitions
         EquipCard
         MEisterDataImportTool
         Canceled
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        Cancel = Canceled
+        Excel = MEisterDataImportTool
     End Enum
 #Region "------------------------  マスタ関連  ------------------------"
     Public Enum マスタテーブル As Integer
@@ -1082,6 +1363,121 @@ Public Module Definitions
         M_施設
         M_修理区分 = 501
         T_修理伝票履歴テーブル = 510
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        テーブル管理 = 1000
+        品目 = M_カテゴリ
+        PartsList = M_部品マスタ
+        M_Category = M_カテゴリ
+        M_Maker = M_メーカ
+        M_Post = M_部署
+        診療科 = M_診療科マスタ
+        部署マスタ = M_部署
+        MEストレージデータ1 = M_機器マスタ
+        M_AbondonmentReason = M_廃棄理由マスタ
+        M_ArticleClass_ = M_品目分類マスタ
+        M_Asset_ = M_資産区分
+        M_Catalog_ = M_カタログマスタ
+        M_Category_品目 = M_カテゴリ
+        M_Category_品目Code = 1001
+        M_CheckResult_点検結果 = M_対応結果
+        M_ClassDiv_ = M_クラス分類
+        M_Department = M_診療科マスタ
+        M_Disease = M_病名マスタ
+        M_Equipment = M_機器マスタ
+        M_ExMainteDivCode_ = M_特定保守区分マスタ
+        M_Facility = M_施設
+        M_MainteDivCode_ = M_保守区分マスタ
+        M_Model = M_型式
+        M_Parts = M_部品マスタ
+        M_PeriodicCheck = M_定期点検マスタ
+        M_PeriodicCheckIntervalMemo = M_定期点検区分マスタ
+        M_RepairDivision = M_修理区分
+        M_StandbyDivision = M_準備区分マスタ
+        M_Status_ = M_ステータス
+        M_User_IDNo = M_ユーザマスタ
+        M_User_ログイン名 = 1002
+        M_カタログ = M_カタログマスタ
+        M_スタンバイ理由 = M_準備区分マスタ
+        M_テーブルリスト = 1003
+        M_ユーザ = M_ユーザマスタ
+        M_使用部品 = 1004
+        M_区分 = 1005
+        M_外注区分 = M_特定保守区分マスタ
+        M_担当者 = 1006
+        M_撤去理由 = M_廃棄理由マスタ
+        M_整備分類 = 1007
+        M_整備区分 = 1008
+        M_権限 = M_権限マスタ
+        M_添付ファイル = 1009
+        M_添付ファイル_カタログ = 1010
+        M_添付ファイル_設備 = 1011
+        M_点検判定 = M_対応結果
+        M_物品分類 = M_品目分類マスタ
+        M_状態 = M_ステータス
+        M_発生原因 = M_発生原因マスタ
+        M_登録部局 = 1012
+        M_設備 = 1013
+        M_資産計上区分 = 1014
+        M_部位 = 1015
+        QM_Maker = M_メーカ
+        QM_Post = M_部署
+        QM_Supplier = M_仕入先
+        T_VoucherHistory = T_修理伝票履歴テーブル
+        marHL = M_発生原因マスタ
+        marMC = M_保守区分マスタ
+        marMR = M_対応結果
+        くせマスタ = 1016
+        カタログマスタ = M_カタログマスタ
+        カテゴリマスタ = M_カテゴリ
+        クラス分類マスタ = M_クラス分類
+        サブカテゴリマスタ2 = M_カテゴリ
+        スタンバイ区分 = M_準備区分マスタ
+        バックアップデバイス = 1017
+        メーカマスタ = M_メーカ
+        メーカー = M_メーカ
+        メーカーマスタ = M_メーカ
+        モデル = M_型式
+        モデルマスタ = M_型式
+        ユーザ = M_ユーザマスタ
+        ユーザマスタ = M_ユーザマスタ
+        ユーザー = M_ユーザマスタ
+        ユーザーマスタ = M_ユーザマスタ
+        ユーザー権限 = M_権限マスタ
+        仕入先 = M_仕入先
+        仕入先マスタ = M_仕入先
+        作業所マスタ = 1018
+        保全交換部品マスタ = 1019
+        保全区分マスタ = 1020
+        保守区分 = M_保守区分マスタ
+        修理区分 = M_修理区分
+        傷病名 = M_病名マスタ
+        処置内容 = M_保守マスタ
+        外注先マスタ = 1021
+        外部依頼区分 = M_特定保守区分マスタ
+        大分類マスタ = M_カテゴリ
+        定期点検 = M_定期点検マスタ
+        定点検次回予定メモ = M_定期点検区分マスタ
+        廃却理由 = M_廃棄理由マスタ
+        廃却理由マスタ = M_廃棄理由マスタ
+        待機理由マスタ = M_準備区分マスタ
+        担当者T = M_ユーザマスタ
+        故障原因マスタ = M_発生原因マスタ
+        施設 = M_施設
+        権限マスタ = M_権限マスタ
+        機能区分 = M_資産区分
+        点検結果 = M_対応結果
+        物品マスタ = 1022
+        物品分類 = M_品目分類マスタ
+        状態 = M_ステータス
+        状態マスタ = M_ステータス
+        生起区分 = M_クラス分類
+        発生原因 = M_発生原因マスタ
+        設備マスタ = M_機器マスタ
+        設備台帳マスタ = 1023
+        資産区分マスタ = M_資産区分
+        適用部品マスタ = 1024
+        部署 = M_部署
+        類設備マスタ = 1025
     End Enum
 
     ''' <summary>
@@ -1142,12 +1538,162 @@ Public Module Definitions
         保守使用部品ワークテーブル = 951
         貸出履歴インポート用ワークテーブル = 952
         定期点検履歴インポート用ワークテーブル = 953
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        保守履歴 = 保守履歴テーブル
+        ステータス履歴 = ステータス履歴テーブル
+        クラス分類 = クラス分類マスタ
+        資産区分 = 資産区分マスタ
+        品目分類 = 品目分類マスタ
+        特定保守区分 = 特定保守区分マスタ
+        設備情報 = 機器マスタ
+        貸出履歴 = 貸出履歴テーブル
+        M_Maintenance = 保守マスタ
+        保守区分 = 対応区分マスタ
+        業者マスタ = 仕入先マスタ
+        M_AbondonmentReason = 廃棄理由マスタ
+        M_Model = 型式マスタ
+        M_User_ログインＩＤ = ユーザマスタ
+        S_Category = カテゴリマスタ
+        SubCategory = サブカテゴリマスタ
+        カタログ = カタログマスタ
+        カテゴリ = カテゴリマスタ
+        カテゴリー属性 = カテゴリマスタ
+        メーカー = メーカマスタ
+        ログイン履歴 = ログイン履歴テーブル
+        修理履歴関連ファイル = 1000
+        型式 = 型式マスタ
+        定期点検 = 定期点検テーブル
+        廃棄理由 = 廃棄理由マスタ
+        役職 = 部署マスタ
+        施設 = 施設マスタ
+        添付ファイルリスト = 添付ファイルマスタ
+        点検結果 = 1001
+        点検結果マスタ = 点検結果
+        点検間隔メモ = 定期点検区分マスタ
+        部品 = 部品マスタ
+        部署 = 診療科マスタ
+        階層103 = 部署マスタ
+        階層26 = 定期点検区分マスタ
+        ArticleClass = 品目分類マスタ
+        Asset = 資産区分マスタ
+        CauseOfGeneration = 発生原因マスタ
+        Department = 診療科マスタ
+        DepartmentInfo = 診療科マスタ
+        Disease = 病名マスタ
+        ExMaintenanceDivision = 特定保守区分マスタ
+        From機種マスタ = 1002
+        M_Asset_資産計上 = 資産区分マスタ
+        M_Catalog_ = カタログマスタ
+        M_Category_品目 = カテゴリマスタ
+        M_Category_品目Code = 1003
+        M_CheckResult = 点検結果
+        M_ClassDiv = クラス分類マスタ
+        M_Department = 診療科マスタ
+        M_Equipment = 機器マスタ
+        M_Facility = 施設マスタ
+        M_MainteDiv_申請種類 = 1004
+        M_MaintenanceDivision = 対応区分マスタ
+        M_Parts = 部品マスタ
+        M_PeriodicCheckIntervalMemo = 定期点検区分マスタ
+        M_PeriodicCheckInterval_メモID定型 = 定期点検間隔マスタ
+        待機区分 = 1005
+        M_Standby_待機 = 待機区分
+        M_Status = ステータスマスタ
+        M_User_ログイン名 = 1006
+        M_部署 = 部署マスタ
+        M_部門 = 診療科関連付テーブル
+        Main_HistoryTable = 保守履歴テーブル
+        MakerInfo = メーカマスタ
+        PartsInfo = 部品マスタ
+        PostInfo = 部署マスタ
+        QM_Maker = メーカマスタ
+        S_PeriodicCheckDivision = 1007
+        Sceキー = 定期点検間隔マスタ
+        StandbyDivision = 待機区分
+        SupplierInfo = 仕入先マスタ
+        T_DailyCheck = 日常点検履歴テーブル
+        T_DailyReport = 日報テーブル
+        T_DailySchedule = 日別スケージュールテーブル
+        T_Maintenance = 保守履歴テーブル
+        T_MaintenancePart = 保守使用部品テーブル
+        T_MonthlyReport = 月報テーブル
+        T_PeriodicCheck = 定期点検テーブル
+        T_RentHistory = 貸出履歴テーブル
+        T_StatusHistory = ステータス履歴テーブル
+        User = ユーザマスタ
+        W_MaintenancePart = 保守使用部品ワークテーブル
+        W_レンタル履歴 = 貸出履歴インポート用ワークテーブル
+        W_定期点検履歴 = 定期点検履歴インポート用ワークテーブル
+        enmマスタ_部署 = 部署マスタ
+        m部署 = 部署マスタ
+        サプライヤー = 仕入先マスタ
+        ユーザ = ユーザマスタ
+        ユーザー = ユーザマスタ
+        ユーザーマスタ = ユーザマスタ
+        不用理由 = 廃棄理由マスタ
+        不用理由マスタ = 廃棄理由マスタ
+        中止理由マスタ = 廃棄理由マスタ
+        仕入先 = 仕入先マスタ
+        使用 = 待機区分
+        保守 = 保守マスタ
+        保守作業 = 保守マスタ
+        保守使用部品 = 保守使用部品テーブル
+        保守使用部品WORK = 保守使用部品ワークテーブル
+        保守点検区分マスタ = 対応区分マスタ
+        保守点検結果マスタ = 1008
+        保守点検項目マスタ = 1009
+        保険者マスタ = 1010
+        修理部品 = 1011
+        傷病名 = 病名マスタ
+        分類 = クラス分類マスタ
+        分類マスタ = カテゴリマスタ
+        判定区分 = 1012
+        医療施設マスタ = 施設マスタ
+        品物分類 = 品目分類マスタ
+        外部保守区分 = 特定保守区分マスタ
+        契約情報 = 1013
+        定期点検マスタ = 1014
+        定期点検履歴 = 定期点検テーブル
+        定期点検添付ファイル = 添付ファイルマスタ
+        定期間隔マスタ = 定期点検間隔マスタ
+        待機理由 = 待機区分
+        技師 = M_User_ログイン名
+        日別スケジュール = 日別スケージュールテーブル
+        日常点検履歴 = 日常点検履歴テーブル
+        条件区分 = 1015
+        根本原因区分マスタ = 1016
+        機器データ = 機器マスタ
+        機器状態 = ステータスマスタ
+        添付ファイル一覧 = 添付ファイルマスタ
+        点検区分マスタ = 定期点検区分マスタ
+        点検種別マスタ = 1017
+        点検部品 = 1018
+        点検間隔 = 定期点検間隔マスタ
+        物品分類 = 品目分類マスタ
+        状態 = ステータスマスタ
+        状態履歴 = ステータス履歴テーブル
+        疾病 = 病名マスタ
+        発生原因区分マスタ = 発生原因マスタ
+        結果マスタ = 1019
+        職種 = 部署マスタ
+        臨時機器保守区分 = 特定保守区分マスタ
+        装置区分 = 1020
+        製造元マスタ = メーカマスタ
+        診療科 = 診療科マスタ
+        警備区分 = 資産区分マスタ
+        資産 = 資産区分マスタ
+        郵便番号マスタ = 1021
+        階層61 = 診療科マスタ
+        階層63 = 機器マスタ
     End Enum
 #End Region
 #Region "------------------------  ビュー表  ------------------------"
     Public Enum enmビュー表
         QM_機器 = 0
         QM_カタログ = 6
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        V_カタログ = QM_カタログ
+        機器カタログ = QM_カタログ
     End Enum
 #End Region
 #Region "------------------------  ラベル種類  ------------------------"
@@ -1224,6 +1770,69 @@ Public Module Definitions
         期間指定機器別稼働率リスト = 84
         月別ステータス履歴分析リスト = 85
         XXX = -999
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        enmAttachedFiles1 = 1000
+        USP_GetAttachedFileList = enmAttachedFiles1
+        enmMEMachine_CatalogRegist = 1001
+        CorrespondedEquips_SelectByCatalog = enmMEMachine_CatalogRegist
+        enmMEMachineList = 1002
+        SchMEMachineList = enmMEMachineList
+        enmRequiredParts = 1003
+        SchRequiredPartsHistory = enmRequiredParts
+        enmAttachedFiles2 = 1004
+        enmAvailabilityList = 1005
+        enmBiohazardHistory = 1006
+        enmCatalogList = 1007
+        enmCountForEachStatus = 1008
+        enmDailyPlan_PeriodicCheck = 1009
+        enmDailyPlan_RentReturn = 1010
+        enmDailyReport = 1011
+        enmDummy = 1012
+        enmEquipsCountPerAsset = 1013
+        enmEquipsCountPerCategory = 1014
+        enmEquipsCountPerDepartment = 1015
+        enmEquipsLifeLimit1 = 1016
+        enmEquipsRentalLimit1 = 1017
+        enmLoginHistory = 1018
+        enmMEMachineGroup = 1019
+        enmMEMachineList2 = 1020
+        enmMEMachineList4 = 1021
+        enmMEMachineList_3 = 1022
+        enmMEMachine_Arrangement = 1023
+        enmMEMachine_ParentNo = 1024
+        enmMaintenanceCost = 1025
+        enmMaintenanceCost_Detail = 1026
+        enmMaintenanceHistory = 1027
+        enmMonthlyReport = 1028
+        enmNotUsedEquips = 1029
+        enmOverLifeMEMachine = 1030
+        enmPeriodicCheckHistory = 1031
+        enmPeriodicCheckInterval = 1032
+        enmPeriodicCheckSchedule = 1033
+        enmPeriodicOverMEMachine = 1034
+        enmPeroiodicCheckHistoryWindowFromTemp = 1035
+        enmRentHistory = 1036
+        enmRentHistoryWindowFromTemp = 1037
+        enmRentHistory_2 = 1038
+        enmRentSchedule = 1039
+        enmRentalLimitsOverMEMachine = 1040
+        enmRepairStatusList_Dealer = 1041
+        enmRequiredParts_PeriodicCheck = 1042
+        enmReturnAlert_Params = 1043
+        enmReturnDateOverMEMachine = 1044
+        enmStandbyHistory = 1045
+        enmStatusHistory = 1046
+        enmSumRentTimePerEquips = 1047
+        enmSumRentTimePerEquips_Detail = 1048
+        enmUseHistoryByDepartment = 1049
+        periodicOverEquips = enmPeriodicOverMEMachine
+        returnOverEquips = enmReturnDateOverMEMachine
+        spGetVME = enmMEMachine_CatalogRegist
+        sp_OverLife = enmOverLifeMEMachine
+        sp_PeriodicOverEquips = enmPeriodicOverMEMachine
+        uspSELECTforCatalogList = enmCatalogList
+        定期点検間隔_SelectByCode = enmPeriodicCheckInterval
+        定期点検間隔マスタ取得1 = enmPeriodicCheckInterval
     End Enum
 #End Region
 #Region "オブジェクト"
@@ -1261,6 +1870,47 @@ Public Module Definitions
         日常点検履歴クラス = 80
         定期点検間隔クラス = 90
         メッセージクラス = 100
+        ' Names the callers in 004 and 006 use, with the values they stand for.
+        資材 = 1000
+        MEMachine = 資材
+        機器情報 = 資材
+        定期点検履歴 = 1001
+        PeriodicInterval = 1002
+        カタログ = 1003
+        保守履歴 = 1004
+        AttachedFile = 1005
+        Authority = 1006
+        Classification = 1007
+        DailyCheckHistory = 1008
+        DailyReport = 1009
+        Maker = 1010
+        Message = 1011
+        MonthlyReport = 1012
+        Request = 1013
+        SpecificMainte = 1014
+        StatusHistory = 1015
+        StatusHistory_Current = 1016
+        Supplier = 1017
+        User = 1018
+        UsingHistory = 1019
+        WaitingHistory = 1020
+        定期点検履歴_前回定期点検日取得用 = 1021
+        定期点検情報 = 1022
+        装置 = 1023
+        装置明細データ = 資材
+        貸出情報 = 1024
+        貸出情報_未返却 = 1025
+        AuthorityInfo = Authority
+        MainteCard = 保守履歴
+        MaintenanceCard = 保守履歴
+        None = 1026
+        PeriodicHistory = 定期点検履歴
+        PictureInfo = 1027
+        StatusCard = DailyCheckHistory
+        故障履歴 = 1028
+        機器マスタ = 資材
+        添付ファイル = AttachedFile
+        画像情報 = PictureInfo
     End Enum
 #End Region
 
