@@ -247,6 +247,9 @@ Public Class MultiColumnComboBox
 
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         MyBase.OnPaint(e)
+        ' Windows paints a combo box itself and never calls this; where the toolkit does call it and
+        ' has no visual styles (Mono), the renderer below would throw.
+        If Not ComboBoxRenderer.IsSupported Then Return
 
         Dim rc As New Rectangle(Bounds.X, Bounds.Y, Bounds.Width, Bounds.Height)
         Dim btn As New Rectangle(rc.X + rc.Width - 18, rc.Y + 1, 17, rc.Height - 2)

@@ -93,7 +93,7 @@ Partial Class DateScopeSelectDialog
         '
         'btnOk
         '
-        Me.btnOk.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnOk.DialogResult = System.Windows.Forms.DialogResult.None
         Me.btnOk.Location = New System.Drawing.Point(402, 246)
         Me.btnOk.Name = "btnOk"
         Me.btnOk.Size = New System.Drawing.Size(75, 28)

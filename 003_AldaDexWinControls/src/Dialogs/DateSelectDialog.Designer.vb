@@ -56,7 +56,7 @@ Partial Class DateSelectDialog
         '
         'btnOk
         '
-        Me.btnOk.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.btnOk.DialogResult = System.Windows.Forms.DialogResult.None
         Me.btnOk.Location = New System.Drawing.Point(88, 210)
         Me.btnOk.Name = "btnOk"
         Me.btnOk.Size = New System.Drawing.Size(75, 28)
