@@ -8,8 +8,8 @@ export MONO_IOMAP=all
 dotnet build MEister.sln -nologo -v q 2>&1 | grep -E "error|Warn|Elapsed" | grep -v "warning" || true
 dotnet build MEister.sln -nologo -v q >/dev/null
 [ "$1" = "test" ] || exit 0
-[ -x stubs/SqlServer/start.sh ] && bash stubs/SqlServer/start.sh
-[ -x stubs/setup-local.sh ] && bash stubs/setup-local.sh
+[ -f stubs/SqlServer/start.sh ] && bash stubs/SqlServer/start.sh
+[ -f stubs/setup-local.sh ] && bash stubs/setup-local.sh
 RUNNER=$(dotnet nuget locals global-packages -l | sed 's/^[^/]*//')/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe
 OUT=$(mktemp -d)
 # The parts take their first command-line argument as the settings file (XML.Deserialize), so the
