@@ -1276,6 +1276,7 @@ Public Module Definitions
         設置状況 = 110
         貸出TEMP = 貸出履歴_Excelからの読込
         貸出TEMP2Real = 貸出履歴_Excel読込一時テーブルから本テーブル
+        履歴なし = -1
     End Enum
 
     Public Enum enm保守モード
