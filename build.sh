@@ -15,8 +15,9 @@ OUT=$(mktemp -d)
 # The parts take their first command-line argument as the settings file (XML.Deserialize), so the
 # runner gets that file first, as the programs would; it reports that this is no test assembly
 # and goes on with the tests, whose own results decide.
-xvfb-run -a -s "-screen 0 1280x1024x24" mono "$RUNNER" "/MEister/_setting(MEisterLE).xml" \
+timeout 2700 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$RUNNER" "/MEister/_setting(MEisterLE).xml" \
   tests/MEister.Tests/bin/Debug/MEister.Tests.dll -noshadow -xml "$OUT/r.xml" 2>&1 | grep -v "Unknown test framework" || true
+[ -s "$OUT/r.xml" ] || { echo "0 passed, 1 failed (the test run did not finish)"; exit 1; }
 python3 - "$OUT/r.xml" <<'PY'
 import sys, xml.etree.ElementTree as ET
 a = [a for a in ET.parse(sys.argv[1]).getroot().findall('assembly') if a.get('name')][0]

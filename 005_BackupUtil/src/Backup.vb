@@ -243,7 +243,8 @@ Public Module Backup
         Dim MEpro As New Process
 
         With MEpro
-            .StartInfo.FileName = fpbat
+            ' Through the command processor: Mono does not shell-execute a batch file.
+            .StartInfo.FileName = "cmd" : .StartInfo.Arguments = "/c """ & fpbat & """"
             ' The batch file is started through the shell and waited on, so the UI thread blocks
             ' until the copy ends.
             .Start()
@@ -465,7 +466,8 @@ Public Module Backup
         Dim MEpro As New Process
 
         With MEpro
-            .StartInfo.FileName = fpbat
+            ' Through the command processor: Mono does not shell-execute a batch file.
+            .StartInfo.FileName = "cmd" : .StartInfo.Arguments = "/c """ & fpbat & """"
             .Start()
             .WaitForExit()
         End With

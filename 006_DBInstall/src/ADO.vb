@@ -153,7 +153,7 @@ Module ADO
 			If dt.Rows.Count = 0 Then
 				'【2】ローカルドライブにDBディレクトリを作る場合
 				Dim WinDir As String = System.IO.Path.GetPathRoot( _
-					System.Environment.GetFolderPath(Environment.SpecialFolder.System))
+					System.Environment.GetFolderPath(Environment.SpecialFolder.System) & IO.Path.DirectorySeparatorChar)
 				' Adds a separator only when the root lacks one, so "C:\" becomes
 				' "C:\MEister\DB\".
 				If WinDir.Chars(WinDir.Length - 1) = System.IO.Path.DirectorySeparatorChar Then
@@ -180,7 +180,7 @@ Module ADO
 		Catch ex As Exception
 			'【2】ローカルドライブにDBディレクトリを作る場合
 			Dim WinDir As String = System.IO.Path.GetPathRoot( _
-				System.Environment.GetFolderPath(Environment.SpecialFolder.System))
+				System.Environment.GetFolderPath(Environment.SpecialFolder.System) & IO.Path.DirectorySeparatorChar)
 			If WinDir.Chars(WinDir.Length - 1) = System.IO.Path.DirectorySeparatorChar Then
 				WinDir &= "MEister\DB\"
 			Else

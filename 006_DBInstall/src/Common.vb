@@ -12,7 +12,9 @@ Public Module Common
 		' GetDataSources searches the network for visible SQL Server instances and can take
 		' several seconds.
 		Dim instanceEnumerator As SqlDataSourceEnumerator = SqlDataSourceEnumerator.Instance
-		Dim dataTable As DataTable = instanceEnumerator.GetDataSources()
+		Dim dataTable As DataTable
+		' Mono does not implement GetDataSources: the answer then stays False, as below.
+		Try : dataTable = instanceEnumerator.GetDataSources() : Catch ex As NotImplementedException : Return False : End Try
 
 		Using dataView As DataView = dataTable.DefaultView
 			dataView.Sort = "ServerName, InstanceName"

@@ -3,6 +3,7 @@ Module Definitions
 	Public Enum AuthoMode
 		SQLAuthorize
 		WindowsAuthorize
+		SQLServerAcount = SQLAuthorize
 	End Enum
 	Public Enum DB
 		medb_Lite

@@ -44,5 +44,6 @@ Public Module FileBrowse
 		MSSQL
 		SSMS
 		CR
+		SetupExecutable = CR
 	End Enum
 End Module

@@ -13,7 +13,7 @@ Module XML
 		' The file lives in MEister at the system drive root, e.g. "C:\MEister\" plus SETTINGXML.
 		' SETTINGFILE is updated as a side effect.
 		Dim WinDir As String = System.IO.Path.GetPathRoot( _
-			System.Environment.GetFolderPath(Environment.SpecialFolder.System))
+			System.Environment.GetFolderPath(Environment.SpecialFolder.System) & IO.Path.DirectorySeparatorChar)
 		If WinDir.Chars(WinDir.Length - 1) = System.IO.Path.DirectorySeparatorChar Then
 			GlobalDefinitions.Definitions.SETTINGFILE = WinDir & "MEister\" & GlobalDefinitions.Definitions.SETTINGXML
 		Else

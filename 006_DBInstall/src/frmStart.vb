@@ -137,7 +137,7 @@ Public Class frmStart
 
     Try
 
-      Definitions.InstallResourcesDirectory = String.Empty
+      GlobalDefinitions.Definitions.InstallResourcesDirectory = String.Empty
 
       _SetupFileFullName = GetFilePath(InstallFileKindEnum.MSSqlServerSetupEXE)
       If Not File.Exists(_SetupFileFullName) Then
@@ -695,8 +695,8 @@ Public Class frmStart
         ' The instance ID and name come from Definitions.DBInstanceName, while the restore and
         ' DBInfo use this form's _DBInstanceName field. Both must name the same instance, or the
         ' restore aims at a server that was not installed.
-        .AppendFormat(" /INSTANCEID=""{0}""", Definitions.DBInstanceName)
-        .AppendFormat(" /INSTANCENAME=""{0}""", Definitions.DBInstanceName)
+        .AppendFormat(" /INSTANCEID=""{0}""", GlobalDefinitions.Definitions.DBInstanceName)
+        .AppendFormat(" /INSTANCENAME=""{0}""", GlobalDefinitions.Definitions.DBInstanceName)
         .AppendFormat(" /ISSVCACCOUNT=""{0}""", "NT AUTHORITY\Network Service")
         .AppendFormat(" /ISSVCSTARTUPTYPE=""{0}""", "Automatic")
         .AppendFormat(" /NPENABLED=""{0}""", "1")
@@ -743,7 +743,7 @@ Public Class frmStart
         Dim ret As Integer = .ExitCode
 
         '戻り値異常
-        Dim ProgFilesPath As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles)
+        Dim ProgFilesPath As String = System.Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles) & IO.Path.DirectorySeparatorChar
         ' "120" is the SQL Server 2014 setup log folder, matching the 2014 package in _SetupFile.
         ' Another major version writes Summary.txt elsewhere, and this method then returns -2 even
         ' when setup succeeded.

@@ -53,7 +53,8 @@ Friend Class Common
             excelApp = Runtime.InteropServices.Marshal.GetActiveObject("Excel.Application")
             Console.WriteLine("Excelは現在起動しています。")
             Return True
-        Catch ex As Runtime.InteropServices.COMException
+        ' Mono has no running-object table (NotImplementedException): no Excel runs there either.
+        Catch ex As Exception When TypeOf ex Is Runtime.InteropServices.COMException OrElse TypeOf ex Is NotImplementedException
             Console.WriteLine("Excelは現在起動していません。")
             Return False
         Finally
