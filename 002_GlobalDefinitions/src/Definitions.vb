@@ -687,7 +687,7 @@ Public Module Definitions
         ' Names the callers in 004 and 006 use, with the values they stand for.
         From_Left = FromLeft
         From_Right = FromRight
-        数字取り出し = 2
+        数字取り出し = FromRight
     End Enum
 
     ''' <summary>
@@ -1773,7 +1773,7 @@ Public Module Definitions
         XXX = -999
         ' Names the callers in 004 and 006 use, with the values they stand for.
         enmAttachedFiles1 = 1000
-        USP_GetAttachedFileList = enmAttachedFiles1
+        USP_GetAttachedFileList = enmAttachedFiles2
         enmMEMachine_CatalogRegist = 1001
         CorrespondedEquips_SelectByCatalog = enmMEMachine_CatalogRegist
         enmMEMachineList = 1002
@@ -1904,11 +1904,11 @@ Public Module Definitions
         AuthorityInfo = Authority
         MainteCard = 保守履歴
         MaintenanceCard = 保守履歴
-        None = 1026
+        None = 資材
         PeriodicHistory = 定期点検履歴
         PictureInfo = 1027
         StatusCard = DailyCheckHistory
-        故障履歴 = 1028
+        故障履歴 = 装置
         機器マスタ = 資材
         添付ファイル = AttachedFile
         画像情報 = PictureInfo

@@ -14,19 +14,19 @@ Partial Friend Module ADO
         If IsNumeric(k) = True Then
             ' Both a numeric and a text comparison are made, so the all-items code matches whether
             ' it arrives as a number or as numeric text; Or evaluates both sides.
-            If k = CODE_ALL_OF_NUMERIC Or k.ToString() = CODE_ALL_OF_NUMERIC.ToString() Then
+            If k = SELECTVAL_ALL Or k.ToString() = SELECTVAL_ALL.ToString() Then
                 Return "<全て>"
             End If
-            If k = CODE_NOT_SELECTED Then
+            If k = SELECTVAL_None Then
                 Return "(未選択)"
             End If
         Else
             ' Non-numeric keys are compared only as text, since a late-bound numeric comparison
             ' with non-numeric text would throw an invalid cast.
-            If k.ToString() = CODE_ALL_OF_NUMERIC.ToString() Then
+            If k.ToString() = SELECTVAL_ALL.ToString() Then
                 Return "<全て>"
             End If
-            If k.ToString() = CODE_NOT_SELECTED.ToString() Then
+            If k.ToString() = SELECTVAL_None.ToString() Then
                 Return "(未選択)"
             End If
             If k.ToString = "" Then Return ""
@@ -121,9 +121,9 @@ Partial Friend Module ADO
             Return strName
         Catch myEx As SqlClient.SqlException
             AppendLogFile(MethodBase.GetCurrentMethod().Name & " (SQLError)", Err.Number, Err.Description, myEx.StackTrace, True)
-            ' A database error returns CODE_NOT_SELECTED as text, not an empty string, so callers
+            ' A database error returns SELECTVAL_None as text, not an empty string, so callers
             ' can tell a failed query from a code with no row.
-            Return CODE_NOT_SELECTED
+            Return SELECTVAL_None
         Catch ex As Exception
             AppendLogFile(MethodBase.GetCurrentMethod().Name, Err.Number, Err.Description, ex.StackTrace, True)
             ' Any other failure, including a NULL name that cannot convert to String, yields an

@@ -769,7 +769,7 @@ Partial Module ADO
                         If IsDBNull(dstTemp.Tables(0).Rows(0)("前回点検年月日")) Then
                             .購入後点検未実施フラグ = True
                             .機器情報.前回定期点検実施日 = CDate(.機器情報.購入年月日)
-                            .予定されていた点検年月日 = DateAdd(DateInterval.Month, .機器情報.nヶ月毎点検, .機器情報.購入年月日)
+                            .予定されていた点検年月日 = DateAdd(DateInterval.Month, .機器情報.nヶ月毎点検, CDate(.機器情報.購入年月日))
                         Else
                             .購入後点検未実施フラグ = False
                             .機器情報.前回定期点検実施日 = dstTemp.Tables(0).Rows(0)("前回点検年月日")

@@ -164,9 +164,9 @@ Partial Module ADO
 			nFlagLimit = nFlagLimit Or GlobalDefinitions.Definitions.LOGINInfo.AuthorityCode = 権限.管理限定ユーザ
 
 			If nFlagLimit Then
-				Definitions.IsLimitationMode = True
+				AppDefinitions.IsLimitationMode = True
 			Else
-				Definitions.IsLimitationMode = False
+				AppDefinitions.IsLimitationMode = False
 			End If
 
 			Return 0

@@ -99,7 +99,12 @@ Public Module API
     ''' </summary>
     Public Function ExtractAssociatedIcon(iconPath As String, Optional iconIndex As Integer = 0) As Drawing.Icon
 
-        Return Drawing.Icon.FromHandle(ExtractAssociatedIcon(Marshal.GetHINSTANCE(System.Reflection.Assembly.GetExecutingAssembly.GetModules()(0)), iconPath, iconIndex))
+        Try
+            Return Drawing.Icon.FromHandle(ExtractAssociatedIcon(Marshal.GetHINSTANCE(System.Reflection.Assembly.GetExecutingAssembly.GetModules()(0)), iconPath, iconIndex))
+        Catch ex As DllNotFoundException
+            ' No shell32 (Mono on Linux): the framework's own lookup of the file's icon.
+            Return If(IO.File.Exists(iconPath), Drawing.Icon.ExtractAssociatedIcon(iconPath), SystemIcons.Application)
+        End Try
     End Function
 
     Private Declare Auto Function SHGetFileInfo Lib "shell32.dll" Alias "SHGetFileInfo" (ByVal pszPath As String, ByVal dwFileAttributes As Integer, ByRef psfi As SHFILEINFO, ByVal cbFileInfo As Integer, ByVal uFlags As Integer) As IntPtr
@@ -110,7 +115,12 @@ Public Module API
 
         ' 1024 is SHGFI_TYPENAME, so only szTypeName is requested. The return value is not
         ' checked.
-        SHGetFileInfo(name, 0, ftype, Marshal.SizeOf(ftype), 1024)
+        Try
+            SHGetFileInfo(name, 0, ftype, Marshal.SizeOf(ftype), 1024)
+        Catch ex As DllNotFoundException
+            ' No shell32 (Mono on Linux): the type is named after the extension.
+            Return IO.Path.GetExtension(name).TrimStart("."c).ToUpper() & " ファイル"
+        End Try
         Return ftype.szTypeName
     End Function
     Public Function GetPrinterDriverDirectory() As String

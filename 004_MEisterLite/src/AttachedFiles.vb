@@ -21,7 +21,7 @@ Module AttachedFiles
         Dim cs As New AttachedFile
         ' Loads the stored record for FileID into a fresh AttachedFile so the card opens with its
         ' current values.
-        GetData2Class(FileID, cs, Definitions.クラス名.添付ファイル, Nothing)
+        ADO.GetData2Class(FileID, cs, Definitions.クラス名.添付ファイル, Nothing)
         Dim ret As DialogResult = FileListCard_ShowDialog(cs)
         Return ret
     End Function
@@ -111,6 +111,10 @@ Module AttachedFiles
         End If
         Dim allDataCount As Integer
         Dim ds As New DataSet
+        ' The loop below uses this return value as the row count of Tables(0). -1 and 0 add no
+        ' rows but still fall through to the column sizing. The call replaces ds, so it comes
+        ' before With takes hold of it.
+        allDataCount = GetDatasetFromSPWithParams(ds, Definitions.enmStoredProcWithParams.USP_GetAttachedFileList, SchParams)
         With ds
             Dim listGroup As ListViewGroup
 
@@ -128,9 +132,6 @@ Module AttachedFiles
                 listGroup = New ListViewGroup(String.Format("{0} に関するドキュメント", groupName))
                 lv.Groups.Add(listGroup)
             End If
-            ' The loop below uses this return value as the row count of Tables(0). -1 and 0 add no
-            ' rows but still fall through to the column sizing.
-            allDataCount = GetDatasetFromSPWithParams(ds, Definitions.enmStoredProcWithParams.USP_GetAttachedFileList, SchParams)
             Select Case allDataCount
                 Case -1
                 Case 0
@@ -481,5 +482,32 @@ Module AttachedFiles
             .ResumeLayout()
         End With
 
+    End Function
+
+    ''' <summary>
+    ''' 一覧で選択された添付ファイルの文書ID（Tag は "文書ID|フルパス"）
+    ''' </summary>
+    Public Function AttachedFile_SelectedID(ByVal lv As ListView) As Long
+        Return CLng(Split(CStr(lv.SelectedItems(0).Tag), "|")(0))
+    End Function
+
+    Public Sub AttachedFile_OpenByApp(ByVal lv As ListView)
+        If lv.SelectedItems.Count = 0 Then Exit Sub
+        Dim filePath As String = Split(CStr(lv.SelectedItems(0).Tag), "|")(1)
+        If System.IO.File.Exists(filePath) Then
+            System.Diagnostics.Process.Start(filePath)
+        Else
+            MessageBox.Show("ファイルが見つかりません。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' 選択された添付ファイルの登録を確認の上で削除する（ファイル本体は残す）。削除したとき True
+    ''' </summary>
+    Public Function AttachedFile_DeleteSelected(ByVal lv As ListView) As Boolean
+        If lv.SelectedItems.Count = 0 Then Return False
+        If MessageBox.Show("このドキュメントを削除しますか？" & vbCrLf & lv.SelectedItems(0).Text & vbCrLf & vbCrLf & "※ファイル本体は削除されません。",
+                           "確認", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> DialogResult.Yes Then Return False
+        Return FileListCard_Delete(AttachedFile_SelectedID(lv)) <> -1
     End Function
 End Module

@@ -15,7 +15,7 @@ Module Catalog
         Dim ret As Integer
         Dim EquipInfo As MEMachine
         Dim CatalogNo As Integer
-        ret = GetData2Class(EquipNo, EquipInfo, Definitions.クラス名.機器情報, Nothing)
+        ret = ADO.GetData2Class(EquipNo, EquipInfo, Definitions.クラス名.機器情報, Nothing)
         ' A positive result means the equipment record was found. Otherwise nothing is created.
         If ret > 0 Then
             CatalogNo = EquipInfo.カタログコード

@@ -174,9 +174,9 @@ Module ComboBoxes
             Next
 
             ' Anything that is not a MultiColumnComboBox must be a ComboBox, or the cast fails.
-            If (TypeOf cbo Is MultiColumnComboBox) Then
+            If (TypeOf cbo Is AldaDex.Win.Controls.MultiColumnComboBox) Then
 
-                With DirectCast(cbo, MultiColumnComboBox)
+                With DirectCast(cbo, AldaDex.Win.Controls.MultiColumnComboBox)
 
                     .BeginUpdate()
 

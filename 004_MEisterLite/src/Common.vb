@@ -268,7 +268,7 @@ Module Common
     ''' </summary>
     ''' <param name="o">値</param>
     ''' <param name="t">コントロール値の型</param>
-    Public Function DBNull2BottomValue(ByVal o, ByVal t As TypeCode) As Object
+    Public Function DBNull2BottomValue(ByVal o As Object, ByVal t As TypeCode) As Object
         If IsDBNull(o) Then
             Select Case t
                 ' Byte, Decimal, Boolean and other unlisted types fall to Case Else and get the
@@ -386,6 +386,13 @@ Module Common
 
     End Function
 
+    ''' <summary>管理者として実行しているか</summary>
+    Public ReadOnly Property IsAdministrator As Boolean
+        Get
+            Return New Security.Principal.WindowsPrincipal(Security.Principal.WindowsIdentity.GetCurrent()).IsInRole(Security.Principal.WindowsBuiltInRole.Administrator)
+        End Get
+    End Property
+
     ''' <summary>
     ''' IPアドレスを返します
     ''' </summary>
@@ -464,7 +471,7 @@ Module Common
     ''' </summary>
     ''' <param name="pCTRL">コントロール(ComboBoxまF程度)</param>
     ''' <param name="pValue">Itemsの値</param>
-    Public Function GetSelectIndexFromSelectedValue(ByVal pCTRL As Control, ByVal pValue) As Integer
+    Public Function GetSelectIndexFromSelectedValue(ByVal pCTRL As Control, ByVal pValue As Object) As Integer
         Dim i As Integer = 0
         ' Items are expected to be DataRowView rows; (0) is their first column, compared
         ' late-bound, so "5" and 5 match. The first match wins when values repeat.
@@ -494,7 +501,7 @@ Module Common
     ''' </summary>
     ''' <param name="pCTRL">コントロール(ToolStripComboBox)</param>
     ''' <param name="pValue">Itemsの値</param>
-    Public Function GetSelectIndexFromSelectedValue(ByVal pCTRL As ToolStripComboBox, ByVal pValue) As Integer
+    Public Function GetSelectIndexFromSelectedValue(ByVal pCTRL As ToolStripComboBox, ByVal pValue As Object) As Integer
         Dim i As Integer = 0
         ' Rows are walked in the underlying table's order, not the view's. The index matches the
         ' combo only while the DataView has no Sort or RowFilter. DataSource must be a DataView,
@@ -1653,7 +1660,7 @@ Module Common
     ''' </summary>
     ''' <param name="pKeyCode">オーナーがわかるキーの値</param>
     ''' <param name="pClass">オーナーに対する可変情報を保持するクラス</param>
-    Public Function GetData2Class(ByVal pKeyCode, ByRef pClass, ByVal pClassName As クラス名) As Integer
+    Public Function GetData2Class(ByVal pKeyCode As Object, ByRef pClass As Object, ByVal pClassName As クラス名) As Integer
         Dim KeyCode = pKeyCode
         ' Only PictureInfo is filled; other class names leave pClass untouched. The return value
         ' is never assigned, so the function returns 0 in every case.

@@ -1175,7 +1175,7 @@ Public Class StatusCard
                 ' object, so EquipInfo is not Nothing after a failed load, and a new card reads
                 ' its before-status from that unloaded object. Assigning this property can
                 ' therefore show a dialog.
-                If ADO.GetData2Class(value, Me._EquipInfo) = -1 Then
+                If ADO.GetData2Class(value, Me._EquipInfo, クラス名.MEMachine) = -1 Then
                     MessageBox.Show("機器情報を取得できませんでした。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End If
 

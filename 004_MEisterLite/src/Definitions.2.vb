@@ -3,7 +3,7 @@ Imports System.Drawing
 Imports System.Windows.Forms
 Imports Configuration
 
-Module Definitions
+Module AppDefinitions
     Public Const RELEASEDATE As String = "2020/03/24"
 
     Public DBVersion As String
@@ -104,5 +104,21 @@ Module Definitions
     ''' </summary>
     ''' <remarks></remarks>
     Public _ComboBoxesNeedToReload As Boolean = True
+
+    ''' <summary>初期化時の値 (未設定：-1)</summary>
+    Public Enum enmPeriodicCheckCode
+        定期点検間隔_初期値 = SELECTVAL_None
+    End Enum
+    Public Enum enmPeriodicCheckDivision
+        INI = SELECTVAL_None
+    End Enum
+    Public Enum enmUser
+        INI = SELECTVAL_None
+    End Enum
+
+    ''' <summary>M_Equipment.MakerMaintenancing (メーカー修理中フラグ)</summary>
+    Public Enum enmMakerMaintenancing
+        枢機能停止 = 1
+    End Enum
 
 End Module

@@ -115,7 +115,7 @@ Module Equip
 
         Cursor.Current = Cursors.WaitCursor
 
-        Dim frmEquipList_Categorized_GridView As New frmEquipList_Categorized_GridView
+        Dim frmEquipList_Categorized_GridView As New frmEquipList_Categorized_GridViewXX
         With frmEquipList_Categorized_GridView
             .StartUpEquipRange = StartUpEquipRange
             .StartUpPostCode = StartUpPostCode

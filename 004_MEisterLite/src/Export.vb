@@ -89,7 +89,11 @@ Friend Module Export
                            MessageBoxButtons.OK, _
                            MessageBoxIcon.Information)
 
-                ShowExplorer(filename)
+                Try
+                    ShowExplorer(filename)
+                Catch ex As System.ComponentModel.Win32Exception
+                    ' Where there is no Explorer (Mono on Linux) the file is saved all the same.
+                End Try
             End If
             ' The dialog is disposed whether the user saved or cancelled.
             .Dispose()

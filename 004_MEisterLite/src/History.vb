@@ -34,7 +34,7 @@ Friend Module History
         Dim res As DialogResult
         Dim sc As New StatusCard
         Dim mrc As frmDailyCheckCard
-        Dim status As Integer = GetData2Class(ID, sc, GlobalDefinitions.Definitions.クラス名.StatusCard, Nothing)
+        Dim status As Integer = ADO.GetData2Class(ID, sc, GlobalDefinitions.Definitions.クラス名.StatusCard, Nothing)
         ' GetData2Class returns -1 when the record could not be loaded.
         If status = -1 Then
             MessageBox.Show("履歴データの取得に失敗しました。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -85,7 +85,7 @@ Friend Module History
 
         ' 履歴の詳細を表示する場合の処理
         Dim sc As New PeriodicHistory
-        Dim status As Integer = GetData2Class(ID, sc, GlobalDefinitions.Definitions.クラス名.PeriodicHistory, Nothing)
+        Dim status As Integer = ADO.GetData2Class(ID, sc, GlobalDefinitions.Definitions.クラス名.PeriodicHistory, Nothing)
 
         Dim res As DialogResult
 
@@ -155,7 +155,7 @@ Friend Module History
 
         Dim res As DialogResult
         Dim rc As frmRepairCard
-        Dim status As Integer = GetData2Class(ID, sc, GlobalDefinitions.Definitions.クラス名.MainteCard, Nothing)
+        Dim status As Integer = ADO.GetData2Class(ID, sc, GlobalDefinitions.Definitions.クラス名.MainteCard, Nothing)
         ' On failure the message is shown and no card is opened.
         If status = -1 Then
             MessageBox.Show("履歴データの取得に失敗しました。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -302,8 +302,29 @@ Friend Module History
         Return ADO.UpdateHistory(key, params, historytype)
     End Function
 
+    ''' <summary>
+    ''' Lists the status history that matches Param (SP_SchStatusHistory) in a modeless window.
+    ''' </summary>
     Public Sub StatusHistory_Show(ByVal Param As SchStatusHistoryParams, Optional ByVal modal As Boolean = False)
+        Cursor.Current = Cursors.WaitCursor
 
+        Dim ds As New DataSet
+        Dim n As Integer = ADO.GetDatasetFromSPWithParams(ds, GlobalDefinitions.Definitions.enmStoredProcWithParams.enmStatusHistory, Param)
+        Dim frm As New Form
+        Dim fg As New C1.Win.C1FlexGrid.C1FlexGrid
+        fg.Dock = DockStyle.Fill
+        fg.AllowEditing = False
+        If ds.Tables.Count > 0 Then fg.DataSource = ds.Tables(0).DefaultView
+        With frm
+            .Controls.Add(fg)
+            .Text = "ステータス履歴 (" & Common.GetObjectCountMessage(n) & ") - MEister LE"
+            .Size = New Size(800, 450)
+            .StartPosition = FormStartPosition.CenterScreen
+            .ShowInTaskbar = True
+            .Show()
+        End With
+
+        Cursor.Current = Cursors.Default
     End Sub
 
 End Module

@@ -41,7 +41,7 @@ Public Class MaintenanceCard
       ' The new object must exist before GetData2Class is called, because the call receives the
       ' instance to work on.
       _EquipInfo = New MEMachine
-      ADO.GetData2Class(value, _EquipInfo)
+      ADO.GetData2Class(value, _EquipInfo, クラス名.MEMachine)
     End Set
   End Property
 

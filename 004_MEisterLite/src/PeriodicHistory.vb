@@ -37,7 +37,7 @@ Public Class PeriodicHistory
                 _cMEM = New MEMachine
                 ' This reads the 管理No getter, so it depends on _EquipNo having been assigned on
                 ' the line above.
-                intRet = ADO.GetData2Class(管理No, _cMEM)
+                intRet = ADO.GetData2Class(管理No, _cMEM, クラス名.MEMachine)
             Else
                 _cMEM = Nothing
             End If
@@ -308,7 +308,7 @@ Public Class PeriodicHistory
         _EquipNo = CStr(dr("EquipCode"))
         ' _EquipNo is written directly, so the 管理No setter's own load does not also run. _cMEM is
         ' passed as Init left it, together with the caller's tx.
-        intRet = ADO.GetData2Class(_EquipNo, _cMEM, , tx)
+        intRet = ADO.GetData2Class(_EquipNo, _cMEM, クラス名.MEMachine, tx)
         _DateOfCheckStart = CDate(dr("DateOfCheckStart"))
         _DateOfCheckEnd = DBNull2ZeroDt(dr("DateOfCheckEnd"))
         _PeriodicCheckCode = CInt(dr("PeriodicCheckCode"))

@@ -14,6 +14,8 @@ Partial Module ReportPrint
         ' started with no arguments.
         Select Case documentType
             Case Definitions.enm印刷帳票.機器ラベル
+                ' The ledger's continuous label print hands one machine (MEMachine) at a time.
+                If TypeOf params Is MEMachine Then params = New List(Of String) From {CType(params, MEMachine).管理No}
                 If TypeOf params Is List(Of String) Then
                     Dim equipNoStr As String = String.Empty
                     Dim machine As MEMachine

@@ -124,6 +124,47 @@ Public Class RequiredParts
         _AmountPrice = 0
     End Sub
 
+    ''' <summary>
+    ''' 使用部品の検索結果（SP_SchRequiredParts*）を ListViewItem（Tag に RequiredParts）にする
+    ''' </summary>
+    Public Shared Function ListViewItems(ByVal ds As DataSet) As ListViewItem()
+        Dim items As New List(Of ListViewItem)
+        If ds.Tables.Count = 0 Then Return items.ToArray
+        For Each r As DataRow In ds.Tables(0).Rows
+            Dim rp As New RequiredParts
+            rp.Init()
+            rp.部品コード = CLng(r.Item("部品コード"))
+            rp.メーカ名 = Common.DBNull2ZeroStr(r.Item("メーカ名"))
+            rp.仕入先名 = Common.DBNull2ZeroStr(r.Item("仕入先名"))
+            rp.部品名 = Common.DBNull2ZeroStr(r.Item("部品名"))
+            rp.部品規格 = Common.DBNull2ZeroStr(r.Item("部品規格"))
+            rp.数量 = CLng(r.Item("数量"))
+            rp.単価 = CDbl(r.Item("単価"))
+            rp.金額 = CDbl(r.Item("金額"))
+            Dim lvi As New ListViewItem(rp.部品名, 0)
+            lvi.Tag = rp
+            lvi.SubItems.Add(rp.部品規格)
+            lvi.SubItems.Add(rp.メーカ名)
+            lvi.SubItems.Add(Format(rp.単価, "#,###"))
+            items.Add(lvi)
+        Next
+        Return items.ToArray
+    End Function
+
+    ''' <summary>
+    ''' 一覧の部品コードを数量分だけカンマ区切りにする（ADO.AddMaintenanceParts / AddPeriodicCheckParts の形式）
+    ''' </summary>
+    Public Shared Function CodeList(ByVal lv As ListView) As String
+        Dim codes As New List(Of String)
+        For Each lvi As ListViewItem In lv.Items
+            Dim rp As RequiredParts = CType(lvi.Tag, RequiredParts)
+            For i As Long = 1 To Math.Max(rp.数量, 1)
+                codes.Add(rp.部品コード.ToString)
+            Next
+        Next
+        Return String.Join(",", codes)
+    End Function
+
 #Region "Pravateメンバー"
     Private _MaintenanceID As Long
     Private _DateOfMaintenanceStart As Date

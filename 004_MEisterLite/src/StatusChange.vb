@@ -10,7 +10,7 @@ Module StatusChange
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Function StatusWait_Set(ByVal EquipNo As String, ByVal IsAddNew As Boolean) As System.Windows.Forms.DialogResult
-
+        Return Status_Set(EquipNo, Definitions.enmステータス.待機中)
     End Function
 
     ''' <summary>
@@ -39,7 +39,7 @@ Module StatusChange
         Windows.Forms.Cursor.Current = Windows.Forms.Cursors.WaitCursor
 
         tmpCard = New MaintenanceCard
-        lngRet = Common.GetData2Class(EquipNo, tmpCard, Definitions.クラス名.故障履歴)
+        lngRet = ADO.GetData2Class(EquipNo, tmpCard, Definitions.クラス名.故障履歴)
         ' Only -1 stops here; any other read result goes on with the card as loaded.
         If lngRet = -1 Then
             MessageBox.Show("情報を取得できませんでした。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -205,9 +205,8 @@ Module StatusChange
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Function StatusPeriodicCheck_Set(ByVal EquipNo As String, ByVal Mode As Definitions.定期点検) As System.Windows.Forms.DialogResult
-        ' historyCard is Object, so its members are bound at run time, and a misspelled member
-        ' fails only when reached.
-        Dim historyCard As Object
+        ' Bound early: late binding sees only Public members, and MEMachine.ステータス is Friend.
+        Dim historyCard As PeriodicHistory
         Dim slotNo As Integer
         Dim flag As Boolean
 
@@ -405,7 +404,30 @@ Module StatusChange
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Function StatusUsing_Set(ByVal EquipNo As String) As System.Windows.Forms.DialogResult
+        Return Status_Set(EquipNo, Definitions.enmステータス.使用中)
+    End Function
 
+    ''' <summary>
+    ''' Asks, then records the change of the machine to AfterStatus (SP_SetStatus through
+    ''' ADO.UpdateStatus). OK when the status was written.
+    ''' </summary>
+    Private Function Status_Set(ByVal EquipNo As String, ByVal AfterStatus As Definitions.enmステータス) As System.Windows.Forms.DialogResult
+        Dim machine As New MEMachine
+        If ADO.GetData2Class(EquipNo, machine, Definitions.クラス名.機器情報, Nothing) <> 1 Then
+            MessageBox.Show("この機器情報の取得に失敗しました。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return System.Windows.Forms.DialogResult.Cancel
+        End If
+        If MessageBox.Show("この機器を " & Common.GetStatusName(AfterStatus) & " にしますか？", "確認", MessageBoxButtons.YesNo, MessageBoxIcon.Question) <> System.Windows.Forms.DialogResult.Yes Then
+            Return System.Windows.Forms.DialogResult.Cancel
+        End If
+
+        With machine
+            If ADO.UpdateStatus(EquipNo, .ステータス, AfterStatus, Now, -1, -1, .管理部署コード, .管理部署名, .配備部署コード, .配備部署名, -1, "", Definitions.LOGINInfo.UserCode, "") > 0 Then
+                Return System.Windows.Forms.DialogResult.OK
+            End If
+        End With
+        MessageBox.Show("ステータス情報の更新に失敗しました。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Return System.Windows.Forms.DialogResult.Cancel
     End Function
 
     ''' <summary>

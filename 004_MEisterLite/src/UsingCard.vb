@@ -40,7 +40,7 @@ Public Class UsingCard
             ' any other value loads the machine record.
             If _EquipNo.Length > 0 Then
                 _EquipInfo = New MEMachine
-                ADO.GetData2Class(_EquipNo, _EquipInfo)
+                ADO.GetData2Class(_EquipNo, _EquipInfo, クラス名.MEMachine)
             Else
                 _EquipInfo = Nothing
             End If

@@ -48,7 +48,7 @@ Public Class WaitingCard
             ' it.
             If _EquipNo.Length > 0 Then
                 _EquipInfo = New MEMachine
-                ADO.GetData2Class(_EquipNo, _EquipInfo)
+                ADO.GetData2Class(_EquipNo, _EquipInfo, クラス名.MEMachine)
             End If
         End Set
     End Property

@@ -19,13 +19,13 @@ Public Class frmCatalogList3_GridView
 
         Text = "カタログリスト - MEister LE"
 
-        WindowState = GlobalDefinitions.Definitions.WindowState
+        WindowState = AppDefinitions.WindowState
         ' The saved size is applied only in the normal state, so a maximized window keeps its own
         ' size.
         If WindowState = FormWindowState.Normal Then
-            Size = GlobalDefinitions.Definitions.WindowSize
+            Size = AppDefinitions.WindowSize
         End If
-        Location = GlobalDefinitions.Definitions.WindowLocation
+        Location = AppDefinitions.WindowLocation
 
         Call Comboboxes_Load()
     End Sub
@@ -37,6 +37,8 @@ Public Class frmCatalogList3_GridView
         _IsComboboxesLoaded = False
 
         Dim cnt As Integer
+        tscboMaker.ComboBox.BindingContext = BindingContext
+        tscboCategory.ComboBox.BindingContext = BindingContext
         cnt = ADO.GetMaster2Combo(tscboMaker.ComboBox, マスタテーブル.メーカマスタ, True, True, False, -1L, True, False, False, False, False)
         cnt = ADO.GetMaster2Combo(tscboCategory.ComboBox, マスタテーブル.サブカテゴリマスタ2, True, True, False, -1L, True, False, False, False, False)
 
@@ -177,7 +179,7 @@ Public Class frmCatalogList3_GridView
 
     End Sub
 
-    Private Sub tsmiRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiRefresh_Mbr.Click, tsbRefresh.Click
+    Private Sub tsmiRefresh_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiRefresh_Mbr.Click, tsbRefresh.Click, tsmiRefresh.Click
 
         fgEquips_Load()
 
@@ -187,6 +189,7 @@ Public Class frmCatalogList3_GridView
 
         '自動採番するため、-99を渡す(0だと手動採番で0を登録しようとする)
         Dim r As DialogResult = Catalog.CatalogEntry_ShowDialog(-99, -99, (-99).ToString)
+        If r = Windows.Forms.DialogResult.OK Then fgEquips_Load()
 
     End Sub
 
@@ -257,7 +260,7 @@ Public Class frmCatalogList3_GridView
     End Sub
 
     Private Sub miImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsmiImport.Click
-        Call CatalogList_Import()
+        Call Catalog.CatalogList_Import()
 
         '再度リスト読込み
         fgEquips_Load()

@@ -8,7 +8,7 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
     ''' <summary>該当部署の保守機器一覧から初期選択された大分類コード(初期値)を取得／設定します。</summary>
     Public Property StartUpCategoryCode As String
     ''' <summary>該当部署の保守機器一覧の初期表示時の「機器範囲」を取得／設定します。</summary>
-    Public Property StartUpEquipRange As frmEquipList_Categorized_GridViewXX.enm範囲
+    Public Property StartUpEquipRange As GlobalDefinitions.Definitions.enm範囲
     Friend Property StartUpStatusCode As GlobalDefinitions.Definitions.enmステータス
     ''' <summary>該当部署の保守機器一覧の初期表示時の資産区分を取得／設定します。</summary>
     Public Property StartUpAssetCode As Integer
@@ -148,12 +148,12 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
             Exit Sub
         End If
 
-        ' Each page built by NewTabPage_Create holds exactly one FlexGroupControl4, so the first
+        ' Each page built by NewTabPage_Create holds exactly one AldaDex.Win.Controls.FlexGroupGrid, so the first
         ' match is taken.
         For Each ctl As Control In tabMain.SelectedTab.Controls
-            If TypeOf ctl Is FlexGroupControl4 Then
-                _CurrentFlexGrid = DirectCast(ctl, FlexGroupControl4).Grid
-                _CurrentFlexGroup = DirectCast(ctl, FlexGroupControl4)
+            If TypeOf ctl Is AldaDex.Win.Controls.FlexGroupGrid Then
+                _CurrentFlexGrid = DirectCast(ctl, AldaDex.Win.Controls.FlexGroupGrid).Grid
+                _CurrentFlexGroup = DirectCast(ctl, AldaDex.Win.Controls.FlexGroupGrid)
                 If IsNothing(_CurrentFlexGrid.DataSource) Then
                     tsslblInfo.Text = ""
                     Controls_SetEnabled(False)
@@ -300,14 +300,14 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
         GetCurrentCategoryCombobox.Select()
     End Sub
     Private Function NewTabPage_Create() As TabPage
-        Dim FlexGroup1 As New FlexGroupControl4
+        Dim FlexGroup1 As New AldaDex.Win.Controls.FlexGroupGrid
         Dim cboMain As ComboBox
         Dim TabPage1 As New TabPage
         Dim FlexPanel1 As New Panel
         Dim cboSub As ComboBox
         Dim RetVal As Integer
 
-        cboMain = New ComboBox
+        cboMain = New ComboBox With {.BindingContext = BindingContext}
         RetVal = ADO.GetMaster2Combo(cboMain, マスタテーブル.大分類マスタ, True, False, False, -1L, True, False, False, False, False)
         FlexPanel1.Controls.Add(cboMain)
         ' The handler is added after the combo is filled, so filling it does not trigger a list
@@ -323,7 +323,7 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
         ' Keeps the panel two pixels taller than the toolbar combos.
         FlexPanel1.Height = tscboPost.Height + 2
 
-        cboSub = New ComboBox
+        cboSub = New ComboBox With {.BindingContext = BindingContext}
         ' The status items depend on the range chosen in tscboQuery when the tab is created. The
         ' combo's SelectedIndex is cast to enm部署別機器一覧取得, so item order must match that enum.
         RetVal = ADO.GetStatusToCombo(CType(tscboQuery.ComboBox.SelectedIndex, GlobalDefinitions.Definitions.enm部署別機器一覧取得), cboSub)

@@ -35,7 +35,7 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
     ''' grid has been set must check for Nothing first, or it raises a NullReferenceException.
     ''' </summary>
     Private _CurrentFlexGrid As C1.Win.C1FlexGrid.C1FlexGrid
-    Private _CurrentFlexGroup As FlexGroupControl4
+    Private _CurrentFlexGroup As AldaDex.Win.Controls.FlexGroupGrid
     Private _CurrentTabPage As TabPage
 
 End Class

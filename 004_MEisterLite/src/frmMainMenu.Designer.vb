@@ -98,7 +98,7 @@ Partial Class frmMainMenu
         Me.Label1 = New System.Windows.Forms.Label()
         Me.lblAlert = New System.Windows.Forms.Label()
         Me.Label2 = New System.Windows.Forms.Label()
-        Me.mcboEquipNo = New MultiColumnComboBox()
+        Me.mcboEquipNo = New AldaDex.Win.Controls.MultiColumnComboBox()
         Me.Label7 = New System.Windows.Forms.Label()
         Me.Label13 = New System.Windows.Forms.Label()
         Me.Label15 = New System.Windows.Forms.Label()
@@ -1095,7 +1095,7 @@ Partial Class frmMainMenu
     Friend WithEvents Label5 As System.Windows.Forms.Label
     Friend WithEvents lblEquipName As System.Windows.Forms.Label
     Friend WithEvents Label3 As System.Windows.Forms.Label
-    Friend WithEvents mcboEquipNo As Global.MultiColumnComboBox
+    Friend WithEvents mcboEquipNo As AldaDex.Win.Controls.MultiColumnComboBox
     Friend WithEvents Label2 As System.Windows.Forms.Label
     Friend WithEvents Label1 As System.Windows.Forms.Label
     Friend WithEvents lblLot As System.Windows.Forms.Label

@@ -3,6 +3,10 @@ Public Class frmMainMenu
         LogOff
         Quit
     End Enum
+    Public Enum 定期点検区分
+        基本点検 = GlobalDefinitions.Definitions.定期点検.一定運転時間毎点検
+        形態点検 = GlobalDefinitions.Definitions.定期点検.一定期間毎点検
+    End Enum
     ''' <summary>
     ''' This is the length below which typed text counts as incomplete.
     ''' </summary>
@@ -50,7 +54,7 @@ Public Class frmMainMenu
 
         ' この変数を未初期化状態にしておくと、
         ' どこからでもメインフォームにアクセスする手段がない。
-        Definitions.GfrmMain = Me
+        AppDefinitions.GfrmMain = Me
 
         tsslblInfo.Text = _DefaultMessage
         tsslblLoginUserName.Text = "ログインユーザ:" & GlobalDefinitions.Definitions.LOGINInfo.UserName
@@ -218,7 +222,7 @@ Public Class frmMainMenu
     Private Sub frmMainMenu_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         'ログインフォームだけ残し、他を閉じる
         For i As Integer = My.Application.OpenForms.Count - 1 To 0 Step -1
-            If My.Application.OpenForms(i).Name <> Definitions.GfrmLogin.Name Then
+            If My.Application.OpenForms(i).Name <> AppDefinitions.GfrmLogin.Name Then
                 My.Application.OpenForms(i).Close()
             End If
         Next
@@ -310,7 +314,7 @@ Public Class frmMainMenu
         _formSource = New MEMachine
         ' GetData2Class returns 1 when it found the record, -1 when the read failed and -9 when
         ' there is no such number. Any other value leaves the buttons as they were.
-        Select Case GetData2Class(wkEquipNo, _formSource, GlobalDefinitions.Definitions.クラス名.MEMachine, Nothing)
+        Select Case ADO.GetData2Class(wkEquipNo, _formSource, GlobalDefinitions.Definitions.クラス名.MEMachine, Nothing)
             Case 1 '取得
                 EquipInfo_ShowDisplay()
                 SetCommands_Enable(True)
@@ -869,12 +873,12 @@ Public Class frmMainMenu
     ''' </summary>
     Private Sub frmMainMenu_SizeChanged(sender As Object, e As EventArgs) Handles Me.SizeChanged, Me.LocationChanged, Me.Move
         ''Windowの設定
-        Definitions.WindowState = Me.WindowState
-        Definitions.WindowSize = Me.Size
-        Definitions.WindowLocation = Me.Location
+        AppDefinitions.WindowState = Me.WindowState
+        AppDefinitions.WindowSize = Me.Size
+        AppDefinitions.WindowLocation = Me.Location
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs)
-        Dim FormOBJ As New frmEquipList_Categorized_GridView
+        Dim FormOBJ As New frmEquipList_Categorized_GridViewXX
         FormOBJ.Show()
         mcboEquipNo.SelectAll()
         mcboEquipNo.Select()

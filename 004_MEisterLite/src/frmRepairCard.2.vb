@@ -71,7 +71,7 @@ Partial Public Class frmRepairCard
             ListCount = ADO.GetMaster2Combo(cboUser, Definitions.マスタテーブル.担当者T, False, True, False, -1, False, False, False, False, _CardSourceValue.AddNew)
             ' The tooltip count is one less than the rows returned. For example, 5 rows are shown
             ' as 4 users.
-            toolTip1.SetToolTip(cboUser, Classes.Common.GetRowItemCountMessage(ListCount - 1, "ユーザ")) 'マスタに指定されたテキスト(ここではユーザ)を使用して表示したいっ!
+            toolTip1.SetToolTip(cboUser, Common.GetRowItemCountMessage(ListCount - 1, "ユーザ")) 'マスタに指定されたテキスト(ここではユーザ)を使用して表示したいっ!
         End Set
     End Property
 

@@ -368,7 +368,7 @@ SET_SKIP:
 
     End Sub
 
-    Private Sub lvParts_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub lvParts_DragOver(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lvParts_Used.DragOver
 
         ' Only ListViewItem payloads are accepted, and always as a copy.
         If e.Data.GetDataPresent(GetType(ListViewItem)) Then
@@ -381,7 +381,7 @@ SET_SKIP:
 
     End Sub
 
-    Private Sub lvParts_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs)
+    Private Sub lvParts_DragDrop(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles lvParts_Used.DragDrop
 
         If e.Data.GetDataPresent(GetType(ListViewItem)) Then
             Dim _LVParts As ListView : _LVParts = CType(sender, ListView)
@@ -469,7 +469,7 @@ SET_SKIP:
 
 #End Region
 
-    Private Sub lvParts_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub lvParts_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lvParts_Used.MouseDown
 
 
         Select Case e.Button

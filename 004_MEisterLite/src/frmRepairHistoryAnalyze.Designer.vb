@@ -39,9 +39,9 @@ Partial Class frmRepairHistoryAnalyze
         Me.tsbExport = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
         Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel()
-        Me.tsbDtpS = New MEisterLite.ToolStripDateTimePicker()
+        Me.tsbDtpS = New AldaDex.Win.Controls.ToolStripDateTimePicker()
         Me.ToolStripLabel2 = New System.Windows.Forms.ToolStripLabel()
-        Me.tsbDtpE = New MEisterLite.ToolStripDateTimePicker()
+        Me.tsbDtpE = New AldaDex.Win.Controls.ToolStripDateTimePicker()
         Me.tsbSearch = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator4 = New System.Windows.Forms.ToolStripSeparator()
         Me.tsbExpand_Cause = New System.Windows.Forms.ToolStripButton()
@@ -303,7 +303,7 @@ Partial Class frmRepairHistoryAnalyze
     Friend WithEvents tsmiClose As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStrip1 As System.Windows.Forms.ToolStrip
     Friend WithEvents tsbExport As System.Windows.Forms.ToolStripButton
-    Friend WithEvents tsbDtpS As MEisterLite.ToolStripDateTimePicker
+    Friend WithEvents tsbDtpS As AldaDex.Win.Controls.ToolStripDateTimePicker
     Friend WithEvents StatusStrip1 As System.Windows.Forms.StatusStrip
     Friend WithEvents tsslblInfo As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents fg As C1.Win.C1FlexGrid.C1FlexGrid
@@ -314,7 +314,7 @@ Partial Class frmRepairHistoryAnalyze
     Friend WithEvents tsmiExpand_TaiouKubun As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tsmiExpand_TaiouKekka As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tsmiExpand_All As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents tsbDtpE As MEisterLite.ToolStripDateTimePicker
+    Friend WithEvents tsbDtpE As AldaDex.Win.Controls.ToolStripDateTimePicker
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripLabel1 As System.Windows.Forms.ToolStripLabel
     Friend WithEvents ToolStripLabel2 As System.Windows.Forms.ToolStripLabel

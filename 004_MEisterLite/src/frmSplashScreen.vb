@@ -26,7 +26,7 @@ Partial Public NotInheritable Class frmSplashScreen
         Copyright.Text = My.Application.Info.Copyright
 
         ' GfrmSplash is set only on Load, so it stays Nothing until this form has been shown.
-        Definitions.GfrmSplash = Me
+        AppDefinitions.GfrmSplash = Me
     End Sub
 
     ''' <summary>

@@ -52,10 +52,16 @@ Namespace CrystalDecisions.CrystalReports.Engine
         Public ReadOnly Property Sections As New Sections
     End Class
 
+    Public Class PrintOptions
+        ''' <summary>The printer PrintToPrinter prints on; empty for the default printer.</summary>
+        Public Property PrinterName As String = ""
+    End Class
+
     Public Class ReportDocument
         Inherits Component
 
         Public ReadOnly Property ReportDefinition As New ReportDefinition
+        Public ReadOnly Property PrintOptions As New PrintOptions
         ''' <summary>The rows the report shows: the tables of the DataSet or the one DataTable given.</summary>
         Public ReadOnly Property Tables As New List(Of DataTable)
         Public ReadOnly Property ParameterValues As New Dictionary(Of String, Object)
@@ -98,6 +104,7 @@ Namespace CrystalDecisions.CrystalReports.Engine
             Dim lines = ToText().Split({vbCrLf, vbLf}, StringSplitOptions.None)
             Dim at As Integer = 0
             Using doc As New PrintDocument, f As New Font(FontFamily.GenericMonospace, 9)
+                If PrintOptions.PrinterName <> "" Then doc.PrinterSettings.PrinterName = PrintOptions.PrinterName
                 doc.PrinterSettings.Copies = CShort(Math.Max(1, nCopies))
                 AddHandler doc.PrintPage,
                     Sub(s, e)

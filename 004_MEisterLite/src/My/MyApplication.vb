@@ -1,3 +1,4 @@
+Imports GlobalDefinitions
 Imports MEisterLite.ADO
 Imports System.Diagnostics
 
@@ -312,7 +313,7 @@ DB_SKIP:
         'Initialize FirstBoot Log File.
         '   初期起動時刻保存用XMLファイルの初期化
         '   すでに記録されているときは初期化をおこなわない（初回起動時の値の保存）
-        drvRoot = IO.Path.GetPathRoot(Environment.GetFolderPath(Environment.SpecialFolder.System))	' システムドライブを取得する	
+        drvRoot = IO.Path.GetPathRoot(Environment.GetFolderPath(Environment.SpecialFolder.System) & IO.Path.DirectorySeparatorChar)	' システムドライブを取得する	
         ' The file is written only when absent, so the first launch time and directory are kept
         ' across later runs.
         FirstBootFilename = XML.GetFilename_FirstBootLog(True)													' ファイル名を取得する
@@ -359,7 +360,7 @@ DB_SKIP:
     ''' </summary>
     Private Function IsSettingCompleted() As Boolean
 
-        Dim drvRoot As String = IO.Path.GetPathRoot(Environment.GetFolderPath(Environment.SpecialFolder.System))	' システムドライブを取得する	
+        Dim drvRoot As String = IO.Path.GetPathRoot(Environment.GetFolderPath(Environment.SpecialFolder.System) & IO.Path.DirectorySeparatorChar)	' システムドライブを取得する	
 
         ' GetPathRoot usually returns "C:\" with a trailing separator, giving "C:\MEister\" &
         ' SETTINGXML. A root without one gets the separator added.

@@ -1,0 +1,168 @@
+Imports System.Data.SqlClient
+Imports System.IO
+Imports GlobalDefinitions
+Imports GlobalDefinitions.Definitions
+Imports MEisterLite
+Imports Xunit
+
+''' <summary>
+''' The database file 006 restores (medb_Lite(2008).db_): restored through the SQL Server stand-in
+''' into a database of its own, then each group of its procedures through 004's own ADO functions.
+''' </summary>
+Public Class DatabaseTests
+    Implements IDisposable
+
+    Private Const TestDb As String = "medb_dbtests"
+    Private Shared _Restored As Boolean
+    Private ReadOnly _KeptConn As SqlConnection = GdbCONN
+    Private ReadOnly _KeptAuto As Boolean = GLOBALSETTINGSInfo.EquipNo_Auto
+
+    Public Sub New()
+        Definitions.Definitions_Load()
+        Definitions.RegInfo_Load()
+        If Not _Restored Then
+            Using m As New SqlConnection(ConnectionString("master")), cmd As New SqlCommand("RESTORE DATABASE " & TestDb & " FROM DISK = @file", m)
+                cmd.Parameters.AddWithValue("@file", Path.Combine(Path.GetDirectoryName(GetType(DatabaseTests).Assembly.Location), "Install", DBFILE_medb))
+                cmd.CommandTimeout = 300
+                m.Open()
+                cmd.ExecuteNonQuery()
+            End Using
+            _Restored = True
+        End If
+        GdbCONN = New SqlConnection(ConnectionString(TestDb))
+        LOGINInfo.UserCode = 1
+        LOGINInfo.UserName = "管理者"
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        GdbCONN.Close()
+        GdbCONN = _KeptConn
+        GLOBALSETTINGSInfo.EquipNo_Auto = _KeptAuto
+    End Sub
+
+    Private Shared Function ConnectionString(db As String) As String
+        Return String.Format("Data Source={0};Initial Catalog={1};User ID={2};Password={3}", DBInfo.Server, db, DBInfo.UID, DBInfo.PWD)
+    End Function
+
+    Private Shared Function Sql(text As String, ParamArray values As Object()) As Object
+        If GdbCONN.State <> ConnectionState.Open Then GdbCONN.Open()
+        Using cmd As New SqlCommand(text, GdbCONN)
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            Return cmd.ExecuteScalar()
+        End Using
+    End Function
+
+    ''' <summary>A new machine through ADO.UpdateEquip, as the equipment card saves one.</summary>
+    Private Shared Function AddMachine() As String
+        Sql("INSERT INTO M_Category (CategoryCode, CategoryName, CurrentSeqNo) SELECT 'D001', '試験', 0 WHERE NOT EXISTS (SELECT 1 FROM M_Category WHERE CategoryCode = 'D001')")
+        Sql("INSERT INTO M_Model (ModelCode, Model, MakerCode, CurrentSeqNo) SELECT 8001, 'DB-1', 1, 0 WHERE NOT EXISTS (SELECT 1 FROM M_Model WHERE ModelCode = 8001)")
+        ' numbered from the master (SP_GetNewKey_MEquipment), then given a number of its own
+        GLOBALSETTINGSInfo.EquipNo_Auto = True
+        Dim m As New MEMachine
+        m.Init()
+        m.IsAddNew = True
+        m.管理No = "DB" & DateTime.Now.ToString("MMddHHmmssfff")
+        m.機器名称 = "試験モニタ"
+        m.カテゴリコード = "D001"
+        m.メーカーコード = 1
+        m.型式コード = 8001
+        m.管理部署コード = 1
+        m.配備部署コード = 1
+        m.ステータス = enmステータス.待機中
+        m.ステータス開始日 = Now
+        Assert.Equal(0, ADO.UpdateEquip(m, enm貸出記録の状態遷移.Noop))
+        Return m.管理No
+    End Function
+
+    <Fact>
+    Public Sub FreshInstall_LoginCaptionsAndSettings_AreThere()
+        Assert.Equal(0, ADO.ChkLogin("admin", ""))
+        Assert.Equal(1, LOGINInfo.UserCode)
+        Assert.Equal(CInt(LOGINERR.パスワードが一致しない), ADO.ChkLogin("admin", "x"))
+        Assert.Equal(CInt(LOGINERR.ログインIDが見つからない), ADO.ChkLogin("nobody", ""))
+        Assert.Equal(0, ADO.GetAdditionalInfoCaption())
+        Assert.Equal("フリー項目1", Additionalinfo.AdditionalInfoCaption1)
+        Assert.Equal(0, Global.Configuration.ADO.GetGlobalSettings_Get())
+    End Sub
+
+    <Fact>
+    Public Sub Equipment_AddedThenStatusChanged_ClosesTheOldHistoryRowAndOpensANewOne()
+        Dim no = AddMachine()
+        Assert.Equal(1L, CLng(Sql("SELECT COUNT(*) FROM T_StatusHistory WHERE EquipCode = @p0 AND DateOfEnd IS NULL", no)))
+        Dim before = CType(CInt(Sql("SELECT StatusCode FROM M_Equipment WHERE EquipCode = @p0", no)), enmステータス)
+
+        Assert.True(ADO.UpdateStatus(no, before, enmステータス.廃棄済, Now, -1, -1, 1, "MEセンター", 1, "MEセンター", -1, "", 1, "廃棄") > 0)
+
+        Assert.Equal(5, CInt(Sql("SELECT StatusCode FROM M_Equipment WHERE EquipCode = @p0", no)))
+        Assert.Equal(2L, CLng(Sql("SELECT COUNT(*) FROM T_StatusHistory WHERE EquipCode = @p0", no)))
+        Assert.Equal(5, CInt(Sql("SELECT StatusCode FROM T_StatusHistory WHERE EquipCode = @p0 AND DateOfEnd IS NULL", no)))
+        Assert.Equal(1, CInt(Sql("SELECT StatusEnd FROM T_StatusHistory WHERE EquipCode = @p0 AND DateOfEnd IS NOT NULL", no)))
+        Assert.NotEqual(DBNull.Value, Sql("SELECT DateOfAbondonment FROM M_Equipment WHERE EquipCode = @p0", no))
+    End Sub
+
+    <Fact>
+    Public Sub PeriodicCheck_WrittenThenReadBackAndChanged()
+        Dim no = AddMachine()
+        Dim ph As New PeriodicHistory
+        ph.管理No = no
+        ph.定期点検コード = 定期点検.一定期間毎点検
+        ph.定期点検名 = "一定期間毎点検"
+        ph.点検開始日 = #2026/04/01#
+        ph.点検終了日 = #2026/04/02#
+        ph.次回点検年月日 = #2027/04/01#
+        ph.登録者ユーザコード = 1
+        ph.定期点検区分ID = 1
+        ph.保守費用 = 1500
+        ph.定期点検履歴備考 = "年次点検"
+        ph.使用部品 = ""
+        Assert.Equal(0, ADO.InsertHistoryOnly_PeriodicCheckHistory(ph))
+        Dim id = CInt(Sql("SELECT MAX(PeriodicCheckID) FROM T_PeriodicCheck WHERE EquipCode = @p0", no))
+
+        Dim back As New PeriodicHistory
+        Assert.Equal(1, ADO.GetData2Class(id, back, クラス名.定期点検履歴, Nothing))
+        Assert.Equal(no, back.管理No)
+        Assert.Equal(#2027/04/01#, back.次回点検年月日)
+        Assert.Equal("年次点検", back.定期点検履歴備考)
+        Assert.Equal(1500.0, back.保守費用)
+
+        back.定期点検履歴ID = id
+        back.定期点検履歴備考 = "部品交換"
+        Assert.True(ADO.UpdateHistoryOnly_PeriodicCheckHistory(back) >= 0)
+        Assert.Equal("部品交換", CStr(Sql("SELECT Memo FROM T_PeriodicCheck WHERE PeriodicCheckID = @p0", id)))
+    End Sub
+
+    <Fact>
+    Public Sub Master_AddedChangedAndDeleted()
+        Dim code = CInt(ADO.GetNewKey(enmマスタ.資産))
+        Assert.Equal(CInt(Sql("SELECT COALESCE(MAX(AssetCode), 0) + 1 FROM M_Asset")), code)
+        Assert.Equal(1, ADO.UpdateMaster(New CodeNameMemo With {.IsAddNew = True, .Code = code, .Name = "リース", .Memo = ""}, enmマスタ.Asset))
+        Assert.Equal(1, ADO.UpdateMaster(New CodeNameMemo With {.IsAddNew = False, .Code = code, .Name = "レンタル", .Memo = ""}, enmマスタ.Asset))
+        Assert.Equal("レンタル", CStr(Sql("SELECT AssetName FROM M_Asset WHERE AssetCode = @p0", code)))
+        Assert.Throws(Of SqlException)(Sub() Sql("INSERT INTO M_Asset (AssetCode, AssetName) VALUES (@p0, 'dup')", code))
+        Assert.Equal(1, ADO.DeleteMaster(code, enmマスタ.警備区分))
+        Assert.Equal(0L, CLng(Sql("SELECT COUNT(*) FROM M_Asset WHERE AssetCode = @p0", code)))
+    End Sub
+
+    <Fact>
+    Public Sub StatusHistorySearch_WithAndWithoutFilters()
+        Dim no = AddMachine()
+        AddMachine()
+        Dim all As New SchStatusHistoryParams
+        all.Init()
+        Dim ds As New DataSet
+        ADO.GetDatasetFromSPWithParams(ds, enmStoredProcWithParams.enmStatusHistory, all)
+        Assert.True(ds.Tables(0).Rows.Count >= 2)
+
+        Dim one As New SchStatusHistoryParams
+        one.Init()
+        one.EquipCode = no
+        ds = New DataSet
+        ADO.GetDatasetFromSPWithParams(ds, enmStoredProcWithParams.enmStatusHistory, one)
+        Assert.Equal(1, ds.Tables(0).Rows.Count)
+        Assert.Equal(no, CStr(ds.Tables(0).Rows(0)("管理No")))
+        Assert.Equal("試験モニタ", CStr(ds.Tables(0).Rows(0)("機器名称")))
+    End Sub
+
+End Class
