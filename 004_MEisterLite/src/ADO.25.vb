@@ -489,6 +489,8 @@ CatchErr:
             ' editing Items while the control is bound.
             .DataSource = Nothing
             .Items.Clear()
+            ' A combo box not yet on a form has no binding context under Mono and then lists nothing.
+            If .BindingContext Is Nothing Then .BindingContext = New BindingContext
             .DataSource = dt2.Tables(0).DefaultView
             .ValueMember = dt2.Tables(0).Columns(0).ColumnName
             .DisplayMember = dt2.Tables(0).Columns(1).ColumnName

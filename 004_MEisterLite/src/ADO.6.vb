@@ -199,6 +199,8 @@ Partial Module ADO
                         ' modified while a DataSource is bound.
                         .DataSource = Nothing
                         .Items.Clear()
+                        ' A combo box not yet on a form has no binding context under Mono and then lists nothing.
+                        If .BindingContext Is Nothing Then .BindingContext = New BindingContext
                         .DataSource = ds.Tables("TEMP").DefaultView
                         ' Pseudo rows write to columns 0 and 1 positionally, so every SELECT above
                         ' must return the code first and the name second.

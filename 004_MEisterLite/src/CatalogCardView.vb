@@ -146,7 +146,7 @@ Module CatalogCardView
         Dim del0 As Button = C(Of Button)(f, "cmdInterval_Delete0")
         Dim pnl As New Panel With {.Size = row0.Size, .Tag = index, .Location = New Point(row0.Left, row0.Top + row0.Height * index)}
         Dim nud As New NumericUpDown With {.Bounds = nud0.Bounds, .Maximum = nud0.Maximum, .Value = interval}
-        Dim cbo As New ComboBox With {.Bounds = C(Of ComboBox)(f, "cboDescription0").Bounds, .DropDownStyle = ComboBoxStyle.DropDownList, .BindingContext = f.BindingContext}
+        Dim cbo As New ComboBox With {.Bounds = C(Of ComboBox)(f, "cboDescription0").Bounds, .DropDownStyle = ComboBoxStyle.DropDownList}
         Dim del As New Button With {.Bounds = del0.Bounds, .Text = del0.Text}
         AddHandler del.Click, Sub() parent.Controls.Remove(pnl)
         pnl.Controls.AddRange(New Control() {nud, cbo, del})

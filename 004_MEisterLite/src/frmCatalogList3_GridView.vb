@@ -37,8 +37,6 @@ Public Class frmCatalogList3_GridView
         _IsComboboxesLoaded = False
 
         Dim cnt As Integer
-        tscboMaker.ComboBox.BindingContext = BindingContext
-        tscboCategory.ComboBox.BindingContext = BindingContext
         cnt = ADO.GetMaster2Combo(tscboMaker.ComboBox, マスタテーブル.メーカマスタ, True, True, False, -1L, True, False, False, False, False)
         cnt = ADO.GetMaster2Combo(tscboCategory.ComboBox, マスタテーブル.サブカテゴリマスタ2, True, True, False, -1L, True, False, False, False, False)
 

@@ -307,7 +307,7 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
         Dim cboSub As ComboBox
         Dim RetVal As Integer
 
-        cboMain = New ComboBox With {.BindingContext = BindingContext}
+        cboMain = New ComboBox
         RetVal = ADO.GetMaster2Combo(cboMain, マスタテーブル.大分類マスタ, True, False, False, -1L, True, False, False, False, False)
         FlexPanel1.Controls.Add(cboMain)
         ' The handler is added after the combo is filled, so filling it does not trigger a list
@@ -323,7 +323,7 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
         ' Keeps the panel two pixels taller than the toolbar combos.
         FlexPanel1.Height = tscboPost.Height + 2
 
-        cboSub = New ComboBox With {.BindingContext = BindingContext}
+        cboSub = New ComboBox
         ' The status items depend on the range chosen in tscboQuery when the tab is created. The
         ' combo's SelectedIndex is cast to enm部署別機器一覧取得, so item order must match that enum.
         RetVal = ADO.GetStatusToCombo(CType(tscboQuery.ComboBox.SelectedIndex, GlobalDefinitions.Definitions.enm部署別機器一覧取得), cboSub)
