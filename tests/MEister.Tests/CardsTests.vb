@@ -38,18 +38,9 @@ Public Class CardsTests
 
     ''' <summary>Adds a master row unless its key (the first column) is there already.</summary>
     Private Shared Sub Seed(table As String, columns As String, ParamArray values As Object())
-        If CInt(Sql("SELECT count(*) FROM " & table & " WHERE " & columns.Split(","c)(0) & " = @p0", values(0))) > 0 Then Return
-        Sql("INSERT INTO " & table & " (" & columns & ") VALUES (" & String.Join(", ", values.Select(Function(v, i) "@p" & i)) & ")", values)
+        If CInt(StartTests.Sql("SELECT count(*) FROM " & table & " WHERE " & columns.Split(","c)(0) & " = @p0", values(0))) > 0 Then Return
+        StartTests.Sql("INSERT INTO " & table & " (" & columns & ") VALUES (" & String.Join(", ", values.Select(Function(v, i) "@p" & i)) & ")", values)
     End Sub
-
-    Private Shared Function Sql(text As String, ParamArray values As Object()) As Object
-        Using cmd As New SqlClient.SqlCommand(text, GdbCONN)
-            For i As Integer = 0 To values.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, values(i))
-            Next
-            Return cmd.ExecuteScalar()
-        End Using
-    End Function
 
     ''' <summary>
     ''' Runs action; each form that opens meanwhile (card, picker or message box) is handed once to
@@ -153,7 +144,7 @@ Public Class CardsTests
     <Fact>
     Public Sub EquipCard_NewMachineSavedFromABlankCard_AppearsInTheList()
         Dim no As String = AddMachine()
-        Assert.Equal(1, CInt(Sql("SELECT count(*) FROM QM_Equips WHERE 管理コード = @p0", no)))
+        Assert.Equal(1, CInt(StartTests.Sql("SELECT count(*) FROM QM_Equips WHERE 管理コード = @p0", no)))
         Assert.Equal("試験輸液ポンプ", Machine(no).機器名称)
     End Sub
 
@@ -194,7 +185,7 @@ Public Class CardsTests
                                        card.Close()
                                    End Sub)
         Assert.Contains("機器名称を入力してください。", messages)
-        Assert.Equal(0, CInt(Sql("SELECT count(*) FROM M_Equipment WHERE EquipCode = @p0", no)))
+        Assert.Equal(0, CInt(StartTests.Sql("SELECT count(*) FROM M_Equipment WHERE EquipCode = @p0", no)))
     End Sub
 
     ''' <summary>A new periodic check history for the machine, as StatusChange.StatusPeriodicCheck_Set fills it.</summary>
@@ -243,7 +234,7 @@ Public Class CardsTests
                         If f Is frm Then FillCheck(f, frm.cboUser, frm.cmdGetNow_CheckEnd, frm.cmdShowMParts, frm.optOK, frm.tsbSave) Else PickPart(f)
                     End Sub)
         Assert.Equal(DialogResult.OK, result)
-        Assert.Equal(1, CInt(Sql("SELECT count(*) FROM T_PeriodicCheck p JOIN T_PeriodicCheck_Parts x ON x.PeriodicCheckID = p.PeriodicCheckID WHERE p.EquipCode = @p0 AND x.PartsCode = @p1", no, PartsCode)))
+        Assert.Equal(1, CInt(StartTests.Sql("SELECT count(*) FROM T_PeriodicCheck p JOIN T_PeriodicCheck_Parts x ON x.PeriodicCheckID = p.PeriodicCheckID WHERE p.EquipCode = @p0 AND x.PartsCode = @p1", no, PartsCode)))
         Assert.Equal(1, PeriodicHistoryCount(no, 定期点検.一定運転時間毎時間))
     End Sub
 
@@ -258,10 +249,10 @@ Public Class CardsTests
                         If f Is frm Then FillCheck(f, frm.cboUser, frm.cmdGetNow_CheckEnd, frm.cmdShowMParts, frm.optOK, frm.tsbSave) Else PickPart(f)
                     End Sub)
         Assert.Equal(DialogResult.OK, result)
-        Assert.Equal(1, CInt(Sql("SELECT count(*) FROM T_PeriodicCheck p JOIN T_PeriodicCheck_Parts x ON x.PeriodicCheckID = p.PeriodicCheckID WHERE p.EquipCode = @p0 AND x.PartsCode = @p1", no, PartsCode)))
+        Assert.Equal(1, CInt(StartTests.Sql("SELECT count(*) FROM T_PeriodicCheck p JOIN T_PeriodicCheck_Parts x ON x.PeriodicCheckID = p.PeriodicCheckID WHERE p.EquipCode = @p0 AND x.PartsCode = @p1", no, PartsCode)))
         Assert.Equal(1, PeriodicHistoryCount(no, 定期点検.一定期間毎点検))
         ' the next check is the end date plus the machine's 6-month interval
-        Assert.Equal(Today.AddMonths(6), CDate(Sql("SELECT max(DateOfNextCheck) FROM T_PeriodicCheck WHERE EquipCode = @p0", no)).Date)
+        Assert.Equal(Today.AddMonths(6), CDate(StartTests.Sql("SELECT max(DateOfNextCheck) FROM T_PeriodicCheck WHERE EquipCode = @p0", no)).Date)
     End Sub
 
     <Fact>
@@ -286,9 +277,9 @@ Public Class CardsTests
                         If frm.Visible Then frm.Close()
                     End Sub)
         Assert.Equal(DialogResult.OK, result)
-        Assert.Equal(1, CInt(Sql("SELECT count(*) FROM T_Maintenance m JOIN T_Maintenance_Parts x ON x.MaintenanceID = m.MaintenanceID WHERE m.EquipCode = @p0 AND x.PartsCode = @p1", no, PartsCode)))
+        Assert.Equal(1, CInt(StartTests.Sql("SELECT count(*) FROM T_Maintenance m JOIN T_Maintenance_Parts x ON x.MaintenanceID = m.MaintenanceID WHERE m.EquipCode = @p0 AND x.PartsCode = @p1", no, PartsCode)))
         ' estimate less own cost and parts: 10,000 - 3,000 - 1,200
-        Assert.Equal(5800D, CDec(Sql("SELECT max(DifferenceCost) FROM T_Maintenance WHERE EquipCode = @p0", no)))
+        Assert.Equal(5800D, CDec(StartTests.Sql("SELECT max(DifferenceCost) FROM T_Maintenance WHERE EquipCode = @p0", no)))
         Dim p As New SchMainteHistoryParams
         p.Init()
         p.EquipCode = no
@@ -330,7 +321,7 @@ Public Class CardsTests
                     End Sub)
         Assert.Equal(1, listed)
         Assert.Equal("取扱説明書|" & Path.GetFileName(doc), opened)
-        Assert.Equal(1, CInt(Sql("SELECT count(*) FROM M_RelationalFile_Equipment WHERE EquipCode = @p0", no)))
+        Assert.Equal(1, CInt(StartTests.Sql("SELECT count(*) FROM M_RelationalFile_Equipment WHERE EquipCode = @p0", no)))
     End Sub
 
 End Class

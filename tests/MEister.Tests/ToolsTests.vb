@@ -43,22 +43,13 @@ Public Class ToolsTests
     End Sub
 
 #Region "helpers"
-    Private Shared Function Sql(text As String, ParamArray values() As Object) As Object
-        Using cmd As New SqlCommand(text)
-            For i = 0 To values.Length - 1
-                cmd.Parameters.AddWithValue("@p" & i, values(i))
-            Next
-            Return ADO.ExecuteScalar(cmd, Nothing)
-        End Using
-    End Function
-
     ''' <summary>A machine of category T001 (subcategory s901), maker 1 and the given post, as the equipment card saves one.</summary>
     Private Function AddMachine(name As String, Optional post As Integer = 1, Optional status As Definitions.enmステータス = Definitions.enmステータス.待機中) As String
-        Sql("INSERT INTO M_Category (CategoryCode, CategoryName, CurrentSeqNo) SELECT 'T001', 'テスト', 0 WHERE NOT EXISTS (SELECT 1 FROM M_Category WHERE CategoryCode = 'T001')")
-        Sql("INSERT INTO M_Model (ModelCode, Model, MakerCode, CurrentSeqNo) SELECT 9001, 'TM-1', 1, 0 WHERE NOT EXISTS (SELECT 1 FROM M_Model WHERE ModelCode = 9001)")
-        Sql("INSERT INTO M_Category (CategoryCode, CategoryName, CurrentSeqNo) SELECT 's901', 'テストサブ', 0 WHERE NOT EXISTS (SELECT 1 FROM M_Category WHERE CategoryCode = 's901')")
-        Sql("INSERT INTO M_Maker (MakerCode, MakerName) SELECT 1, 'テストメーカ' WHERE NOT EXISTS (SELECT 1 FROM M_Maker WHERE MakerCode = 1)")
-        Sql("UPDATE M_Model SET CheckAfterReturn = @p0 WHERE ModelCode = 9001 AND CheckAfterReturn IS NULL", False)
+        StartTests.Sql("INSERT INTO M_Category (CategoryCode, CategoryName, CurrentSeqNo) SELECT 'T001', 'テスト', 0 WHERE NOT EXISTS (SELECT 1 FROM M_Category WHERE CategoryCode = 'T001')")
+        StartTests.Sql("INSERT INTO M_Model (ModelCode, Model, MakerCode, CurrentSeqNo) SELECT 9001, 'TM-1', 1, 0 WHERE NOT EXISTS (SELECT 1 FROM M_Model WHERE ModelCode = 9001)")
+        StartTests.Sql("INSERT INTO M_Category (CategoryCode, CategoryName, CurrentSeqNo) SELECT 's901', 'テストサブ', 0 WHERE NOT EXISTS (SELECT 1 FROM M_Category WHERE CategoryCode = 's901')")
+        StartTests.Sql("INSERT INTO M_Maker (MakerCode, MakerName) SELECT 1, 'テストメーカ' WHERE NOT EXISTS (SELECT 1 FROM M_Maker WHERE MakerCode = 1)")
+        StartTests.Sql("UPDATE M_Model SET CheckAfterReturn = @p0 WHERE ModelCode = 9001 AND CheckAfterReturn IS NULL", False)
         _N += 1
         Definitions.GLOBALSETTINGSInfo.EquipNo_Auto = True
         Dim m As New MEMachine
@@ -75,7 +66,7 @@ Public Class ToolsTests
         m.ステータス = status
         m.ステータス開始日 = Now
         Assert.Equal(0, ADO.UpdateEquip(m, Definitions.enm貸出記録の状態遷移.Noop))
-        Sql("UPDATE M_Equipment SET StatusCode = @p0 WHERE EquipCode = @p1", CInt(status), m.管理No)
+        StartTests.Sql("UPDATE M_Equipment SET StatusCode = @p0 WHERE EquipCode = @p1", CInt(status), m.管理No)
         Return m.管理No
     End Function
 
@@ -201,7 +192,7 @@ Public Class ToolsTests
         Dim all As List(Of String) = Rows(LedgerGrid(Ledger(1)), "管理コード")
         Assert.Contains(waiting, all)
         Assert.Contains(repairing, all)
-        Dim status As Integer = CInt(Sql("SELECT StatusCode FROM M_Equipment WHERE EquipCode = @p0", repairing))
+        Dim status As Integer = CInt(StartTests.Sql("SELECT StatusCode FROM M_Equipment WHERE EquipCode = @p0", repairing))
         Dim onlyRepairing As List(Of String) = Rows(LedgerGrid(Ledger(1, CType(status, Definitions.enmステータス))), "管理コード")
         Assert.Contains(repairing, onlyRepairing)
         Assert.DoesNotContain(waiting, onlyRepairing)
@@ -229,7 +220,7 @@ Public Class ToolsTests
         SelectRow(LedgerGrid(f), "管理コード", no)
         Dim texts = Drive(Sub() Click(f, "tsmiChangeStatus_Mainte"), ("MessageBoxForm", Yes))
         Assert.Contains("廃棄済", String.Join("", texts))
-        Assert.Equal(CInt(Definitions.enmステータス.廃棄済), CInt(Sql("SELECT StatusCode FROM M_Equipment WHERE EquipCode = @p0", no)))
+        Assert.Equal(CInt(Definitions.enmステータス.廃棄済), CInt(StartTests.Sql("SELECT StatusCode FROM M_Equipment WHERE EquipCode = @p0", no)))
     End Sub
 
     <Fact>
@@ -247,7 +238,7 @@ Public Class ToolsTests
         Dim f = Ledger(1)
         SelectRow(LedgerGrid(f), "管理コード", no)
         Drive(Sub() Click(f, "tsmiDelete"), ("MessageBoxForm", Yes), ("frmEnterPassword", Password), ("MessageBoxForm", Yes), ("MessageBoxForm", Yes))
-        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM M_Equipment WHERE EquipCode = @p0", no)))
+        Assert.Equal(0, CInt(StartTests.Sql("SELECT COUNT(*) FROM M_Equipment WHERE EquipCode = @p0", no)))
         Assert.DoesNotContain(no, Rows(LedgerGrid(f), "管理コード"))
     End Sub
 
@@ -283,9 +274,9 @@ Public Class ToolsTests
         Dim f = Ledger(1)
         SelectRow(LedgerGrid(f), "管理コード", no)
         Drive(Sub() Click(f, "cmiMakeCatalog"), ("frmCatalogCard", Sub(c) Click(c, "tsbSave")), ("MessageBoxForm", Yes))
-        Dim code As Object = Sql("SELECT CatalogCode FROM M_Catalog WHERE CatalogName = @p0", "カタログ元機" & _Tag)
+        Dim code As Object = StartTests.Sql("SELECT CatalogCode FROM M_Catalog WHERE CatalogName = @p0", "カタログ元機" & _Tag)
         Assert.NotNull(code)
-        Assert.Equal(CInt(code), CInt(Sql("SELECT CatalogCode FROM M_Equipment WHERE EquipCode = @p0", no)))
+        Assert.Equal(CInt(code), CInt(StartTests.Sql("SELECT CatalogCode FROM M_Equipment WHERE EquipCode = @p0", no)))
     End Sub
 
     <Fact>
@@ -311,7 +302,7 @@ Public Class ToolsTests
                                      Choose(Field(Of ComboBox)(c, "cboCategory"), "T001")
                                      Click(c, "tsbSave")
                                  End Sub))
-        Return CInt(Sql("SELECT CatalogCode FROM M_Catalog WHERE CatalogName = @p0", name))
+        Return CInt(StartTests.Sql("SELECT CatalogCode FROM M_Catalog WHERE CatalogName = @p0", name))
     End Function
 
     Private Shared Function CatalogList() As frmCatalogList3_GridView
@@ -323,7 +314,7 @@ Public Class ToolsTests
     Public Sub CatalogCard_Save_AddsTheEntry_WhichTheListShows()
         AddMachine("カタログ用")
         Dim code As Integer = AddCatalog("試験カタログ" & _Tag, "メモ")
-        Assert.Equal("メモ", Sql("SELECT Memo FROM M_Catalog WHERE CatalogCode = @p0", code))
+        Assert.Equal("メモ", StartTests.Sql("SELECT Memo FROM M_Catalog WHERE CatalogCode = @p0", code))
         Assert.Contains(code.ToString, Rows(Member(Of C1FlexGrid)(CatalogList(), "fgList"), "カタログコード"))
     End Sub
 
@@ -338,7 +329,7 @@ Public Class ToolsTests
                                      Field(Of TextBox)(c, "txtMemo").Text = "変更"
                                      Click(c, "tsbSave")
                                  End Sub))
-        Assert.Equal("変更", Sql("SELECT Memo FROM M_Catalog WHERE CatalogCode = @p0", code))
+        Assert.Equal("変更", StartTests.Sql("SELECT Memo FROM M_Catalog WHERE CatalogCode = @p0", code))
     End Sub
 
     <Fact>
@@ -348,7 +339,7 @@ Public Class ToolsTests
         Dim list = CatalogList()
         SelectRow(Member(Of C1FlexGrid)(list, "fgList"), "カタログコード", code.ToString)
         Drive(Sub() Click(list, "tsbDelete"), ("MessageBoxForm", Yes), ("frmEnterPassword", Password), ("MessageBoxForm", Yes), ("MessageBoxForm", Yes))
-        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM M_Catalog WHERE CatalogCode = @p0", code)))
+        Assert.Equal(0, CInt(StartTests.Sql("SELECT COUNT(*) FROM M_Catalog WHERE CatalogCode = @p0", code)))
         Assert.DoesNotContain(code.ToString, Rows(Member(Of C1FlexGrid)(list, "fgList"), "カタログコード"))
     End Sub
 
@@ -357,7 +348,7 @@ Public Class ToolsTests
         Dim file As String = IO.Path.GetTempFileName()
         IO.File.WriteAllText(file, "取込カタログ" & _Tag & ",T001,NULL,NULL,1,NULL,2020/01/01,0,,0,,0,1000,0,0,0,5,0,12,NULL,NULL,NULL,,CSV" & vbCrLf, System.Text.Encoding.Default)
         Assert.Equal(1, Catalog.CatalogListCSV_Read(file))
-        Assert.Equal("CSV", Sql("SELECT Memo FROM M_Catalog WHERE CatalogName = @p0", "取込カタログ" & _Tag))
+        Assert.Equal("CSV", StartTests.Sql("SELECT Memo FROM M_Catalog WHERE CatalogName = @p0", "取込カタログ" & _Tag))
     End Sub
 
     <Fact>
@@ -376,7 +367,7 @@ Public Class ToolsTests
         Dim code As Integer = AddCatalog("間隔カタログ" & _Tag)
         Dim c As New MECatalog
         ADO.GetData2Class(code, c, Definitions.クラス名.カタログ, Nothing)
-        Sql("INSERT INTO M_PeriodicCheckIntervalMemo (MemoID, MemoDivision) SELECT 2, 'メーカ点検' WHERE NOT EXISTS (SELECT 1 FROM M_PeriodicCheckIntervalMemo WHERE MemoID = 2)")
+        StartTests.Sql("INSERT INTO M_PeriodicCheckIntervalMemo (MemoID, MemoDivision) SELECT 2, 'メーカ点検' WHERE NOT EXISTS (SELECT 1 FROM M_PeriodicCheckIntervalMemo WHERE MemoID = 2)")
         Dim card As New frmCatalogCard With {.CardSource = c}
         Drive(Sub() card.ShowDialog(),
               ("frmCatalogCard", Sub(f)
@@ -386,14 +377,14 @@ Public Class ToolsTests
                                      Choose(row.Controls.OfType(Of ComboBox).Single(), 2)
                                      Click(f, "tsbSave")
                                  End Sub))
-        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM M_PeriodicCheckInterval WHERE CatalogCode = @p0 AND PeriodicCheckInterval = 12", code)))
+        Assert.Equal(1, CInt(StartTests.Sql("SELECT COUNT(*) FROM M_PeriodicCheckInterval WHERE CatalogCode = @p0 AND PeriodicCheckInterval = 12", code)))
     End Sub
 
     <Fact>
     Public Sub CatalogCard_BoughtEquips_ListsTheMachinesMadeFromTheEntry()
         Dim no As String = AddMachine("購入機")
         Dim code As Integer = AddCatalog("購入カタログ" & _Tag)
-        Sql("UPDATE M_Equipment SET CatalogCode = @p0 WHERE EquipCode = @p1", code, no)
+        StartTests.Sql("UPDATE M_Equipment SET CatalogCode = @p0 WHERE EquipCode = @p1", code, no)
         Dim c As New MECatalog
         ADO.GetData2Class(code, c, Definitions.クラス名.カタログ, Nothing)
         Dim listed As List(Of String) = Nothing
@@ -419,7 +410,7 @@ Public Class ToolsTests
                                       Choose(Field(Of ComboBox)(f, "cboCategory"), "T001")
                                       Member(Of MenuItem)(f, "miSave").PerformClick()
                                   End Sub))
-        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM M_Catalog WHERE CatalogName = @p0", "旧画面カタログ" & _Tag)))
+        Assert.Equal(1, CInt(StartTests.Sql("SELECT COUNT(*) FROM M_Catalog WHERE CatalogName = @p0", "旧画面カタログ" & _Tag)))
     End Sub
 
     <Fact>
@@ -468,7 +459,7 @@ Public Class ToolsTests
                                   Field(Of TextBox)(f, "txtMakerName").Text = "試験メーカ" & _Tag
                                   Click(f, "cmdOK")
                               End Sub))
-        Dim code As Object = Sql("SELECT MakerCode FROM M_Maker WHERE MakerName = @p0", "試験メーカ" & _Tag)
+        Dim code As Object = StartTests.Sql("SELECT MakerCode FROM M_Maker WHERE MakerName = @p0", "試験メーカ" & _Tag)
         Assert.NotNull(code)
         Dim grid = Member(Of DataGridView)(list, "dgvList")
         grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = CStr(code)).Cells(0)
@@ -477,14 +468,14 @@ Public Class ToolsTests
                                   Field(Of TextBox)(f, "txtMakerName").Text = "改名メーカ" & _Tag
                                   Click(f, "cmdOK")
                               End Sub))
-        Assert.Equal("改名メーカ" & _Tag, Sql("SELECT MakerName FROM M_Maker WHERE MakerCode = @p0", code))
+        Assert.Equal("改名メーカ" & _Tag, StartTests.Sql("SELECT MakerName FROM M_Maker WHERE MakerCode = @p0", code))
     End Sub
 
     <Fact>
     Public Sub MasterList_Delete_IsRefusedWhileAMachineUsesThePost_AndDeletesAnUnusedOne()
-        Dim used As Integer = CInt(Sql("SELECT max(PostCode) + 1 FROM M_Post"))
-        Sql("INSERT INTO M_Post (PostCode, PostName, SortOrder) VALUES (@p0, @p1, 0)", used, "使用中部署" & _Tag)
-        Sql("INSERT INTO M_Post (PostCode, PostName, SortOrder) VALUES (@p0, @p1, 0)", used + 1, "未使用部署" & _Tag)
+        Dim used As Integer = CInt(StartTests.Sql("SELECT max(PostCode) + 1 FROM M_Post"))
+        StartTests.Sql("INSERT INTO M_Post (PostCode, PostName, SortOrder) VALUES (@p0, @p1, 0)", used, "使用中部署" & _Tag)
+        StartTests.Sql("INSERT INTO M_Post (PostCode, PostName, SortOrder) VALUES (@p0, @p1, 0)", used + 1, "未使用部署" & _Tag)
         AddMachine("部署使用機", used)
         MasterMainte.MasterMainteList_Show(Definitions.enmマスタ.部署マスタ)
         Dim list = OpenForm(Of frmMasterMainte_List)()
@@ -492,10 +483,10 @@ Public Class ToolsTests
         grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = used).Cells(0)
         Dim texts = Drive(Sub() Click(list, "cmdDelete"), ("MessageBoxForm", Yes))
         Assert.Contains("削除できません", String.Join("", texts))
-        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM M_Post WHERE PostCode = @p0", used)))
+        Assert.Equal(1, CInt(StartTests.Sql("SELECT COUNT(*) FROM M_Post WHERE PostCode = @p0", used)))
         grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = used + 1).Cells(0)
         Drive(Sub() Click(list, "cmdDelete"), ("MessageBoxForm", Yes), ("frmEnterPassword", Password), ("MessageBoxForm", Yes))
-        Assert.Equal(0, CInt(Sql("SELECT COUNT(*) FROM M_Post WHERE PostCode = @p0", used + 1)))
+        Assert.Equal(0, CInt(StartTests.Sql("SELECT COUNT(*) FROM M_Post WHERE PostCode = @p0", used + 1)))
     End Sub
 
     <Fact>
@@ -509,7 +500,7 @@ Public Class ToolsTests
                                            Field(Of TextBox)(f, "txtName").Text = "試験カテゴリ"
                                            Click(f, "cmdOK")
                                        End Sub))
-        Assert.Equal("試験カテゴリ", Sql("SELECT CategoryName FROM M_Category WHERE CategoryCode = @p0", code))
+        Assert.Equal("試験カテゴリ", StartTests.Sql("SELECT CategoryName FROM M_Category WHERE CategoryCode = @p0", code))
     End Sub
 
     <Fact>
@@ -524,7 +515,7 @@ Public Class ToolsTests
                                          Click(f, "cmdOK")
                                      End Sub),
                   ("MessageBoxForm", Yes))
-        Assert.Equal(1, CInt(Sql("SELECT COUNT(*) FROM M_Parts WHERE PartsName = @p0", "部品" & _Tag)))
+        Assert.Equal(1, CInt(StartTests.Sql("SELECT COUNT(*) FROM M_Parts WHERE PartsName = @p0", "部品" & _Tag)))
     End Sub
 
     <Fact>
@@ -561,7 +552,7 @@ Public Class ToolsTests
                                          Field(Of TextBox)(f, "txtEquipNo_Last").Text = "T" & _Tag.Substring(8)
                                          Click(f, "cmdOK")
                                      End Sub))
-        Assert.Equal("T" & _Tag.Substring(8), Sql("SELECT FieldValue FROM MM_GlobalSettings WHERE FieldName = 'EquipNo_Last'"))
+        Assert.Equal("T" & _Tag.Substring(8), StartTests.Sql("SELECT FieldValue FROM MM_GlobalSettings WHERE FieldName = 'EquipNo_Last'"))
         Assert.Equal(0, Configuration.ADO.GetGlobalSettings_Get())
         Assert.Equal(DataPassword, Definitions.GLOBALSETTINGSInfo.DeletePassword)
         Definitions.GLOBALSETTINGSInfo.EquipNo_Last = last
