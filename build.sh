@@ -15,8 +15,12 @@ OUT=$(mktemp -d)
 # The parts take their first command-line argument as the settings file (XML.Deserialize), so the
 # runner gets that file first, as the programs would; it reports that this is no test assembly
 # and goes on with the tests, whose own results decide.
-timeout 2700 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$RUNNER" "/MEister/_setting(MEisterLE).xml" \
-  tests/MEister.Tests/bin/Debug/MEister.Tests.dll -noshadow -xml "$OUT/r.xml" 2>&1 | grep -v "Unknown test framework" || true
+# The run's whole output (the programs print a line for each control they walk) goes to a file;
+# only the rest of it is shown, so that a reader of limited output does not stall the run.
+timeout -k 30 2400 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$RUNNER" "/MEister/_setting(MEisterLE).xml" \
+  tests/MEister.Tests/bin/Debug/MEister.Tests.dll -noshadow -xml "$OUT/r.xml" > "$OUT/log" 2>&1 || true
+grep -v "Unknown test framework\|^# GetFlexGrid() \|^# dummyFileName: " "$OUT/log" | tail -n 400 || true
+echo "(the whole output: $OUT/log)"
 [ -s "$OUT/r.xml" ] || { echo "0 passed, 1 failed (the test run did not finish)"; exit 1; }
 python3 - "$OUT/r.xml" <<'PY'
 import sys, xml.etree.ElementTree as ET
