@@ -16,9 +16,10 @@ OUT=$(mktemp -d)
 # runner gets that file first, as the programs would; it reports that this is no test assembly
 # and goes on with the tests, whose own results decide.
 # The run's whole output (the programs print a line for each control they walk) goes to a file;
-# only the rest of it is shown, so that a reader of limited output does not stall the run.
+# only the rest of it (with each test's name as it starts and ends) is shown, so that a reader of
+# limited output does not stall the run.
 timeout -k 30 2400 xvfb-run -a -s "-screen 0 1280x1024x24" mono "$RUNNER" "/MEister/_setting(MEisterLE).xml" \
-  tests/MEister.Tests/bin/Debug/MEister.Tests.dll -noshadow -xml "$OUT/r.xml" > "$OUT/log" 2>&1 || true
+  tests/MEister.Tests/bin/Debug/MEister.Tests.dll -noshadow -verbose -xml "$OUT/r.xml" > "$OUT/log" 2>&1 || true
 grep -v "Unknown test framework\|^# GetFlexGrid() \|^# dummyFileName: " "$OUT/log" | tail -n 400 || true
 echo "(the whole output: $OUT/log)"
 [ -s "$OUT/r.xml" ] || { echo "0 passed, 1 failed (the test run did not finish)"; exit 1; }
