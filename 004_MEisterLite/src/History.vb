@@ -303,28 +303,24 @@ Friend Module History
     End Function
 
     ''' <summary>
-    ''' Lists the status history that matches Param (SP_SchStatusHistory) in a modeless window.
+    ''' Lists the status history that matches Param (SP_SchStatusHistory), modally when modal is True.
     ''' </summary>
     Public Sub StatusHistory_Show(ByVal Param As SchStatusHistoryParams, Optional ByVal modal As Boolean = False)
         Cursor.Current = Cursors.WaitCursor
 
         Dim ds As New DataSet
         Dim n As Integer = ADO.GetDatasetFromSPWithParams(ds, GlobalDefinitions.Definitions.enmStoredProcWithParams.enmStatusHistory, Param)
-        Dim frm As New Form
-        Dim fg As New C1.Win.C1FlexGrid.C1FlexGrid
-        fg.Dock = DockStyle.Fill
-        fg.AllowEditing = False
-        If ds.Tables.Count > 0 Then fg.DataSource = ds.Tables(0).DefaultView
+        Dim frm As New frmStatusHistory
         With frm
-            .Controls.Add(fg)
+            If ds.Tables.Count > 0 Then .fgList.DataSource = ds.Tables(0).DefaultView
             .Text = "ステータス履歴 (" & Common.GetObjectCountMessage(n) & ") - MEister LE"
-            .Size = New Size(800, 450)
-            .StartPosition = FormStartPosition.CenterScreen
-            .ShowInTaskbar = True
-            .Show()
+            Cursor.Current = Cursors.Default
+            If modal Then
+                .ShowDialog()
+            Else
+                .Show()
+            End If
         End With
-
-        Cursor.Current = Cursors.Default
     End Sub
 
 End Module

@@ -401,7 +401,7 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
     ''' ツールバー「詳細」ボタン クリックハンドラ
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub tsmiDetail_Show_Click(sender As Object, e As EventArgs) Handles tsmiDetail_Show.Click, cmiOpen.Click
+    Private Sub tsmiDetail_Show_Click(sender As Object, e As EventArgs) Handles tsmiDetail_Show.Click, cmiOpen.Click, tsbMain_Showinfo.Click
         SelectedItem_ShowDetail()
     End Sub
 
@@ -471,7 +471,7 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
     ''' 修理履歴表示 クリックハンドラ
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub cmiHistory_Mainte_Click(sender As Object, e As EventArgs) Handles cmiHistory_Mainte.Click, tsmiHistory_Mainte_tbb.Click
+    Private Sub cmiHistory_Mainte_Click(sender As Object, e As EventArgs) Handles cmiHistory_Mainte.Click, tsmiHistory_Mainte_tbb.Click, tsmiHistory_Mainte.Click
         MainteHistory_Show()
     End Sub
 
@@ -479,7 +479,7 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
     ''' 始業前点検履歴表示 クリックハンドラ
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub cmiHistory_Periodic_Click(sender As Object, e As EventArgs) Handles cmiHistory_Periodic.Click, tsmiHistory_Periodic_tbb.Click
+    Private Sub cmiHistory_Periodic_Click(sender As Object, e As EventArgs) Handles cmiHistory_Periodic.Click, tsmiHistory_Periodic_tbb.Click, tsmiHistory_Periodic.Click
         PeriodicCheckHistory_Show()
     End Sub
 
@@ -487,8 +487,16 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
     ''' 待機中履歴表示 クリックハンドラ
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub cmiHistory_Standby_Click(sender As Object, e As EventArgs) Handles cmiHistory_Standby.Click, tsmiHistory_Standby_tbb.Click
+    Private Sub cmiHistory_Standby_Click(sender As Object, e As EventArgs) Handles cmiHistory_Standby.Click, tsmiHistory_Standby_tbb.Click, tsmiHistory_Standby.Click
         StandbyHistory_Show()
+    End Sub
+
+    ''' <summary>
+    ''' ステータス遷移履歴表示 クリックハンドラ
+    ''' </summary>
+    ''' <remarks></remarks>
+    Private Sub cmiHistory_Status_Click(sender As Object, e As EventArgs) Handles cmiHistory_Status.Click, tsmiHistory_Status.Click
+        StatusHistory_Show()
     End Sub
 
 #End Region

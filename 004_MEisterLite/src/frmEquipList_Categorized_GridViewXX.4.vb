@@ -15,37 +15,42 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
     End Function
 
 #Region "ステータスの変更"
-    ''' <summary>選択機器が Refused でも廃棄済でもなければ Change を実行し、OK なら一覧を読み直します。</summary>
-    Private Sub SelectedStatus_Change(Refused As enmステータス, Change As Func(Of String, DialogResult))
+    ''' <summary>選択機器の管理コード。機器が Refused か廃棄済なら、そう知らせて Nothing。</summary>
+    Private Function SelectedEquipNo_StatusChangeable(Refused As enmステータス) As String
         Dim EquipNo As String = SelectedEquipNo()
-        If EquipNo Is Nothing Then Exit Sub
+        If EquipNo Is Nothing Then Return Nothing
         Dim Machine As New MEMachine
         ADO.GetData2Class(EquipNo, Machine, クラス名.MEMachine, Nothing)
         If Machine.ステータス = Refused OrElse Machine.ステータス = enmステータス.廃棄済 Then
             MessageBox.Show("この機器は " & GetStatusName(Machine.ステータス) & " です。", "情報", MessageBoxButtons.OK, MessageBoxIcon.Information)
-            Exit Sub
+            Return Nothing
         End If
-        If Change(EquipNo) = DialogResult.OK Then fgList_Load()
-    End Sub
+        Return EquipNo
+    End Function
 
     Private Sub StatusStandby_Set()
-        SelectedStatus_Change(enmステータス.準備中, AddressOf StatusChange.StatusDailyCheck_Set)
+        Dim EquipNo As String = SelectedEquipNo_StatusChangeable(enmステータス.準備中)
+        If EquipNo IsNot Nothing AndAlso StatusChange.StatusDailyCheck_Set(EquipNo) = DialogResult.OK Then fgList_Load()
     End Sub
 
     Private Sub StatusPeriodicChecking_Set()
-        SelectedStatus_Change(enmステータス.定期点検中, AddressOf StatusChange.StatusPeriodicCheck_ModeSelect)
+        Dim EquipNo As String = SelectedEquipNo_StatusChangeable(enmステータス.定期点検中)
+        If EquipNo IsNot Nothing AndAlso StatusChange.StatusPeriodicCheck_ModeSelect(EquipNo) = DialogResult.OK Then fgList_Load()
     End Sub
 
     Private Sub StatusRepairing_Set()
-        SelectedStatus_Change(enmステータス.修理中, Function(n) StatusChange.StatusRepair_Set(n, -1))
+        Dim EquipNo As String = SelectedEquipNo_StatusChangeable(enmステータス.修理中)
+        If EquipNo IsNot Nothing AndAlso StatusChange.StatusRepair_Set(EquipNo, -1) = DialogResult.OK Then fgList_Load()
     End Sub
 
     Private Sub StatusAbandon_Set()
-        SelectedStatus_Change(enmステータス.廃棄済, Function(n) StatusChange.StatusAbondon_Set(n, True))
+        Dim EquipNo As String = SelectedEquipNo_StatusChangeable(enmステータス.廃棄済)
+        If EquipNo IsNot Nothing AndAlso StatusChange.StatusAbondon_Set(EquipNo, True) = DialogResult.OK Then fgList_Load()
     End Sub
 
     Private Sub StatusUsing_Set()
-        SelectedStatus_Change(enmステータス.使用中, AddressOf StatusChange.StatusUsing_Set)
+        Dim EquipNo As String = SelectedEquipNo_StatusChangeable(enmステータス.使用中)
+        If EquipNo IsNot Nothing AndAlso StatusChange.StatusUsing_Set(EquipNo) = DialogResult.OK Then fgList_Load()
     End Sub
 #End Region
 
@@ -80,7 +85,7 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
         Dim SchParams As New SchParams_PeriodicHistory
         SchParams.Init()
         SchParams.管理No = EquipNo
-        SchParams.定期点検区分 = CType(-100, Definitions.定期点検)
+        SchParams.定期点検区分 = Definitions.定期点検.全て
         History.PeriodicHistory_Show(SchParams, False)
     End Sub
 
@@ -91,6 +96,15 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
         SchParams.Init()
         SchParams.EquipCode = EquipNo
         History.RepairHistory_Show(SchParams, False)
+    End Sub
+
+    Private Sub StatusHistory_Show()
+        Dim EquipNo As String = SelectedEquipNo()
+        If EquipNo Is Nothing Then Exit Sub
+        Dim SchParams As New SchStatusHistoryParams
+        SchParams.Init()
+        SchParams.EquipCode = EquipNo
+        History.StatusHistory_Show(SchParams, False)
     End Sub
 #End Region
 
@@ -160,7 +174,6 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
         Dim Machine As New MEMachine
         ADO.GetData2Class(EquipNo, Machine, クラス名.MEMachine, Nothing)
         Machine.IsAddNew = True
-        Machine.管理No = ""
         If Equip.MEEntry_Show(Machine, True) = DialogResult.OK Then fgList_Load()
     End Sub
 

@@ -15,8 +15,9 @@ Partial Class frmEquipList_FreeQuery
         Me.cmdSearch = New System.Windows.Forms.Button()
         Me.cmdExport = New System.Windows.Forms.Button()
         Me.cmdClose = New System.Windows.Forms.Button()
-        Me.dgvList = New System.Windows.Forms.DataGridView()
+        Me.fgList = New C1.Win.C1FlexGrid.C1FlexGrid()
         Me.pnlCommands = New System.Windows.Forms.FlowLayoutPanel()
+        CType(Me.fgList, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         Me.cboTable.Name = "cboTable"
         Me.cboTable.Size = New System.Drawing.Size(140, 21)
@@ -32,23 +33,21 @@ Partial Class frmEquipList_FreeQuery
         Me.cmdClose.Name = "cmdClose"
         Me.cmdClose.Size = New System.Drawing.Size(75, 25)
         Me.cmdClose.Text = "閉じる"
-        Me.dgvList.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.dgvList.Name = "dgvList"
-        Me.dgvList.AllowUserToAddRows = False
-        Me.dgvList.AllowUserToDeleteRows = False
-        Me.dgvList.MultiSelect = False
-        Me.dgvList.ReadOnly = True
-        Me.dgvList.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.fgList.AllowEditing = False
+        Me.fgList.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.fgList.Name = "fgList"
+        Me.fgList.SelectionMode = C1.Win.C1FlexGrid.SelectionModeEnum.Row
         Me.pnlCommands.Controls.AddRange(New System.Windows.Forms.Control() {Me.cboTable, Me.txtKeyword, Me.cmdSearch, Me.cmdExport, Me.cmdClose})
         Me.pnlCommands.Dock = System.Windows.Forms.DockStyle.Top
         Me.pnlCommands.Name = "pnlCommands"
         Me.pnlCommands.Size = New System.Drawing.Size(800, 33)
         Me.ClientSize = New System.Drawing.Size(800, 480)
-        Me.Controls.Add(Me.dgvList)
+        Me.Controls.Add(Me.fgList)
         Me.Controls.Add(Me.pnlCommands)
         Me.Name = "frmEquipList_FreeQuery"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "フリー検索 - MEister LE"
+        CType(Me.fgList, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
     End Sub
 
@@ -57,6 +56,6 @@ Partial Class frmEquipList_FreeQuery
     Friend WithEvents cmdSearch As System.Windows.Forms.Button
     Friend WithEvents cmdExport As System.Windows.Forms.Button
     Friend WithEvents cmdClose As System.Windows.Forms.Button
-    Friend WithEvents dgvList As System.Windows.Forms.DataGridView
+    Friend WithEvents fgList As C1.Win.C1FlexGrid.C1FlexGrid
     Friend WithEvents pnlCommands As System.Windows.Forms.FlowLayoutPanel
 End Class

@@ -525,11 +525,11 @@ Public Class ToolsTests
         Dim f = OpenForm(Of frmEquipList_FreeQuery)()
         Field(Of TextBox)(f, "txtKeyword").Text = _Tag
         Click(f, "cmdSearch")
-        Dim dt = DirectCast(Member(Of DataGridView)(f, "dgvList").DataSource, DataTable)
+        Dim dt = DirectCast(Member(Of C1FlexGrid)(f, "fgList").DataSource, DataTable)
         Assert.Equal(no, CStr(dt.Rows.Cast(Of DataRow).Single()(0)))
         Field(Of TextBox)(f, "txtKeyword").Text = "誰も使わない語" & _Tag
         Click(f, "cmdSearch")
-        Assert.Empty(DirectCast(Member(Of DataGridView)(f, "dgvList").DataSource, DataTable).Rows)
+        Assert.Empty(DirectCast(Member(Of C1FlexGrid)(f, "fgList").DataSource, DataTable).Rows)
     End Sub
 
     <Fact>
