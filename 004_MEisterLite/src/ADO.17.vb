@@ -479,6 +479,12 @@ Partial Module ADO
 				SQL = "SELECT * FROM QM_Equips ORDER BY 管理コード"
 			Case enmマスタ.装置区分
 				SQL = "EXEC SP_GetMaster_Category 0"
+			Case enmマスタ.サブカテゴリマスタ
+				SQL = "EXEC SP_GetMaster_Category 1"
+			Case enmマスタ.型式マスタ
+				SQL = "SELECT * FROM M_Model ORDER BY ModelCode"
+			Case enmマスタ.品目分類
+				SQL = "SELECT * FROM M_ArticleClass ORDER BY ArticleCode"
 			Case enmマスタ.ステータスマスタ
 				SQL = "EXEC SP_GetMaster_Status"
 			Case enmマスタ.資産区分

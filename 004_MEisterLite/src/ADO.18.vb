@@ -140,7 +140,7 @@ Partial Module ADO
 
                 ' Both category masters share one procedure; their colour row is deleted
                 ' separately after the main delete.
-                Case enmマスタ.カテゴリ, enmマスタ.カテゴリー属性
+                Case enmマスタ.カテゴリ, enmマスタ.カテゴリー属性, enmマスタ.SubCategory
 
                     SPName = "SP_Delete_Category"
                     ' The category key is passed as text with size 4, not parsed as a number.
@@ -365,7 +365,7 @@ Partial Module ADO
             ' ran.
             Select Case master
 
-                Case enmマスタ.カテゴリ, enmマスタ.カテゴリー属性
+                Case enmマスタ.カテゴリ, enmマスタ.カテゴリー属性, enmマスタ.SubCategory
 
                     Dim SQLCommand = "DELETE FROM M_CategoryColor WHERE CategoryCode = @CategoryCode"
 

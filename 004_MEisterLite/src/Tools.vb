@@ -147,11 +147,11 @@ Friend Module Tools
     End Function
 
     ''' <summary>
-    ''' バックアップ作業を行います。（いまのところNoAction）
+    ''' バックアップ作業を行います。（BackupUtil のメニュー）
     ''' </summary>
     ''' <returns></returns>
     Public Function Backup() As DialogResult
-
+        Return BackupUtil.Startup.MainMenu_ShowDialog
     End Function
 
     ''' <summary>

@@ -10,23 +10,20 @@ Partial Class frmMasterMainte_List
     Private components As System.ComponentModel.IContainer
 
     Private Sub InitializeComponent()
-        Me.dgvList = New System.Windows.Forms.DataGridView()
+        Me.fgList = New C1.Win.C1FlexGrid.C1FlexGrid()
         Me.pnlCommands = New System.Windows.Forms.FlowLayoutPanel()
         Me.cmdAddNew = New System.Windows.Forms.Button()
         Me.cmdEdit = New System.Windows.Forms.Button()
         Me.cmdDelete = New System.Windows.Forms.Button()
         Me.cmdRefresh = New System.Windows.Forms.Button()
         Me.cmdClose = New System.Windows.Forms.Button()
-        CType(Me.dgvList, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.fgList, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.pnlCommands.SuspendLayout()
         Me.SuspendLayout()
-        Me.dgvList.AllowUserToAddRows = False
-        Me.dgvList.AllowUserToDeleteRows = False
-        Me.dgvList.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.dgvList.MultiSelect = False
-        Me.dgvList.Name = "dgvList"
-        Me.dgvList.ReadOnly = True
-        Me.dgvList.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.fgList.AllowEditing = False
+        Me.fgList.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.fgList.Name = "fgList"
+        Me.fgList.SelectionMode = C1.Win.C1FlexGrid.SelectionModeEnum.Row
         Me.pnlCommands.Controls.AddRange(New System.Windows.Forms.Control() {Me.cmdAddNew, Me.cmdEdit, Me.cmdDelete, Me.cmdRefresh, Me.cmdClose})
         Me.pnlCommands.Dock = System.Windows.Forms.DockStyle.Top
         Me.pnlCommands.Name = "pnlCommands"
@@ -47,16 +44,16 @@ Partial Class frmMasterMainte_List
         Me.cmdClose.Size = New System.Drawing.Size(80, 25)
         Me.cmdClose.Text = "閉じる"
         Me.ClientSize = New System.Drawing.Size(560, 400)
-        Me.Controls.Add(Me.dgvList)
+        Me.Controls.Add(Me.fgList)
         Me.Controls.Add(Me.pnlCommands)
         Me.Name = "frmMasterMainte_List"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
-        CType(Me.dgvList, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.fgList, System.ComponentModel.ISupportInitialize).EndInit()
         Me.pnlCommands.ResumeLayout(False)
         Me.ResumeLayout(False)
     End Sub
 
-    Friend WithEvents dgvList As System.Windows.Forms.DataGridView
+    Friend WithEvents fgList As C1.Win.C1FlexGrid.C1FlexGrid
     Friend WithEvents pnlCommands As System.Windows.Forms.FlowLayoutPanel
     Friend WithEvents cmdAddNew As System.Windows.Forms.Button
     Friend WithEvents cmdEdit As System.Windows.Forms.Button

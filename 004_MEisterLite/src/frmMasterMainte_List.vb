@@ -33,28 +33,28 @@ Public Class frmMasterMainte_List
         Dim ds As New DataSet
         Dim ret As Long = ADO.GetMaster2DataSet(GetListMaster(SelectedMaster), ds)
         Text = "マスタの一覧 (" & Math.Max(ret, 0).ToString & "件) - MEister LE"
-        If ret >= 0 Then dgvList.DataSource = ds.Tables(0)
+        If ret >= 0 Then fgList.DataSource = ds.Tables(0)
     End Sub
-
-    Private Function SelectedRow() As DataRowView
-        If dgvList.CurrentRow Is Nothing Then Return Nothing
-        Return TryCast(dgvList.CurrentRow.DataBoundItem, DataRowView)
-    End Function
 
     Private Sub cmdAddNew_Click(sender As Object, e As EventArgs) Handles cmdAddNew.Click
         Dim ID As Object = Nothing
         If MasterMainte.AddNew_ShowDialog(SelectedMaster, ID) = DialogResult.OK Then List_Load()
     End Sub
 
-    Private Sub cmdEdit_Click(sender As Object, e As EventArgs) Handles cmdEdit.Click, dgvList.CellDoubleClick
-        Dim r As DataRowView = SelectedRow()
-        If r Is Nothing Then Exit Sub
-        Dim memo As String = If(r.Row.Table.Columns.Contains("Memo"), DBNull2ZeroStr(r("Memo")), "")
+    ''' <summary>選択行の列の値 (列番号は 0 から、または列名)。</summary>
+    Private Function Cell(col As Object) As Object
+        If TypeOf col Is Integer Then Return fgList(fgList.Row, fgList.Cols.Fixed + CInt(col))
+        Return fgList(fgList.Row, CStr(col))
+    End Function
+
+    Private Sub cmdEdit_Click(sender As Object, e As EventArgs) Handles cmdEdit.Click, fgList.DoubleClick
+        If fgList.Row < fgList.Rows.Fixed Then Exit Sub
+        Dim memo As String = If(fgList.Cols.Contains("Memo"), DBNull2ZeroStr(Cell("Memo")), "")
         Dim ret As DialogResult
         Select Case SelectedMaster
             Case enmマスタ.メーカマスタ
                 Dim mi As New MakerInfo
-                ADO.GetData2Class(r(0), mi, クラス名.Maker, Nothing)
+                ADO.GetData2Class(Cell(0), mi, クラス名.Maker, Nothing)
                 Dim c As New MakerCard
                 c.Init()
                 c.MakerCode = mi.Code : c.MakerName = mi.Name : c.MakerKana = mi.Kana : c.PersonInCharge = mi.Clerk
@@ -65,7 +65,7 @@ Public Class frmMasterMainte_List
                 End Using
             Case enmマスタ.業者マスタ
                 Dim si As New SupplierInfo
-                ADO.GetData2Class(r(0), si, クラス名.Supplier, Nothing)
+                ADO.GetData2Class(Cell(0), si, クラス名.Supplier, Nothing)
                 Dim c As New SupplierCard
                 c.Init()
                 c.SupplierCode = si.Code : c.SupplierName = si.Name : c.SupplierKana = si.Kana : c.Clerk = si.Clerk
@@ -77,21 +77,49 @@ Public Class frmMasterMainte_List
             Case enmマスタ.部署マスタ
                 Dim c As New PostCard
                 c.Init()
-                c.PostCode = CInt(r(0)) : c.PostName = CStr(r(1)) : c.Memo = memo
+                c.PostCode = CInt(Cell(0)) : c.PostName = CStr(Cell(1)) : c.Memo = memo
+                c.PhoneNo = DBNull2ZeroStr(Cell("PhoneNo")) : c.SortOrder = CInt(DBNull2ZeroInt(Cell("SortOrder")))
                 c.FacilityCode = GSelectedFacilityCode
                 Using f As New frmMM_Post2
                     f.CardSource = c
                     ret = f.ShowDialog()
                 End Using
+            Case enmマスタ.サブカテゴリマスタ
+                Dim c As New CategoryCard
+                c.Init()
+                c.CategoryCode = CStr(Cell(0)) : c.CategoryName = DBNull2ZeroStr(Cell(1)) : c.Memo = memo : c.SortOrder = CInt(DBNull2ZeroInt(Cell("SortOrder")))
+                Using f As New frmMM_Category
+                    f.CardSource = c
+                    ret = f.ShowDialog()
+                End Using
+            Case enmマスタ.型式マスタ
+                Dim c As New ModelCard
+                c.Init()
+                c.ModelCode = CStr(Cell(0)) : c.ModelName = DBNull2ZeroStr(Cell("Model")) : c.MakerCode = DBNull2ZeroInt(Cell("MakerCode")) : c.Memo = memo
+                c.CheckAfterReturn = Not IsDBNull(Cell("CheckAfterReturn")) AndAlso CBool(Cell("CheckAfterReturn")) : c.CurrentNo = DBNull2ZeroInt(Cell("CurrentSeqNo"))
+                c.Template_PeriodicCheck = DBNull2ZeroStr(Cell("Template_PeriodicCheck")) : c.Template_DailyCheck = DBNull2ZeroStr(Cell("Template_DailyCheck"))
+                Using f As New F_MM_Model
+                    f.CardSource = c
+                    ret = f.ShowDialog()
+                End Using
+            Case enmマスタ.部品マスタ
+                Dim c As New PartsInfo
+                c.Init()
+                c.部品コード = CLng(Cell(0)) : c.部品名 = DBNull2ZeroStr(Cell("PartsName")) : c.規格 = DBNull2ZeroStr(Cell("Spec")) : c.備考 = memo
+                c.メーカコード = CInt(DBNull2ZeroInt(Cell("MakerCode"))) : c.仕入先コード = CInt(DBNull2ZeroInt(Cell("SupplierCode"))) : c.単価 = DBNull2ZeroDouble(Cell("Price"))
+                Using f As New frmPartsMainte
+                    f.CardSource = c
+                    If f.ShowDialog() = DialogResult.Yes Then ret = DialogResult.OK
+                End Using
             Case Else
                 Dim c As New CodeNameMemo
                 c.Init()
                 c.IsAddNew = False
-                c.Code = r(0) : c.Name = DBNull2ZeroStr(r(1)) : c.Memo = memo
+                c.Code = Cell(0) : c.Name = DBNull2ZeroStr(Cell(1)) : c.Memo = memo
                 Using f As New frmMasterMainte_Card
                     f.SelectedMaster = SelectedMaster
-                    f.CodeCaption = dgvList.Columns(0).HeaderText
-                    f.NameCaption = dgvList.Columns(1).HeaderText
+                    f.CodeCaption = fgList.Cols(fgList.Cols.Fixed).Caption
+                    f.NameCaption = fgList.Cols(fgList.Cols.Fixed + 1).Caption
                     f.MemoCaption = "備考"
                     f.CardSource = c
                     ret = f.ShowDialog()
@@ -101,10 +129,9 @@ Public Class frmMasterMainte_List
     End Sub
 
     Private Sub cmdDelete_Click(sender As Object, e As EventArgs) Handles cmdDelete.Click
-        Dim r As DataRowView = SelectedRow()
-        If r Is Nothing Then Exit Sub
-        If Not MasterMainte.CanDelete(SelectedMaster, r(0)) Then Exit Sub
-        If ADO.DeleteMaster(r(0), SelectedMaster) < 0 Then
+        If fgList.Row < fgList.Rows.Fixed Then Exit Sub
+        If Not MasterMainte.CanDelete(SelectedMaster, Cell(0)) Then Exit Sub
+        If ADO.DeleteMaster(Cell(0), SelectedMaster) < 0 Then
             MessageBox.Show("削除できませんでした。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
         List_Load()

@@ -12,7 +12,7 @@ Partial Class frmPartsList_SCH
     Private Sub InitializeComponent()
         Me.cmdOK = New System.Windows.Forms.Button()
         Me.cmdCancel = New System.Windows.Forms.Button()
-        Me.dgvList = New System.Windows.Forms.DataGridView()
+        Me.fgList = New C1.Win.C1FlexGrid.C1FlexGrid()
         Me.pnlCommands = New System.Windows.Forms.FlowLayoutPanel()
         Me.SuspendLayout()
         Me.cmdOK.Name = "cmdOK"
@@ -22,13 +22,10 @@ Partial Class frmPartsList_SCH
         Me.cmdCancel.Size = New System.Drawing.Size(90, 25)
         Me.cmdCancel.Text = "キャンセル"
         Me.cmdCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.dgvList.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.dgvList.Name = "dgvList"
-        Me.dgvList.AllowUserToAddRows = False
-        Me.dgvList.AllowUserToDeleteRows = False
-        Me.dgvList.MultiSelect = False
-        Me.dgvList.ReadOnly = True
-        Me.dgvList.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.fgList.AllowEditing = False
+        Me.fgList.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.fgList.Name = "fgList"
+        Me.fgList.SelectionMode = C1.Win.C1FlexGrid.SelectionModeEnum.Row
         Me.pnlCommands.Controls.AddRange(New System.Windows.Forms.Control() {Me.cmdOK, Me.cmdCancel})
         Me.pnlCommands.Dock = System.Windows.Forms.DockStyle.Top
         Me.pnlCommands.Name = "pnlCommands"
@@ -36,7 +33,7 @@ Partial Class frmPartsList_SCH
         Me.AcceptButton = Me.cmdOK
         Me.CancelButton = Me.cmdCancel
         Me.ClientSize = New System.Drawing.Size(560, 360)
-        Me.Controls.Add(Me.dgvList)
+        Me.Controls.Add(Me.fgList)
         Me.Controls.Add(Me.pnlCommands)
         Me.Name = "frmPartsList_SCH"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
@@ -46,6 +43,6 @@ Partial Class frmPartsList_SCH
 
     Friend WithEvents cmdOK As System.Windows.Forms.Button
     Friend WithEvents cmdCancel As System.Windows.Forms.Button
-    Friend WithEvents dgvList As System.Windows.Forms.DataGridView
+    Friend WithEvents fgList As C1.Win.C1FlexGrid.C1FlexGrid
     Friend WithEvents pnlCommands As System.Windows.Forms.FlowLayoutPanel
 End Class

@@ -19,13 +19,13 @@ Public Class frmPartsList_SCH
         p.備考 = If(SCH_Memo, "")
         p.仕入先コード = If(IsNumeric(SCH_SupplierCode), CInt(SCH_SupplierCode), -100)
         p.メーカコード = If(IsNumeric(SCH_MakerCode), CInt(SCH_MakerCode), -100)
-        dgvList.DataSource = ADO.SchPartsMaster(p, True).Tables(0)
+        fgList.DataSource = ADO.SchPartsMaster(p, True).Tables(0)
         SCH_PartsCode = "0"
     End Sub
 
-    Private Sub cmdOK_Click(sender As Object, e As EventArgs) Handles cmdOK.Click, dgvList.CellDoubleClick
-        If dgvList.CurrentRow Is Nothing Then Exit Sub
-        SCH_PartsCode = CStr(CType(dgvList.CurrentRow.DataBoundItem, DataRowView)("PartsCode"))
+    Private Sub cmdOK_Click(sender As Object, e As EventArgs) Handles cmdOK.Click, fgList.DoubleClick
+        If fgList.Row < fgList.Rows.Fixed Then Exit Sub
+        SCH_PartsCode = CStr(fgList(fgList.Row, "PartsCode"))
         DialogResult = DialogResult.OK
     End Sub
 

@@ -1,8 +1,8 @@
 Imports GlobalDefinitions.Definitions
 
 ''' <summary>
-''' 部品の新規登録カード (ADO.SchPartsByNameAndModel が該当なしのとき開きます)。
-''' 登録すると ADO.SetParts2Master で部品マスタに追加し、DialogResult.Yes で閉じます。
+''' 部品の登録カード (ADO.SchPartsByNameAndModel が該当なしのとき、マスタの一覧の編集で開きます)。
+''' 登録すると、ある部品なら ADO.UpdateMaster で更新、なければ ADO.SetParts2Master で部品マスタに追加し、DialogResult.Yes で閉じます。
 ''' </summary>
 Public Class frmPartsMainte
 
@@ -39,7 +39,7 @@ Public Class frmPartsMainte
             If cboMaker.SelectedIndex >= 0 Then .メーカコード = CInt(cboMaker.SelectedValue)
             If cboSupplier.SelectedIndex >= 0 Then .仕入先コード = CInt(cboSupplier.SelectedValue)
         End With
-        If ADO.SetParts2Master(CardSource) < 1 Then
+        If ADO.UpdateMaster(CardSource, enmマスタ.PartsInfo) < 1 AndAlso ADO.SetParts2Master(CardSource) < 1 Then
             MessageBox.Show("部品を登録できませんでした。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Exit Sub
         End If

@@ -6,12 +6,12 @@ Imports GlobalDefinitions.Definitions
 ''' </summary>
 Public Class frmToolsMenu
 
-    Private ReadOnly _Masters As enmマスタ() = {enmマスタ.カテゴリマスタ, enmマスタ.メーカマスタ, enmマスタ.業者マスタ, enmマスタ.部署マスタ, enmマスタ.資産区分, enmマスタ.クラス分類, enmマスタ.特定保守区分}
+    Private ReadOnly _Masters As enmマスタ() = {enmマスタ.カテゴリマスタ, enmマスタ.メーカマスタ, enmマスタ.業者マスタ, enmマスタ.部署マスタ, enmマスタ.資産区分, enmマスタ.クラス分類, enmマスタ.特定保守区分, enmマスタ.サブカテゴリマスタ, enmマスタ.型式マスタ, enmマスタ.品目分類, enmマスタ.ユーザマスタ, enmマスタ.部品マスタ}
 
     Public Sub New()
         InitializeComponent()
         Classes.UiUtil.InitializeForm(Me)
-        cboMaster.Items.AddRange(New Object() {"カテゴリ", "メーカ", "仕入先", "部署", "資産区分", "クラス分類", "特定保守区分"})
+        cboMaster.Items.AddRange(New Object() {"カテゴリ", "メーカ", "仕入先", "部署", "資産区分", "クラス分類", "特定保守区分", "サブカテゴリ", "型式", "品目分類", "ユーザ", "部品"})
         cboMaster.SelectedIndex = 0
     End Sub
 

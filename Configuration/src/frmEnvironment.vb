@@ -10,6 +10,8 @@ Public Class frmEnvironment
         ' 設定ファイルがあればその内容を、なければ現在の設定値を表示する
         If XML.Deserialize(_Setting) <> 0 Then _Setting.Data_Load()
         pgSettings.SelectedObject = _Setting
+        ' データベースがあれば全体設定はその内容を表示する
+        If GdbCONN IsNot Nothing Then ADO.GetGlobalSettings_Get()
         With GLOBALSETTINGSInfo
             txtDeletePassword.Text = .DeletePassword
             chkEquipNo_Auto.Checked = .EquipNo_Auto

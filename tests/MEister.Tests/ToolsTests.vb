@@ -461,8 +461,7 @@ Public Class ToolsTests
                               End Sub))
         Dim code As Object = StartTests.Sql("SELECT MakerCode FROM M_Maker WHERE MakerName = @p0", "試験メーカ" & _Tag)
         Assert.NotNull(code)
-        Dim grid = Member(Of DataGridView)(list, "dgvList")
-        grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CStr(r.Cells(0).Value) = CStr(code)).Cells(0)
+        SelectRow(Member(Of C1FlexGrid)(list, "fgList"), "MakerCode", CStr(code))
         Drive(Sub() Click(list, "cmdEdit"),
               ("frmMM_Maker", Sub(f)
                                   Field(Of TextBox)(f, "txtMakerName").Text = "改名メーカ" & _Tag
@@ -479,12 +478,12 @@ Public Class ToolsTests
         AddMachine("部署使用機", used)
         MasterMainte.MasterMainteList_Show(Definitions.enmマスタ.部署マスタ)
         Dim list = OpenForm(Of frmMasterMainte_List)()
-        Dim grid = Member(Of DataGridView)(list, "dgvList")
-        grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = used).Cells(0)
+        Dim grid = Member(Of C1FlexGrid)(list, "fgList")
+        SelectRow(grid, "PostCode", CStr(used))
         Dim texts = Drive(Sub() Click(list, "cmdDelete"), ("MessageBoxForm", Yes))
         Assert.Contains("削除できません", String.Join("", texts))
         Assert.Equal(1, CInt(StartTests.Sql("SELECT COUNT(*) FROM M_Post WHERE PostCode = @p0", used)))
-        grid.CurrentCell = grid.Rows.Cast(Of DataGridViewRow).First(Function(r) CInt(r.Cells(0).Value) = used + 1).Cells(0)
+        SelectRow(grid, "PostCode", CStr(used + 1))
         Drive(Sub() Click(list, "cmdDelete"), ("MessageBoxForm", Yes), ("frmEnterPassword", Password), ("MessageBoxForm", Yes))
         Assert.Equal(0, CInt(StartTests.Sql("SELECT COUNT(*) FROM M_Post WHERE PostCode = @p0", used + 1)))
     End Sub
@@ -580,6 +579,165 @@ Public Class ToolsTests
     Public Sub ToolsMenu_RepairAnalyze_OpensTheAnalysis()
         ToolsMenu(Sub(m) Click(m, "cmdRepairAnalyze"))
         Assert.NotEmpty(Application.OpenForms.OfType(Of frmRepairHistoryAnalyze)())
+    End Sub
+#End Region
+
+#Region "tools menu's backup and masters, master lists, settings (issue 16)"
+    <Fact>
+    Public Sub ToolsMenu_Backup_OpensTheBackupMenu_WithoutRestore()
+        Dim restore As Boolean = True
+        ToolsMenu(Sub(m) Click(m, "cmdBackup"),
+                  ("frmMenu", Sub(f)
+                                  restore = Member(Of Button)(f, "btnRestore_DB").Visible
+                                  f.Close()
+                              End Sub))
+        Assert.False(restore)
+    End Sub
+
+    <Fact>
+    Public Sub ToolsMenu_MasterList_OffersEveryMaster_EachListingItsRows()
+        Dim names As New List(Of String)
+        ToolsMenu(Sub(m) names.AddRange(Field(Of ComboBox)(m, "cboMaster").Items.Cast(Of String)()))
+        For Each name In {"サブカテゴリ", "型式", "品目分類", "ユーザ", "部品"}
+            ToolsMenu(Sub(m)
+                          Field(Of ComboBox)(m, "cboMaster").SelectedItem = name
+                          Click(m, "cmdMasterList")
+                      End Sub)
+            Dim list = OpenForm(Of frmMasterMainte_List)()
+            Assert.True(TypeOf Member(Of C1FlexGrid)(list, "fgList").DataSource Is DataTable, name)
+            list.Close()
+        Next
+        Assert.Equal(12, names.Count)
+    End Sub
+
+    <Fact>
+    Public Sub ToolsMenu_MasterList_ListsCategoriesAndSubcategoriesApart_AndDeletesOnlyAnUnusedSubcategory()
+        AddMachine("サブカテゴリ使用機")
+        ToolsMenu(Sub(m) Click(m, "cmdMasterList"))
+        Dim categories = Rows(Member(Of C1FlexGrid)(OpenForm(Of frmMasterMainte_List)(), "fgList"), "CategoryCode")
+        Assert.Contains("T001", categories)
+        Assert.DoesNotContain("s901", categories)
+        ToolsMenu(Sub(m)
+                      Field(Of ComboBox)(m, "cboMaster").SelectedItem = "サブカテゴリ"
+                      Click(m, "cmdMasterList")
+                  End Sub)
+        Dim list = OpenForm(Of frmMasterMainte_List)()
+        Dim code As String = "s" & _Tag.Substring(10)
+        Drive(Sub() Click(list, "cmdAddNew"),
+              ("frmMM_Category", Sub(f)
+                                     Field(Of TextBox)(f, "txtCode").Text = code
+                                     Field(Of TextBox)(f, "txtName").Text = "試験サブカテゴリ"
+                                     Click(f, "cmdOK")
+                                 End Sub))
+        Dim grid = Member(Of C1FlexGrid)(list, "fgList")
+        Assert.DoesNotContain("T001", Rows(grid, "CategoryCode"))
+        SelectRow(grid, "CategoryCode", "s901")
+        Assert.Contains("削除できません", String.Join("", Drive(Sub() Click(list, "cmdDelete"), ("MessageBoxForm", Yes))))
+        SelectRow(grid, "CategoryCode", code)
+        Drive(Sub() Click(list, "cmdDelete"), ("MessageBoxForm", Yes), ("frmEnterPassword", Password))
+        Assert.Equal(1, CInt(StartTests.Sql("SELECT COUNT(*) FROM M_Category WHERE CategoryCode = 's901'")))
+        Assert.Equal(0, CInt(StartTests.Sql("SELECT COUNT(*) FROM M_Category WHERE CategoryCode = @p0", code)))
+    End Sub
+
+    <Fact>
+    Public Sub MasterList_EditingAPost_KeepsItsPhoneNoAndSortOrder()
+        MasterMainte.MasterMainteList_Show(Definitions.enmマスタ.部署マスタ)
+        Dim list = OpenForm(Of frmMasterMainte_List)()
+        Drive(Sub() Click(list, "cmdAddNew"),
+              ("frmMM_Post2", Sub(f)
+                                  Field(Of TextBox)(f, "txtPostName").Text = "電話部署" & _Tag
+                                  Field(Of TextBox)(f, "txtPhoneNo").Text = "0123"
+                                  Click(f, "cmdOK")
+                              End Sub))
+        Dim code As Object = StartTests.Sql("SELECT PostCode FROM M_Post WHERE PostName = @p0", "電話部署" & _Tag)
+        MEisterLite.ComboBoxes.Master_SortOrder_Increment(Definitions.マスタテーブル.M_Post, code)
+        Dim sort As Object = StartTests.Sql("SELECT SortOrder FROM M_Post WHERE PostCode = @p0", code)
+        Click(list, "cmdRefresh")
+        SelectRow(Member(Of C1FlexGrid)(list, "fgList"), "PostCode", CStr(code))
+        Drive(Sub() Click(list, "cmdEdit"),
+              ("frmMM_Post2", Sub(f)
+                                  Field(Of TextBox)(f, "txtPostName").Text = "改名部署" & _Tag
+                                  Click(f, "cmdOK")
+                              End Sub))
+        Assert.Equal("0123", StartTests.Sql("SELECT PhoneNo FROM M_Post WHERE PostCode = @p0", code))
+        Assert.NotEqual(0, CInt(sort))
+        Assert.Equal(sort, StartTests.Sql("SELECT SortOrder FROM M_Post WHERE PostCode = @p0", code))
+    End Sub
+
+    <Fact>
+    Public Sub ToolsMenu_MasterList_AddsAndEditsAModel()
+        Dim maker As Object = Nothing
+        Drive(Sub() MasterMainte.AddNew_ShowDialog(Definitions.enmマスタ.メーカマスタ, maker),
+              ("frmMM_Maker", Sub(f)
+                                  Field(Of TextBox)(f, "txtMakerName").Text = "型式メーカ" & _Tag
+                                  Click(f, "cmdOK")
+                              End Sub))
+        ToolsMenu(Sub(m)
+                      Field(Of ComboBox)(m, "cboMaster").SelectedItem = "型式"
+                      Click(m, "cmdMasterList")
+                  End Sub)
+        Dim list = OpenForm(Of frmMasterMainte_List)()
+        Drive(Sub() Click(list, "cmdAddNew"),
+              ("F_MM_Model", Sub(f)
+                                 Choose(Field(Of ComboBox)(f, "cboMaker"), maker)
+                                 Field(Of TextBox)(f, "txtName").Text = "型式" & _Tag
+                                 Click(f, "cmdOK")
+                             End Sub))
+        Dim code As Object = StartTests.Sql("SELECT ModelCode FROM M_Model WHERE Model = @p0", "型式" & _Tag)
+        SelectRow(Member(Of C1FlexGrid)(list, "fgList"), "ModelCode", CStr(code))
+        Drive(Sub() Click(list, "cmdEdit"),
+              ("F_MM_Model", Sub(f)
+                                 Field(Of TextBox)(f, "txtName").Text = "改名型式" & _Tag
+                                 Click(f, "cmdOK")
+                             End Sub))
+        Assert.Equal("改名型式" & _Tag, StartTests.Sql("SELECT Model FROM M_Model WHERE ModelCode = @p0", code))
+        Assert.Equal(CInt(maker), CInt(StartTests.Sql("SELECT MakerCode FROM M_Model WHERE ModelCode = @p0", code)))
+    End Sub
+
+    <Fact>
+    Public Sub ToolsMenu_MasterList_EditsAPart_WithoutAddingAnother()
+        ToolsMenu(Sub(m)
+                      Field(Of TextBox)(m, "txtPartsName").Text = "編集部品" & _Tag
+                      Click(m, "cmdPartsSearch")
+                  End Sub,
+                  ("MessageBoxForm", Yes),
+                  ("frmPartsMainte", Sub(f)
+                                         Field(Of TextBox)(f, "txtPartsName").Text = "編集部品" & _Tag
+                                         Click(f, "cmdOK")
+                                     End Sub),
+                  ("MessageBoxForm", Yes))
+        Dim code As Object = StartTests.Sql("SELECT PartsCode FROM M_Parts WHERE PartsName = @p0", "編集部品" & _Tag)
+        ToolsMenu(Sub(m)
+                      Field(Of ComboBox)(m, "cboMaster").SelectedItem = "部品"
+                      Click(m, "cmdMasterList")
+                  End Sub)
+        Dim list = OpenForm(Of frmMasterMainte_List)()
+        SelectRow(Member(Of C1FlexGrid)(list, "fgList"), "PartsCode", CStr(code))
+        Drive(Sub() Click(list, "cmdEdit"),
+              ("frmPartsMainte", Sub(f)
+                                     Field(Of TextBox)(f, "txtSpec").Text = "規格" & _Tag
+                                     Click(f, "cmdOK")
+                                 End Sub))
+        Assert.Equal(1, CInt(StartTests.Sql("SELECT COUNT(*) FROM M_Parts WHERE PartsName = @p0", "編集部品" & _Tag)))
+        Assert.Equal("規格" & _Tag, StartTests.Sql("SELECT Spec FROM M_Parts WHERE PartsCode = @p0", code))
+    End Sub
+
+    <Fact>
+    Public Sub ToolsMenu_Environment_ShowsAndKeepsTheSavedGlobalSettings_WhenNotYetRead()
+        Dim last As Object = StartTests.Sql("SELECT FieldValue FROM MM_GlobalSettings WHERE FieldName = 'EquipNo_Last'")
+        Definitions.GLOBALSETTINGSInfo.DeletePassword = ""
+        Definitions.GLOBALSETTINGSInfo.EquipNo_Last = ""
+        Dim shown As String = Nothing
+        ToolsMenu(Sub(m) Click(m, "cmdEnvironment"),
+                  ("frmEnterPassword", Password),
+                  ("frmEnvironment", Sub(f)
+                                         shown = Field(Of TextBox)(f, "txtDeletePassword").Text
+                                         Click(f, "cmdOK")
+                                     End Sub))
+        Assert.Equal(DataPassword, shown)
+        Assert.Equal(last, StartTests.Sql("SELECT FieldValue FROM MM_GlobalSettings WHERE FieldName = 'EquipNo_Last'"))
+        Assert.Equal(0, Configuration.ADO.GetGlobalSettings_Get())
+        Assert.Equal(DataPassword, Definitions.GLOBALSETTINGSInfo.DeletePassword)
     End Sub
 #End Region
 
