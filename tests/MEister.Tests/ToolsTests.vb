@@ -583,6 +583,15 @@ Public Class ToolsTests
 #End Region
 
 #Region "tools menu's backup and masters, master lists, settings (issue 16)"
+    ''' <summary>The list of the master the tools menu offers under name.</summary>
+    Private Shared Function MasterList(name As String) As frmMasterMainte_List
+        ToolsMenu(Sub(m)
+                      Field(Of ComboBox)(m, "cboMaster").SelectedItem = name
+                      Click(m, "cmdMasterList")
+                  End Sub)
+        Return OpenForm(Of frmMasterMainte_List)()
+    End Function
+
     <Fact>
     Public Sub ToolsMenu_Backup_OpensTheBackupMenu_WithoutRestore()
         Dim restore As Boolean = True
@@ -599,11 +608,7 @@ Public Class ToolsTests
         Dim names As New List(Of String)
         ToolsMenu(Sub(m) names.AddRange(Field(Of ComboBox)(m, "cboMaster").Items.Cast(Of String)()))
         For Each name In {"サブカテゴリ", "型式", "品目分類", "ユーザ", "部品"}
-            ToolsMenu(Sub(m)
-                          Field(Of ComboBox)(m, "cboMaster").SelectedItem = name
-                          Click(m, "cmdMasterList")
-                      End Sub)
-            Dim list = OpenForm(Of frmMasterMainte_List)()
+            Dim list = MasterList(name)
             Assert.True(TypeOf Member(Of C1FlexGrid)(list, "fgList").DataSource Is DataTable, name)
             list.Close()
         Next
@@ -613,15 +618,10 @@ Public Class ToolsTests
     <Fact>
     Public Sub ToolsMenu_MasterList_ListsCategoriesAndSubcategoriesApart_AndDeletesOnlyAnUnusedSubcategory()
         AddMachine("サブカテゴリ使用機")
-        ToolsMenu(Sub(m) Click(m, "cmdMasterList"))
-        Dim categories = Rows(Member(Of C1FlexGrid)(OpenForm(Of frmMasterMainte_List)(), "fgList"), "CategoryCode")
+        Dim categories = Rows(Member(Of C1FlexGrid)(MasterList("カテゴリ"), "fgList"), "CategoryCode")
         Assert.Contains("T001", categories)
         Assert.DoesNotContain("s901", categories)
-        ToolsMenu(Sub(m)
-                      Field(Of ComboBox)(m, "cboMaster").SelectedItem = "サブカテゴリ"
-                      Click(m, "cmdMasterList")
-                  End Sub)
-        Dim list = OpenForm(Of frmMasterMainte_List)()
+        Dim list = MasterList("サブカテゴリ")
         Dim code As String = "s" & _Tag.Substring(10)
         Drive(Sub() Click(list, "cmdAddNew"),
               ("frmMM_Category", Sub(f)
@@ -634,7 +634,7 @@ Public Class ToolsTests
         SelectRow(grid, "CategoryCode", "s901")
         Assert.Contains("削除できません", String.Join("", Drive(Sub() Click(list, "cmdDelete"), ("MessageBoxForm", Yes))))
         SelectRow(grid, "CategoryCode", code)
-        Drive(Sub() Click(list, "cmdDelete"), ("MessageBoxForm", Yes), ("frmEnterPassword", Password))
+        Drive(Sub() Click(list, "cmdDelete"), ("MessageBoxForm", Yes), ("frmEnterPassword", Password), ("MessageBoxForm", Yes))
         Assert.Equal(1, CInt(StartTests.Sql("SELECT COUNT(*) FROM M_Category WHERE CategoryCode = 's901'")))
         Assert.Equal(0, CInt(StartTests.Sql("SELECT COUNT(*) FROM M_Category WHERE CategoryCode = @p0", code)))
     End Sub
@@ -672,11 +672,7 @@ Public Class ToolsTests
                                   Field(Of TextBox)(f, "txtMakerName").Text = "型式メーカ" & _Tag
                                   Click(f, "cmdOK")
                               End Sub))
-        ToolsMenu(Sub(m)
-                      Field(Of ComboBox)(m, "cboMaster").SelectedItem = "型式"
-                      Click(m, "cmdMasterList")
-                  End Sub)
-        Dim list = OpenForm(Of frmMasterMainte_List)()
+        Dim list = MasterList("型式")
         Drive(Sub() Click(list, "cmdAddNew"),
               ("F_MM_Model", Sub(f)
                                  Choose(Field(Of ComboBox)(f, "cboMaker"), maker)
@@ -707,11 +703,7 @@ Public Class ToolsTests
                                      End Sub),
                   ("MessageBoxForm", Yes))
         Dim code As Object = StartTests.Sql("SELECT PartsCode FROM M_Parts WHERE PartsName = @p0", "編集部品" & _Tag)
-        ToolsMenu(Sub(m)
-                      Field(Of ComboBox)(m, "cboMaster").SelectedItem = "部品"
-                      Click(m, "cmdMasterList")
-                  End Sub)
-        Dim list = OpenForm(Of frmMasterMainte_List)()
+        Dim list = MasterList("部品")
         SelectRow(Member(Of C1FlexGrid)(list, "fgList"), "PartsCode", CStr(code))
         Drive(Sub() Click(list, "cmdEdit"),
               ("frmPartsMainte", Sub(f)
