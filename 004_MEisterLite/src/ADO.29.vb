@@ -24,11 +24,11 @@ Partial Module ADO
         Dim Eval As String = ""
         Select Case Kind
             Case enm日報予実.定期点検実績_OK, enm日報予実.定時点検実績_OK, enm日報予実.日常点検実績_OK
-                Eval = " AND Evaluation = " & CInt(enmEvaluation.OK).ToString
+                Eval = " AND Evaluation = @OK"
             Case enm日報予実.定期点検実績_NG, enm日報予実.定時点検実績_NG, enm日報予実.日常点検実績_NG
-                Eval = " AND Evaluation = " & CInt(enmEvaluation.NG).ToString
+                Eval = " AND Evaluation = @NG"
             Case enm日報予実.定期点検実績_未評価, enm日報予実.定時点検実績_未評価, enm日報予実.日常点検実績_未評価
-                Eval = " AND COALESCE(Evaluation, -1) NOT IN (" & CInt(enmEvaluation.OK).ToString & ", " & CInt(enmEvaluation.NG).ToString & ")"
+                Eval = " AND COALESCE(Evaluation, -1) NOT IN (@OK, @NG)"
         End Select
         Select Case Kind
             Case enm日報予実.貸出実績
@@ -40,9 +40,9 @@ Partial Module ADO
             Case enm日報予実.定期点検予定
                 SQL = "SELECT COUNT(*) FROM M_Equipment WHERE DateOfNextCheckB >= @S AND DateOfNextCheckB < @E"
             Case enm日報予実.定期点検実績, enm日報予実.定期点検実績_OK, enm日報予実.定期点検実績_NG, enm日報予実.定期点検実績_未評価
-                SQL = "SELECT COUNT(*) FROM T_PeriodicCheck WHERE PeriodicCheckCode = " & CInt(定期点検.一定期間毎点検).ToString & " AND DateOfCheckEnd >= @S AND DateOfCheckEnd < @E" & Eval
+                SQL = "SELECT COUNT(*) FROM T_PeriodicCheck WHERE PeriodicCheckCode = @PeriodicB AND DateOfCheckEnd >= @S AND DateOfCheckEnd < @E" & Eval
             Case enm日報予実.定時点検実績, enm日報予実.定時点検実績_OK, enm日報予実.定時点検実績_NG, enm日報予実.定時点検実績_未評価
-                SQL = "SELECT COUNT(*) FROM T_PeriodicCheck WHERE PeriodicCheckCode = " & CInt(定期点検.一定運転時間毎点検).ToString & " AND DateOfCheckEnd >= @S AND DateOfCheckEnd < @E" & Eval
+                SQL = "SELECT COUNT(*) FROM T_PeriodicCheck WHERE PeriodicCheckCode = @PeriodicA AND DateOfCheckEnd >= @S AND DateOfCheckEnd < @E" & Eval
             Case enm日報予実.日常点検実績, enm日報予実.日常点検実績_OK, enm日報予実.日常点検実績_NG, enm日報予実.日常点検実績_未評価
                 SQL = "SELECT COUNT(*) FROM T_DailyCheck WHERE DateOfCheck >= @S AND DateOfCheck < @E" & Eval
             Case enm日報予実.修理実績
@@ -72,6 +72,10 @@ Partial Module ADO
         Using cmd As New SqlCommand(SQL)
             cmd.Parameters.AddWithValue("@S", S)
             cmd.Parameters.AddWithValue("@E", E)
+            cmd.Parameters.AddWithValue("@OK", CInt(enmEvaluation.OK))
+            cmd.Parameters.AddWithValue("@NG", CInt(enmEvaluation.NG))
+            cmd.Parameters.AddWithValue("@PeriodicA", CInt(定期点検.一定運転時間毎点検))
+            cmd.Parameters.AddWithValue("@PeriodicB", CInt(定期点検.一定期間毎点検))
             Return GetScalarNumber(cmd)
         End Using
     End Function

@@ -10,8 +10,9 @@
 ' tells the listener what to send: OUT return_value / rows_affected / p_<output parameter> columns give
 ' RETURNSTATUS, rows affected and RETURNVALUE; one column named like the function gives rows affected;
 ' anything else is a result set.
-' CREATE / DROP DATABASE, RESTORE FILELISTONLY, RESTORE DATABASE .. FROM DISK (psql -f of a plain SQL
-' file), BACKUP DATABASE .. TO DISK (pg_dump, plain) and sysdatabases (name, dbid, filename under the data
+' CREATE / DROP DATABASE, RESTORE FILELISTONLY (the logical files the file's head names), RESTORE DATABASE
+' .. FROM DISK (psql -f of a plain SQL file), BACKUP DATABASE .. TO DISK (pg_dump, plain, under a head
+' naming the database's logical files) and sysdatabases (name, dbid, filename under the data
 ' folder) are done here. Session list: EXEC sp_who (batch or RPC) returns one row per connection of this
 ' listener: spid, ecid, status (runnable for the asking session, else sleeping), loginame, hostname, blk,
 ' dbname, cmd (the running statement's first word, or AWAITING COMMAND), request_id.
@@ -834,22 +835,37 @@ Class Session
             Case "BACKUP DATABASE"
                 If Not Directory.Exists(Path.GetDirectoryName(Path.GetFullPath(bak))) Then Throw New TdsError(3201, "Cannot open backup device '" & bak & "'. Operating system error 3(The system cannot find the path specified.).")
                 Tool("pg_dump", "--no-owner", "--no-privileges", "-f", bak, "-d", name)
+                ' the head names the database's logical files: those of the file it was restored from, else SQL Server's defaults
+                Dim files As String
+                Using c = Program.Pg(), cmd As New NpgsqlCommand("SELECT shobj_description(oid, 'pg_database') FROM pg_database WHERE datname = @n", c)
+                    cmd.Parameters.AddWithValue("n", name)
+                    files = TryCast(cmd.ExecuteScalar(), String)
+                End Using
+                File.WriteAllText(bak, "-- files: " & If(files, name & " D, " & name & "_log L") & vbLf & File.ReadAllText(bak))
             Case Else
                 If Not File.Exists(bak) Then Throw New TdsError(3201, "Cannot open backup device '" & bak & "'. Operating system error 2(The system cannot find the file specified.).")
                 If w = "RESTORE FILELISTONLY" Then
                     Dim r As New Result
                     For Each n In {"LogicalName", "PhysicalName", "Type"} : r.Cols.Add(New Col With {.Name = n, .T = &HE7, .Len = 520}) : Next
-                    r.Rows.Add({"medbLE_dat", Path.Combine(DataDir, "medbLE_dat.mdf"), "D"})
-                    r.Rows.Add({"medbLE_log", Path.Combine(DataDir, "medbLE_log.ldf"), "L"})
+                    For Each f In If(LogicalFiles(bak), "").Split(","c, StringSplitOptions.RemoveEmptyEntries)
+                        Dim nt = f.Trim().Split(" "c)
+                        r.Rows.Add({nt(0), Path.Combine(DataDir, nt(0) & If(nt(1) = "L", ".ldf", ".mdf")), nt(1)})
+                    Next
                     Send(r) : Return
                 End If
                 If AsciiLower(Db) = name Then Throw New TdsError(3101, "Exclusive access could not be obtained because the database is in use.")
                 AdminSql("DROP DATABASE IF EXISTS " & q & " WITH (FORCE)")
                 AdminSql("CREATE DATABASE " & q & " TEMPLATE template0 ENCODING 'UTF8' LOCALE 'C.UTF-8'")
                 Tool("psql", "-X", "-q", "-v", "ON_ERROR_STOP=1", "-1", "-d", name, "-f", bak)
+                If LogicalFiles(bak) IsNot Nothing Then AdminSql("COMMENT ON DATABASE " & q & " IS '" & LogicalFiles(bak).Replace("'", "''") & "'")
         End Select
         Done(If(rpc, &HFF, &HFD), 1, 0, 0)
     End Sub
+
+    ' The logical files a backup or database file names in its head ("-- files: name D, name_log L"), or Nothing.
+    Shared Function LogicalFiles(bak As String) As String
+        Return File.ReadLines(bak).Take(3).FirstOrDefault(Function(l) l.StartsWith("-- files: "))?.Substring(10)
+    End Function
 
     ' ---- T-SQL to PostgreSQL ----
     ' Tokens: w = blank or comment, s = string literal, q = [bracketed] name, r = "quoted" name,

@@ -165,4 +165,137 @@ Public Class DatabaseTests
         Assert.Equal("試験モニタ", CStr(ds.Tables(0).Rows(0)("機器名称")))
     End Sub
 
+    ''' <summary>
+    ''' AddMachine's machine edited as the equipment card saves it: 100 running hours typed, the standard
+    ''' interval of 6 months with its next check on 2027-06-14, and a second interval of 4 months from
+    ''' 2027-03-10 under a memo saved from its master card. Returns the machine and the memo's ID.
+    ''' </summary>
+    Private Shared Function CardMachine(ByRef memoID As Integer) As String
+        Dim no = AddMachine()
+        Dim m As New MEMachine
+        ADO.GetData2Class(no, m, クラス名.機器情報, Nothing)
+        m.IsAddNew = False
+        m.現運転時間 = 100
+        m.nヶ月毎点検 = 6
+        Assert.Equal(0, ADO.UpdateEquip(m, enm貸出記録の状態遷移.Noop))
+        memoID = CInt(ADO.GetNewKey(enmマスタ.点検間隔メモ))
+        Dim memo As New PeriodicCheckDivisionCard With {.MemoID = memoID, .MemoDivision = "外部点検", .Memo = ""}
+        memo.IsAddNew = True
+        Assert.Equal(1, ADO.UpdateMaster(memo, enmマスタ.S_PeriodicCheckDivision))
+        ' the rows of the card's Intervals_Get: ID, EquipNo, CatalogCode, interval, MemoID, last, next
+        Dim dt As New DataTable
+        For Each c In {"IntervalID", "EquipNo", "CatalogCode", "PeriodicCheckInterval", "MemoID", "DateOfLastChecked", "DateOfNextCheck"}
+            dt.Columns.Add(c, If(c.StartsWith("Date"), GetType(Date), If(c = "EquipNo", GetType(String), GetType(Integer))))
+        Next
+        dt.Rows.Add(DBNull.Value, no, DBNull.Value, 6, 1, DBNull.Value, #2027/06/14#)
+        dt.Rows.Add(DBNull.Value, no, DBNull.Value, 4, memoID, DBNull.Value, #2027/03/10#)
+        Assert.Equal(0, ADO.UpdatePeriodicCheckInterval(dt, False))
+        Return no
+    End Function
+
+    <Fact>
+    Public Sub Repair_EnteredOnAWaitingMachine_PutsItUnderRepair()
+        Dim no = AddMachine()
+        Dim mc As New MaintenanceCard
+        ADO.GetData2Class(no, mc, クラス名.故障履歴, Nothing)
+        mc.AddNew = True
+        mc.発生原因コード = 1
+        mc.保守開始日 = Now.ToString("yyyy/MM/dd HH:mm")
+        mc.保守終了日 = ""
+        mc.登録ユーザコード = 1
+        Assert.Equal(0, ADO.SetMaintenanceData2TMaintenance(mc))
+        Assert.Equal(CInt(enmステータス.修理中), CInt(Sql("SELECT StatusCode FROM M_Equipment WHERE EquipCode = @p0", no)))
+        Assert.Equal(Sql("SELECT MaintenanceID FROM T_Maintenance WHERE EquipCode = @p0", no),
+                     Sql("SELECT MaintenanceID FROM T_StatusHistory WHERE EquipCode = @p0 AND DateOfEnd IS NULL AND StatusCode = 4", no))
+    End Sub
+
+    <Fact>
+    Public Sub YearlyPlan_ShowsEachMonthOfEveryInterval_AndTheDailyPlanTheOtherIntervalsCheck()
+        Dim memoID As Integer
+        Dim no = CardMachine(memoID)
+        Dim p As New SchParams_MaintenanceSchedule_Yearly
+        p.Init()
+        p.TargetYear = 2027
+        Dim dt As DataTable = Nothing
+        Assert.Equal(0, ADO.GetSchedule_Periodic_Yearly(dt, p))
+        Dim months = dt.Select("管理No = '" & no & "'").Select(Function(r) String.Join(",", Enumerable.Range(1, 12).Select(Function(m) r(m.ToString()).ToString()))).ToList()
+        Assert.Equal({",,,,,14,,,,,,14", ",,10,,,,10,,,,10,"}, months.OrderBy(Function(x) x, StringComparer.Ordinal))
+        Dim ds As New DataSet
+        ADO.GetDatasetFromSPWithParams(ds, enmStoredProcWithParams.enmDailyPlan_PeriodicCheck, #2027/03/10#)
+        Assert.Contains(no, ds.Tables(0).Rows.Cast(Of DataRow).Select(Function(r) CStr(r("管理コード"))))
+    End Sub
+
+    <Fact>
+    Public Sub PeriodicCheck_OfAnotherInterval_MovesThatIntervalsDates_NotTheStandardOnes()
+        Dim memoID As Integer
+        Dim no = CardMachine(memoID)
+        Dim ph As New PeriodicHistory
+        ph.Init()
+        ph.AddNew = True
+        ph.管理No = no
+        ph.定期点検コード = 定期点検.一定期間毎点検
+        ph.定期点検名 = "外部点検"
+        ph.点検開始日 = #2027/03/10#
+        ph.点検終了日 = #2027/03/10#
+        ph.次回点検年月日 = #2027/07/10#
+        ph.登録者ユーザコード = 1
+        ph.定期点検区分ID = memoID
+        ph.定期点検履歴備考 = ""
+        ph.使用部品 = ""
+        Assert.Equal(0, ADO.SetPeriodicCheckData2TPeriodicCheck(ph))
+        Dim nextCheck = Function() CDate(Sql("SELECT DateOfNextCheck FROM M_PeriodicCheckInterval WHERE EquipNo = @p0 AND MemoID = @p1", no, memoID))
+        Assert.Equal(#2027/07/10#, nextCheck())
+        ph.定期点検履歴ID = CInt(Sql("SELECT MAX(PeriodicCheckID) FROM T_PeriodicCheck WHERE EquipCode = @p0", no))
+        ph.次回点検年月日 = #2027/08/10#
+        Assert.Equal(0, ADO.UpdateHistory(ph.定期点検履歴ID, ph, enm履歴一覧.PeriodicCheck))
+        Assert.Equal(#2027/08/10#, nextCheck())
+        Assert.Equal(#2027/06/14#, CDate(Sql("SELECT DateOfNextCheckB FROM M_Equipment WHERE EquipCode = @p0", no)))
+    End Sub
+
+    <Fact>
+    Public Sub OperationTime_AddsTheLastSpanInUseToTheHoursOnTheCard()
+        Dim memoID As Integer
+        Dim no = CardMachine(memoID)
+        Dim t = Now
+        Assert.True(ADO.UpdateStatus(no, enmステータス.待機中, enmステータス.使用中, t.AddHours(-5), -1, -1, 1, "MEセンター", 1, "MEセンター", -1, "", 1, "") > 0)
+        Assert.True(ADO.UpdateStatus(no, enmステータス.使用中, enmステータス.待機中, t.AddHours(-2), -1, -1, 1, "MEセンター", 1, "MEセンター", -1, "", 1, "") > 0)
+        Assert.Equal(103L, ADO.GetOperationTime(no, t))
+    End Sub
+
+    <Fact>
+    Public Sub Optimize_AnalyzesTheDatabase()
+        Dim count = Function() CLng(Sql("SELECT analyze_count FROM pg_stat_user_tables WHERE relname = 'm_equipment'"))
+        Dim before = count()
+        Using answer As New StartTests.MessageBoxAnswer(DialogResult.OK)
+            ADO.DB_Optimize()
+            Assert.Contains("データベースを最適化しました。", answer.Texts)
+        End Using
+        Assert.True(count() > before)
+    End Sub
+
+    <Fact>
+    Public Sub RentHistory_ReturnedFilter_AndAvailabilityWithoutDates()
+        Dim no = AddMachine()
+        Dim m As New MEMachine
+        ADO.GetData2Class(no, m, クラス名.機器情報, Nothing)
+        m.IsAddNew = False
+        Assert.Equal(0, ADO.UpdateEquip(m, enm貸出記録の状態遷移.Rent))
+        Assert.Equal(0, ADO.UpdateEquip(m, enm貸出記録の状態遷移.Return))
+        Dim rents = Function(done As enm完了区分)
+                        Dim p As New SchRentHistoryParams
+                        p.Init()
+                        p.EquipCode = no
+                        p.EndOfRent = done
+                        Dim ds As New DataSet
+                        ADO.GetDatasetFromSPWithParams(ds, enmStoredProcWithParams.enmRentHistory, p)
+                        Return ds.Tables(0).Rows.Count
+                    End Function
+        Assert.Equal(1, rents(enm完了区分.完了))
+        Assert.Equal(0, rents(enm完了区分.未完了))
+        Dim a As New SchParams_AvailabilityList With {.SubCategoryCode = "", .EquipName = "試験モニタ", .ModelName = ""}
+        Dim av As New DataSet
+        ADO.GetDatasetFromSPWithParams(av, enmStoredProcWithParams.enmAvailabilityList, a)
+        Assert.Equal(1, CInt(av.Tables(0).Select("管理コード = '" & no & "'")(0)("貸出回数")))
+    End Sub
+
 End Class

@@ -180,4 +180,32 @@ Public Class SqlServerTests
             Exec(m, "DROP DATABASE sqlserver_tests_restore")
         End Using
     End Sub
+
+    Private Shared Function FileList(file As String) As String
+        Using m = Conn("master"), cmd As New SqlCommand("RESTORE FILELISTONLY FROM DISK = @file", m)
+            cmd.Parameters.AddWithValue("@file", file)
+            Dim dt As New DataTable
+            Call New SqlDataAdapter(cmd).Fill(dt)
+            Return String.Join(", ", dt.Rows.Cast(Of DataRow).Select(Function(r) r("LogicalName") & " " & r("Type")))
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub RestoreFileListOnly_NamesTheLogicalFilesTheFileCarries()
+        Dim product = Path.Combine(Path.GetDirectoryName(GetType(SqlServerTests).Assembly.Location), "Install", GlobalDefinitions.Definitions.DBFILE_medb)
+        Assert.Equal("medbLE_dat D, medbLE_log L", FileList(product))
+        ' a backup names the files of the file its database was restored from, else SQL Server's defaults
+        Dim dir = Path.Combine(Path.GetTempPath(), "sqlserver_tests")
+        Directory.CreateDirectory(dir)
+        Dim dump = Path.Combine(dir, "files.db_"), bak = Path.Combine(dir, "files.bak")
+        File.WriteAllText(dump, "-- files: tiny_dat D, tiny_log L" & vbLf & "CREATE TABLE M_Post (PostCode smallint PRIMARY KEY);" & vbLf)
+        Using m = Conn("master")
+            Exec(m, "RESTORE DATABASE sqlserver_tests_files FROM DISK = N'" & dump & "'")
+            Exec(m, "BACKUP DATABASE sqlserver_tests_files TO DISK = N'" & bak & "' WITH INIT")
+            Assert.Equal("tiny_dat D, tiny_log L", FileList(bak))
+            Exec(m, "BACKUP DATABASE " & Scratch & " TO DISK = N'" & bak & "' WITH INIT")
+            Assert.Equal(Scratch & " D, " & Scratch & "_log L", FileList(bak))
+            Exec(m, "DROP DATABASE sqlserver_tests_files")
+        End Using
+    End Sub
 End Class
