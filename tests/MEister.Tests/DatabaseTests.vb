@@ -274,13 +274,15 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
-    Public Sub RentHistory_ReturnedFilter_AndAvailabilityWithoutDates()
+    Public Sub RentHistory_NotReturnedFilter_AndAvailabilityWithoutDates()
         Dim no = AddMachine()
         Dim m As New MEMachine
         ADO.GetData2Class(no, m, クラス名.機器情報, Nothing)
         m.IsAddNew = False
-        Assert.Equal(0, ADO.UpdateEquip(m, enm貸出記録の状態遷移.Rent))
-        Assert.Equal(0, ADO.UpdateEquip(m, enm貸出記録の状態遷移.Return))
+        Using answer As New StartTests.MessageBoxAnswer(DialogResult.OK)
+            Assert.Equal(0, ADO.UpdateEquip(m, enm貸出記録の状態遷移.Rent))
+            Assert.Empty(answer.Texts)
+        End Using
         Dim rents = Function(done As enm完了区分)
                         Dim p As New SchRentHistoryParams
                         p.Init()
@@ -290,12 +292,33 @@ Public Class DatabaseTests
                         ADO.GetDatasetFromSPWithParams(ds, enmStoredProcWithParams.enmRentHistory, p)
                         Return ds.Tables(0).Rows.Count
                     End Function
-        Assert.Equal(1, rents(enm完了区分.完了))
-        Assert.Equal(0, rents(enm完了区分.未完了))
+        Assert.Equal(1, rents(enm完了区分.未完了))
+        Assert.Equal(0, rents(enm完了区分.完了))
         Dim a As New SchParams_AvailabilityList With {.SubCategoryCode = "", .EquipName = "試験モニタ", .ModelName = ""}
         Dim av As New DataSet
         ADO.GetDatasetFromSPWithParams(av, enmStoredProcWithParams.enmAvailabilityList, a)
         Assert.Equal(1, CInt(av.Tables(0).Select("管理コード = '" & no & "'")(0)("貸出回数")))
+    End Sub
+
+    <Fact>
+    Public Sub MonthlyReport_CountsChecksByTheirEvaluation()
+        Dim no = AddMachine()
+        Dim counts = Function() {enm日報予実.定期点検実績_OK, enm日報予実.定期点検実績_NG, enm日報予実.定期点検実績_未評価}.Select(Function(k) ADO.GetEquipCountByStatus_PlanOrResult(k, #2026/05/20#, enm定期報告書.月報)).ToArray()
+        Dim before = counts()
+        Dim ph As New PeriodicHistory
+        ph.Init()
+        ph.AddNew = True
+        ph.管理No = no
+        ph.定期点検コード = 定期点検.一定期間毎点検
+        ph.定期点検名 = "一定期間毎点検"
+        ph.点検開始日 = #2026/05/20#
+        ph.点検終了日 = #2026/05/20#
+        ph.登録者ユーザコード = 1
+        ph.評価 = enmEvaluation.NG
+        ph.定期点検履歴備考 = ""
+        ph.使用部品 = ""
+        Assert.Equal(0, ADO.SetPeriodicCheckData2TPeriodicCheck(ph))
+        Assert.Equal({before(0), before(1) + 1, before(2)}, counts())
     End Sub
 
 End Class
