@@ -193,6 +193,23 @@ Public Class DatabaseTests
         Return no
     End Function
 
+    ''' <summary>A finished check of the given interval (MemoID) on the given day, as the check card B fills it.</summary>
+    Private Shared Function NewCheck(no As String, day As Date, memoID As Integer) As PeriodicHistory
+        Dim ph As New PeriodicHistory
+        ph.Init()
+        ph.AddNew = True
+        ph.管理No = no
+        ph.定期点検コード = 定期点検.一定期間毎点検
+        ph.定期点検名 = "一定期間毎点検"
+        ph.点検開始日 = day
+        ph.点検終了日 = day
+        ph.登録者ユーザコード = 1
+        ph.定期点検区分ID = memoID
+        ph.定期点検履歴備考 = ""
+        ph.使用部品 = ""
+        Return ph
+    End Function
+
     <Fact>
     Public Sub Repair_EnteredOnAWaitingMachine_PutsItUnderRepair()
         Dim no = AddMachine()
@@ -229,19 +246,8 @@ Public Class DatabaseTests
     Public Sub PeriodicCheck_OfAnotherInterval_MovesThatIntervalsDates_NotTheStandardOnes()
         Dim memoID As Integer
         Dim no = CardMachine(memoID)
-        Dim ph As New PeriodicHistory
-        ph.Init()
-        ph.AddNew = True
-        ph.管理No = no
-        ph.定期点検コード = 定期点検.一定期間毎点検
-        ph.定期点検名 = "外部点検"
-        ph.点検開始日 = #2027/03/10#
-        ph.点検終了日 = #2027/03/10#
+        Dim ph = NewCheck(no, #2027/03/10#, memoID)
         ph.次回点検年月日 = #2027/07/10#
-        ph.登録者ユーザコード = 1
-        ph.定期点検区分ID = memoID
-        ph.定期点検履歴備考 = ""
-        ph.使用部品 = ""
         Assert.Equal(0, ADO.SetPeriodicCheckData2TPeriodicCheck(ph))
         Dim nextCheck = Function() CDate(Sql("SELECT DateOfNextCheck FROM M_PeriodicCheckInterval WHERE EquipNo = @p0 AND MemoID = @p1", no, memoID))
         Assert.Equal(#2027/07/10#, nextCheck())
@@ -305,18 +311,8 @@ Public Class DatabaseTests
         Dim no = AddMachine()
         Dim counts = Function() {enm日報予実.定期点検実績_OK, enm日報予実.定期点検実績_NG, enm日報予実.定期点検実績_未評価}.Select(Function(k) ADO.GetEquipCountByStatus_PlanOrResult(k, #2026/05/20#, enm定期報告書.月報)).ToArray()
         Dim before = counts()
-        Dim ph As New PeriodicHistory
-        ph.Init()
-        ph.AddNew = True
-        ph.管理No = no
-        ph.定期点検コード = 定期点検.一定期間毎点検
-        ph.定期点検名 = "一定期間毎点検"
-        ph.点検開始日 = #2026/05/20#
-        ph.点検終了日 = #2026/05/20#
-        ph.登録者ユーザコード = 1
+        Dim ph = NewCheck(no, #2026/05/20#, 0)
         ph.評価 = enmEvaluation.NG
-        ph.定期点検履歴備考 = ""
-        ph.使用部品 = ""
         Assert.Equal(0, ADO.SetPeriodicCheckData2TPeriodicCheck(ph))
         Assert.Equal({before(0), before(1) + 1, before(2)}, counts())
     End Sub
