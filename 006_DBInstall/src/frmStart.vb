@@ -57,6 +57,9 @@ Public Class frmStart
   Public Sub New()
 
     Me.InitializeComponent()
+    ' Mono sized the window from ClientSize while Text was still empty and so left the caption
+    ' out, which then took the buttons' row; set again, it keeps the designer's client area.
+    Me.ClientSize = Me.ClientSize
     Me.lblVersion.Text = String.Format("Ver. {0} (build:{1})", Application.ProductVersion, My.Application.Info.Version)
 
     Me.lblMessage1.Text = "システム構成チェック"
