@@ -243,8 +243,10 @@ Public Module Backup
         Dim MEpro As New Process
 
         With MEpro
-            ' Through the command processor: Mono does not shell-execute a batch file.
-            .StartInfo.FileName = "cmd" : .StartInfo.Arguments = "/c """ & fpbat & """"
+            ' Through the command processor, as Mono does not run a batch file itself. cmd /c drops
+            ' the outer pair of quotes, so the path is quoted twice to stay whole when it holds
+            ' spaces or parentheses (C:\Program Files (x86)\…).
+            .StartInfo.FileName = "cmd" : .StartInfo.Arguments = "/c """"" & fpbat & """"""
             ' The batch file is started through the shell and waited on, so the UI thread blocks
             ' until the copy ends.
             .Start()
@@ -466,8 +468,10 @@ Public Module Backup
         Dim MEpro As New Process
 
         With MEpro
-            ' Through the command processor: Mono does not shell-execute a batch file.
-            .StartInfo.FileName = "cmd" : .StartInfo.Arguments = "/c """ & fpbat & """"
+            ' Through the command processor, as Mono does not run a batch file itself. cmd /c drops
+            ' the outer pair of quotes, so the path is quoted twice to stay whole when it holds
+            ' spaces or parentheses (C:\Program Files (x86)\…).
+            .StartInfo.FileName = "cmd" : .StartInfo.Arguments = "/c """"" & fpbat & """"""
             .Start()
             .WaitForExit()
         End With

@@ -12,7 +12,9 @@ Module Cmd
 
     Function Main(ByVal args() As String) As Integer
         If args.Length = 0 Then Return 1
-        Dim file As String = args(args.Length - 1)
+        ' The batch file follows /c, quoted twice as cmd.exe wants (/c ""path""); Mono splits
+        ' that at the path's spaces, so the words are joined again.
+        Dim file As String = String.Join(" ", args.Skip(1))
         Dim rc As Integer = 0
         For Each raw In IO.File.ReadAllLines(ToPath(file), Encoding.GetEncoding("SHIFT-JIS"))
             Dim line As String = Regex.Replace(raw.Trim(), "%(\w+)%", Function(m) If(Vars.ContainsKey(m.Groups(1).Value), Vars(m.Groups(1).Value), m.Value))
