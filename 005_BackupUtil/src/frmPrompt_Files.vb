@@ -6,6 +6,7 @@ Public Class frmPrompt_Files
 
     Public Sub New()
         MyBase.New()
+        Me.Name = "frmPrompt_Files"
         Me.Text = "添付ファイル等のバックアップ - MEister LE"
     End Sub
 

@@ -2,6 +2,24 @@
 Partial Class frmSettings
     Inherits System.Windows.Forms.Form
 
+    'フォームがコンポーネントの一覧をクリーンアップするために dispose をオーバーライドします。
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Windows フォーム デザイナで必要です。
+    Private components As System.ComponentModel.IContainer
+
+    'メモ: 以下のプロシージャは Windows フォーム デザイナで必要です。
+    'Windows フォーム デザイナを使用して変更できます。  
+    'コード エディタを使って変更しないでください。
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
         Me.lblDB = New System.Windows.Forms.Label()
@@ -52,8 +70,11 @@ Partial Class frmSettings
         Me.btnCancel.Text = "キャンセル"
         Me.AcceptButton = Me.btnOK
         Me.CancelButton = Me.btnCancel
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 18.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(432, 184)
         Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.lblDB, Me.txtBackupDestDir_DB, Me.btnBrowse_DB, Me.lblFiles, Me.txtBackupDestDir_Files, Me.btnBrowse_Files, Me.btnOK, Me.btnCancel})
+        Me.Font = New System.Drawing.Font("メイリオ", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(128, Byte))
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
