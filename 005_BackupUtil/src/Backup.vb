@@ -429,8 +429,9 @@ Public Module Backup
         Cursor.Current = Cursors.WaitCursor
 
         ' The script sits beside the executable, outside both the source and the target of the
-        ' copy.
-        Dim fpbat As String = IO.Path.GetDirectoryName(Application.ExecutablePath) & "\recover_files.bat"
+        ' copy. Joined by Path.Combine: Mono reads the doubly quoted path given to cmd below as
+        ' unquoted, and so drops a backslash in it.
+        Dim fpbat As String = IO.Path.Combine(IO.Path.GetDirectoryName(Application.ExecutablePath), "recover_files.bat")
         If IO.File.Exists(fpbat) Then
             IO.File.Delete(fpbat)
         End If
