@@ -243,8 +243,10 @@ Public Module Backup
         Dim MEpro As New Process
 
         With MEpro
-            ' Through the command processor: Mono does not shell-execute a batch file.
-            .StartInfo.FileName = "cmd" : .StartInfo.Arguments = "/c """ & fpbat & """"
+            ' Through the command processor, as Mono does not run a batch file itself. cmd /c drops
+            ' the outer pair of quotes, so the path is quoted twice to stay whole when it holds
+            ' spaces or parentheses (C:\Program Files (x86)\…).
+            .StartInfo.FileName = "cmd" : .StartInfo.Arguments = "/c """"" & fpbat & """"""
             ' The batch file is started through the shell and waited on, so the UI thread blocks
             ' until the copy ends.
             .Start()
@@ -427,8 +429,9 @@ Public Module Backup
         Cursor.Current = Cursors.WaitCursor
 
         ' The script sits beside the executable, outside both the source and the target of the
-        ' copy.
-        Dim fpbat As String = IO.Path.GetDirectoryName(Application.ExecutablePath) & "\recover_files.bat"
+        ' copy. Joined by Path.Combine: Mono reads the doubly quoted path given to cmd below as
+        ' unquoted, and so drops a backslash in it.
+        Dim fpbat As String = IO.Path.Combine(IO.Path.GetDirectoryName(Application.ExecutablePath), "recover_files.bat")
         If IO.File.Exists(fpbat) Then
             IO.File.Delete(fpbat)
         End If
@@ -466,8 +469,10 @@ Public Module Backup
         Dim MEpro As New Process
 
         With MEpro
-            ' Through the command processor: Mono does not shell-execute a batch file.
-            .StartInfo.FileName = "cmd" : .StartInfo.Arguments = "/c """ & fpbat & """"
+            ' Through the command processor, as Mono does not run a batch file itself. cmd /c drops
+            ' the outer pair of quotes, so the path is quoted twice to stay whole when it holds
+            ' spaces or parentheses (C:\Program Files (x86)\…).
+            .StartInfo.FileName = "cmd" : .StartInfo.Arguments = "/c """"" & fpbat & """"""
             .Start()
             .WaitForExit()
         End With
