@@ -472,6 +472,9 @@ Public Module Definitions
         ' Names the callers in 004 and 006 use, with the values they stand for.
         INI = None
         未評価 = None
+        なし = None
+        ＯＫ = OK
+        ＮＧ = NG
     End Enum
 
     Public Enum enm完了区分 As Integer

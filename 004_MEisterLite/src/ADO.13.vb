@@ -918,9 +918,9 @@ Partial Module ADO
                     'SQL文の設定
                     With CType(pParams, PeriodicHistory)
                         tmpEquipCode.Value = .管理No
-                        ' The new status is enmステータス.保守中, and it starts at the inspection end date
-                        ' rather than at the current time.
-                        Status.Value = enmステータス.保守中
+                        ' The machine goes back to 待機中 (as UpdateStatus ends a check), from the
+                        ' inspection end date rather than from the current time.
+                        Status.Value = enmステータス.待機中
                         DateOfStatusStart.Value = .点検終了日
                         ' The periodic check code fills the maintenance division slot. The
                         ' abandonment reason, the department and the daily check ID are sent as

@@ -6,10 +6,10 @@ Partial Public Class frmPeriodicCheckCard_A
 
 #Region "  読込  "
     ''' <summary>
-    ''' 部品マスタの一覧は部品選択画面（frmSelParts）で表示するので、カードは使用部品だけの幅で開く
+    ''' 部品マスタを一覧に読み込む（ここから使用部品の一覧へドラッグして追加）
     ''' </summary>
     Private Sub Proc_LoadPartsMaster2ListVew()
-        Proc_HideMParts(True)
+        ADO.GetMaster2ListView(lvPartsMaster, マスタテーブル.PartsList)
     End Sub
 
     Private Sub AttachedFile_Load()
@@ -101,7 +101,7 @@ Partial Public Class frmPeriodicCheckCard_A
             .使用部品 = RequiredParts.CodeList(lvParts)
             If .AddNew Then
                 ret = ADO.SetPeriodicCheckData2TPeriodicCheck(_CardSourceValue)
-                ' 点検中の機器として記録（点検終了日の入力時に稼働中へ戻る）
+                ' 点検中の機器として記録（点検終了日の入力時に待機中へ戻る）
                 If ret = 0 AndAlso Not .点検完了フラグ Then
                     ret = ADO.UpdateStatus(.管理No, .機器情報.ステータス, enmステータス.定期点検中, .点検開始日, -1, -1,
                                            .機器情報.管理部署コード, .機器情報.管理部署名, .機器情報.配備部署コード, .機器情報.配備部署名,
@@ -216,6 +216,10 @@ Partial Public Class frmPeriodicCheckCard_A
     Private Sub lvParts_ColumnClick(ByVal sender As Object, ByVal e As ColumnClickEventArgs) Handles lvParts.ColumnClick
         _listViewItemSorter_Used.Column = e.Column
         lvParts.Sort()
+    End Sub
+
+    Private Sub lvPartsMaster_ItemDrag(ByVal sender As Object, ByVal e As ItemDragEventArgs) Handles lvPartsMaster.ItemDrag
+        lvPartsMaster.DoDragDrop(e.Item, DragDropEffects.Copy)
     End Sub
 
     Private Sub lvParts_DragOver(ByVal sender As Object, ByVal e As DragEventArgs) Handles lvParts.DragOver

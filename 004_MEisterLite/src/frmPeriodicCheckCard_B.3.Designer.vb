@@ -45,6 +45,7 @@ Partial Class frmPeriodicCheckCard_B
     Friend WithEvents lblPartsCount As System.Windows.Forms.Label
     Friend WithEvents cmdShowMParts As System.Windows.Forms.Button
     Friend WithEvents lvParts As System.Windows.Forms.ListView
+    Friend WithEvents lvPartsMaster As System.Windows.Forms.ListView
     Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
     Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader

@@ -116,6 +116,7 @@ Partial Class frmPeriodicCheckCard_B
         Me.lblPartsCount = New System.Windows.Forms.Label()
         Me.cmdShowMParts = New System.Windows.Forms.Button()
         Me.lvParts = New System.Windows.Forms.ListView()
+        Me.lvPartsMaster = New System.Windows.Forms.ListView()
         Me.ColumnHeader3 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.ColumnHeader4 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
         Me.ColumnHeader5 = CType(New System.Windows.Forms.ColumnHeader(), System.Windows.Forms.ColumnHeader)
@@ -1254,6 +1255,14 @@ Partial Class frmPeriodicCheckCard_B
         Me.lvParts.UseCompatibleStateImageBehavior = False
         Me.lvParts.View = System.Windows.Forms.View.Tile
         '
+        'lvPartsMaster
+        '
+        Me.lvPartsMaster.Dock = System.Windows.Forms.DockStyle.Right
+        Me.lvPartsMaster.Location = New System.Drawing.Point(1018, 51)
+        Me.lvPartsMaster.Name = "lvPartsMaster"
+        Me.lvPartsMaster.Size = New System.Drawing.Size(198, 535)
+        Me.lvPartsMaster.TabIndex = 86
+        '
         'ColumnHeader3
         '
         Me.ColumnHeader3.Text = "部品名"
@@ -1585,7 +1594,7 @@ Partial Class frmPeriodicCheckCard_B
         Me.AutoScaleDimensions = New System.Drawing.SizeF(7.0!, 18.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackgroundImage = My.Resources.Resources.blueborder
-        Me.ClientSize = New System.Drawing.Size(1018, 613)
+        Me.ClientSize = New System.Drawing.Size(1216, 613)
         Me.Controls.Add(Me.Label13)
         Me.Controls.Add(Me.cboUser)
         Me.Controls.Add(Me.gbEvaluation)
@@ -1593,6 +1602,7 @@ Partial Class frmPeriodicCheckCard_B
         Me.Controls.Add(Me.txtMemo)
         Me.Controls.Add(Me.tabAdditionalFiles)
         Me.Controls.Add(Me.GroupBox3)
+        Me.Controls.Add(Me.lvPartsMaster)
         Me.Controls.Add(Me.txtCost)
         Me.Controls.Add(Me.Label23)
         Me.Controls.Add(Me.Label24)

@@ -1,9 +1,5 @@
 ''' <summary>
-''' The values of one running-hours check (card A) as they were loaded and as they are edited.
+''' The type of card A's _MaintOldRec and _MaintNewRec, which nothing reads.
 ''' </summary>
-Public Structure udtPeriodicMaint_A
-    Dim 点検開始日 As Date
-    Dim 点検終了日 As Date
-    Dim 点検時運転時間 As Long
-    Dim 備考 As String
-End Structure
+Public Class udtPeriodicMaint_A
+End Class

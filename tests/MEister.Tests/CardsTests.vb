@@ -103,7 +103,7 @@ Public Class CardsTests
     End Function
 
     ''' <summary>A new machine entered on a blank card (Equip.MEEntry_Show) and saved.</summary>
-    Private Shared Function AddMachine(Optional name As String = "試験輸液ポンプ") As String
+    Friend Shared Function AddMachine(Optional name As String = "試験輸液ポンプ") As String
         Start()
         Dim no As String = NewEquipNo()
         WithDialogs(Sub() Equip.MEEntry_Show(Nothing, True),

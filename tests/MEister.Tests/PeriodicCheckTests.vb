@@ -1,0 +1,62 @@
+Imports System.Reflection
+Imports GlobalDefinitions
+Imports MEisterLite
+Imports Xunit
+
+''' <summary>
+''' 004 periodic check cards A and B (frmPeriodicCheckCard_A / _B): a check of a machine saved from
+''' the equipment card, opened and saved through the cards' own buttons.
+''' </summary>
+Public Class PeriodicCheckTests
+
+    Private Shared Function Status(no As String) As Integer
+        Return CInt(StartTests.Sql("SELECT StatusCode FROM M_Equipment WHERE EquipCode = @p0", no))
+    End Function
+
+    ''' <summary>A machine saved from the equipment card, then put to 待機中 as the status cards do.</summary>
+    Private Shared Function WaitingMachine() As String
+        Dim no As String = CardsTests.AddMachine()
+        Dim m As New MEMachine
+        ADO.GetData2Class(no, m, Definitions.クラス名.MEMachine)
+        ADO.UpdateStatus(no, m.ステータス, Definitions.enmステータス.待機中, Now, -1, -1, m.管理部署コード, m.管理部署名, m.配備部署コード, m.配備部署名, -1, "", Definitions.LOGINInfo.UserCode, "")
+        Return no
+    End Function
+
+    ''' <summary>定期点検 登録 of the machine (一定期間毎点検): card B is handed to fill, which saves it.</summary>
+    Private Shared Sub NewCheckB(no As String, fill As Action(Of frmPeriodicCheckCard_B))
+        MainMenuTests.Drive(Sub() StatusChange.StatusPeriodicCheck_ModeSelect(no),
+                            ("frmSelPeriodicCheck", MainMenuTests.OK),
+                            ("frmPeriodicCheckCard_B", Sub(f) fill(DirectCast(f, frmPeriodicCheckCard_B))))
+    End Sub
+
+    <Fact>
+    Public Sub CardB_APartDraggedFromThePartsMaster_IsSavedAsUsed()
+        Dim no As String = WaitingMachine()
+        NewCheckB(no, Sub(card)
+                          ' the test part CardsTests adds to the parts master
+                          Dim part = card.lvPartsMaster.Items.Cast(Of ListViewItem)().First(Function(i) CType(i.Tag, RequiredParts).部品コード = 88001)
+                          GetType(Control).GetMethod("OnDragDrop", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(card.lvParts,
+                              {New DragEventArgs(New DataObject(part), 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)})
+                          card.tsbSave.PerformClick()
+                      End Sub)
+        Assert.Equal(1, CInt(StartTests.Sql("SELECT count(*) FROM T_PeriodicCheck p JOIN T_PeriodicCheck_Parts x ON x.PeriodicCheckID = p.PeriodicCheckID WHERE p.EquipCode = @p0 AND x.PartsCode = 88001", no)))
+    End Sub
+
+    <Fact>
+    Public Sub CardB_EndDateOnAReopenedCheck_PutsTheMachineBackToWaiting()
+        Dim no As String = WaitingMachine()
+        ' 定期点検 登録, saved without an end date
+        NewCheckB(no, Sub(card) card.tsbSave.PerformClick())
+        Assert.Equal(CInt(Definitions.enmステータス.定期点検中), Status(no))
+        ' the same check reopened from its history, 「現在」 for the end, saved
+        Dim id = CLng(StartTests.Sql("SELECT MAX(PeriodicCheckID) FROM T_PeriodicCheck WHERE EquipCode = @p0", no))
+        MainMenuTests.Drive(Sub() History.PeriodicHistory_ShowDetail(id),
+                            ("frmPeriodicCheckCard_B", Sub(f)
+                                                           Dim card = DirectCast(f, frmPeriodicCheckCard_B)
+                                                           card.cmdGetNow_CheckEnd.PerformClick()
+                                                           card.tsbSave.PerformClick()
+                                                       End Sub))
+        Assert.Equal(CInt(Definitions.enmステータス.待機中), Status(no))
+    End Sub
+
+End Class
