@@ -75,8 +75,8 @@ Partial Public Class frmEquipCard
     ''' </summary>
     Private Sub Card_Load()
         _IsLoaded = False
-        For Each pnl As Panel In pnlIntervalParent.Controls.OfType(Of Panel).Where(Function(c) Not IsNothing(c.Tag)).ToArray
-            pnlIntervalParent.Controls.Remove(pnl)
+        For i As Integer = pnlIntervalParent.Controls.Count - 1 To 0 Step -1
+            If Not IsNothing(pnlIntervalParent.Controls(i).Tag) Then pnlIntervalParent.Controls.RemoveAt(i)
         Next
         _IntervalIndex = 0
         With _EquipSource
@@ -283,10 +283,6 @@ Partial Public Class frmEquipCard
             .特定保守管理区分名 = cboEXMainteDiv.Text
             .管理部署コード = CInt(cboPost_Management.SelectedValue)
             .管理部署名 = cboPost_Management.Text
-            If .IsAddNew Then
-                .配備部署コード = .管理部署コード
-                .配備部署名 = .管理部署名
-            End If
             .メンテナンス担当者コード = If(cboMainteUser.SelectedIndex >= 0, CInt(cboMainteUser.SelectedValue), -99)
             .メンテナンス担当者名 = cboMainteUser.Text
             .現運転時間 = CLng(nudOperationTotal.Value)
@@ -363,9 +359,14 @@ Partial Public Class frmEquipCard
         dt.Columns.Add("DateOfNextCheck", GetType(Date))
         For Each pnl As Control In pnlIntervalParent.Controls
             If Not TypeOf pnl Is Panel OrElse IsNothing(pnl.Tag) AndAlso pnl IsNot pnlInterval0 Then Continue For
-            Dim nud As NumericUpDown = pnl.Controls.OfType(Of NumericUpDown).First
-            Dim cbo As ComboBox = pnl.Controls.OfType(Of ComboBox).First
-            Dim dtp As DateTimePicker = pnl.Controls.OfType(Of DateTimePicker).First
+            Dim nud As NumericUpDown = Nothing
+            Dim cbo As ComboBox = Nothing
+            Dim dtp As DateTimePicker = Nothing
+            For Each c As Control In pnl.Controls
+                If TypeOf c Is NumericUpDown Then nud = CType(c, NumericUpDown)
+                If TypeOf c Is ComboBox Then cbo = CType(c, ComboBox)
+                If TypeOf c Is DateTimePicker Then dtp = CType(c, DateTimePicker)
+            Next
             Dim memoID As Integer = If(pnl Is pnlInterval0, 1, If(cbo.SelectedIndex >= 0, CInt(cbo.SelectedValue), 1))
             dt.Rows.Add(DBNull.Value, _EquipSource.管理No, DBNull.Value, CInt(nud.Value), memoID, DBNull.Value, dtp.Value.Date)
         Next
@@ -380,7 +381,7 @@ Partial Public Class frmEquipCard
 
     Private Sub Delete_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnDelete.Click, miDelete.Click
         If Equip.Equip_Delete(_EquipSource.管理No) = Windows.Forms.DialogResult.OK Then
-            _dlgRet = Windows.Forms.DialogResult.OK
+            _dlgRet = Windows.Forms.DialogResult.Abort
             Me.Close()
         End If
     End Sub
@@ -429,6 +430,39 @@ Partial Public Class frmEquipCard
         _AddNewFromCatalog = True
     End Sub
 
+    ''' <summary>
+    ''' 廃棄済ラベル：この機器の最後のステータス履歴（廃棄）から印刷
+    ''' </summary>
+    Private Sub btnAbandonLabel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnAbandonLabel.Click
+        Dim sc As New StatusCard
+        sc.Init()
+        ADO.GetData2Class(ADO.GetLastHistoryID(_EquipSource.管理No, enm履歴一覧.状態変更履歴), sc, クラス名.StatusHistory, Nothing)
+        Dim lbl As New AbandonmentLabel
+        lbl.Init()
+        lbl.HistoryId = sc.HistoryID
+        lbl.CategoryCode = _EquipSource.カテゴリコード
+        lbl.EquipNo = _EquipSource.管理No
+        lbl.DateOfAbandoned = sc.DateOfStart
+        lbl.AbandonmentReason = sc.AbandonmentReasonName
+        lbl.OperatorName = sc.UserName
+        ReportPrint.Report_LabelPrint(enm印刷帳票.廃棄情報ラベル, lbl, False)
+    End Sub
+
+    ''' <summary>
+    ''' この機器のカタログコードの機器カタログを開く
+    ''' </summary>
+    Private Sub miShowCatalog_Click(ByVal sender As Object, ByVal e As EventArgs) Handles miShowCatalog.Click
+        Dim cat As New MECatalog
+        If ADO.GetData2Class(CInt(Val(txtCatalogCode.Text)), cat, クラス名.カタログ, Nothing) < 1 Then
+            MessageBox.Show("この機器の機器カタログはありません。", "機器カタログの参照", MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Exit Sub
+        End If
+        Using f As New frmCatalogCard
+            f.CardSource = cat
+            f.ShowDialog()
+        End Using
+    End Sub
+
     Private Sub miSchPict_Click(ByVal sender As Object, ByVal e As EventArgs) Handles miSchPict.Click
         ShowInfo.PictureViewer_ShowDialog(_EquipSource.機器画像パス)
     End Sub
@@ -445,6 +479,13 @@ Partial Public Class frmEquipCard
         p.Init()
         p.EquipCode = _EquipSource.管理No
         History.RepairHistory_Show(p)
+    End Sub
+
+    Private Sub miBrowseStatusHistory_Click(ByVal sender As Object, ByVal e As EventArgs) Handles miBrowseStatusHistory.Click
+        Dim p As New SchStatusHistoryParams
+        p.Init()
+        p.EquipCode = _EquipSource.管理No
+        History.StatusHistory_Show(p)
     End Sub
 
     Private Sub History_Standby_Click(ByVal sender As Object, ByVal e As EventArgs) Handles cmdHistory_Standby.Click, miBrowseStandbyHistory.Click
@@ -511,6 +552,15 @@ Partial Public Class frmEquipCard
         If _IsLoaded AndAlso cboModel.SelectedIndex >= 0 Then chkCheckAfterReturn.Checked = ADO.IsNeededCheckAfterReturn(CLng(cboModel.SelectedValue))
     End Sub
 
+    ''' <summary>
+    ''' 新規の機器は、選んだ管理部署に配備する
+    ''' </summary>
+    Private Sub cboPost_Management_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cboPost_Management.SelectedIndexChanged
+        If Not _IsLoaded OrElse Not _EquipSource.IsAddNew OrElse cboPost_Management.SelectedIndex < 0 Then Exit Sub
+        _EquipSource.配備部署コード = CInt(cboPost_Management.SelectedValue)
+        _EquipSource.配備部署名 = cboPost_Management.Text
+    End Sub
+
     Private Sub Timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles TimerA.Tick, TimerB.Tick
         If sender Is TimerA Then
             lblNextCheckAlertA.Visible = Not lblNextCheckAlertA.Visible
@@ -565,13 +615,17 @@ Partial Public Class frmEquipCard
         Dim cbo As New ComboBox With {.Bounds = cboDescription0.Bounds, .DropDownStyle = ComboBoxStyle.DropDownList}
         Dim dtp As New DateTimePicker With {.Bounds = dtpNextCheck0.Bounds, .Format = dtpNextCheck0.Format, .CustomFormat = dtpNextCheck0.CustomFormat, .Value = If(nextDate > dtpNextCheck0.MinDate, nextDate, Today)}
         Dim del As New Button With {.Bounds = cmdInterval_Delete0.Bounds, .Text = cmdInterval_Delete0.Text}
-        AddHandler del.Click, Sub() pnlIntervalParent.Controls.Remove(pnl)
+        AddHandler del.Click, AddressOf IntervalRow_Delete
         pnl.Controls.AddRange(New Control() {nud, cbo, dtp, del,
                               New Label With {.Bounds = lblDescriptionA0.Bounds, .Text = lblDescriptionA0.Text},
                               New Label With {.Bounds = lblDescriptionB0.Bounds, .Text = lblDescriptionB0.Text}})
         pnlIntervalParent.Controls.Add(pnl)
         ADO.GetMaster2Combo(cbo, マスタテーブル.定点検次回予定メモ, False, True)
         Combo_Select(cbo, memoID)
+    End Sub
+
+    Private Sub IntervalRow_Delete(ByVal sender As Object, ByVal e As EventArgs)
+        pnlIntervalParent.Controls.Remove(CType(sender, Control).Parent)
     End Sub
 
     ''' <summary>

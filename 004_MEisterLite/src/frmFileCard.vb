@@ -55,8 +55,13 @@ Public Class frmFileCard
         Using dlg As New OpenFileDialog
             dlg.Title = "添付ファイルの選択"
             If dlg.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then Exit Sub
-            ' 共有フォルダ内のファイルは相対パスで保持する
-            txtFileFullName.Text = dlg.FileName.Replace(PATHInfo.SharedFolder, "")
+            ' 一覧は共有フォルダからの相対パスで読むので、共有フォルダ外のファイルは共有フォルダへコピーする
+            Dim file As String = dlg.FileName
+            If Not file.StartsWith(PATHInfo.SharedFolder) Then
+                file = System.IO.Path.Combine(PATHInfo.SharedFolder, System.IO.Path.GetFileName(file))
+                System.IO.File.Copy(dlg.FileName, file, True)
+            End If
+            txtFileFullName.Text = file.Replace(PATHInfo.SharedFolder, "")
             If txtFileName.Text = "" Then txtFileName.Text = System.IO.Path.GetFileName(dlg.FileName)
         End Using
     End Sub

@@ -324,4 +324,198 @@ Public Class CardsTests
         Assert.Equal(1, CInt(StartTests.Sql("SELECT count(*) FROM M_RelationalFile_Equipment WHERE EquipCode = @p0", no)))
     End Sub
 
+#Region "issue 16: the card commands"
+    <Fact>
+    Public Sub EquipCard_ManagementPost_IsWhereANewMachineIsDeployed()
+        Start()
+        Seed("M_Post", "PostCode, PostName, SortOrder, FacilityCode", 88, "試験病棟", 88, 0)
+        Dim no As String = NewEquipNo()
+        WithDialogs(Sub() Equip.MEEntry_Show(Nothing, True),
+                    Sub(f)
+                        Dim card = TryCast(f, frmEquipCard)
+                        If card Is Nothing Then Return
+                        card.txtEquipCode.Text = no
+                        card.txtEquipName.Text = "病棟の機器"
+                        card.cboCategory.SelectedIndex = MEisterLite.Common.GetSelectIndexFromSelectedValue(card.cboCategory, "C8")
+                        card.cboCategorySub1.SelectedIndex = MEisterLite.Common.GetSelectIndexFromSelectedValue(card.cboCategorySub1, "s88")
+                        card.cboMaker.SelectedIndex = MEisterLite.Common.GetSelectIndexFromSelectedValue(card.cboMaker, MakerCode)
+                        card.cboPost_Management.SelectedIndex = MEisterLite.Common.GetSelectIndexFromSelectedValue(card.cboPost_Management, 88)
+                        card.btnSave.PerformClick()
+                        If card.Visible Then card.Close()
+                    End Sub)
+        Assert.Equal(88, CInt(StartTests.Sql("SELECT DispositionPost FROM M_Equipment WHERE EquipCode = @p0 AND ManagementPost = 88", no)))
+    End Sub
+
+    <Fact>
+    Public Sub EquipCard_AbandonLabel_PrintsTheDisposalOfTheMachine()
+        Dim no As String = AddMachine()
+        Seed("M_AbondonmentReason", "AbondonmentCode, AbondonmentReason", 88, "試験老朽化")
+        WithDialogs(Sub() StatusChange.StatusAbondon_Set(no, True),
+                    Sub(f)
+                        Dim card = CType(f, frmAbandonmentCard)
+                        card.cboDivision.SelectedIndex = MEisterLite.Common.GetSelectIndexFromSelectedValue(card.cboDivision, 88)
+                        card.btnSave.PerformClick()
+                        card.Close()
+                    End Sub)
+        Dim id As Long = ADO.GetLastHistoryID(no, enm履歴一覧.状態変更履歴)
+        Dim label As String = Path.Combine(PATHInfo.SharedFolder, LabelManager.Constants.FOLDERNAME_ABANDON, id & ".txt")
+        File.Delete(label)
+        ' Report_LabelPrint starts the label program from the running program's folder: here the test runner's
+        Dim bin As String = Path.GetDirectoryName(New Uri(GetType(CardsTests).Assembly.CodeBase).LocalPath)
+        Dim program As String = Path.Combine(Application.StartupPath, "LabelManager.LE.exe")
+        File.Copy(Path.Combine(bin, "LabelManager.LE.exe"), program, True)
+        Environment.SetEnvironmentVariable("MONO_PATH", bin)
+        Try
+            WithDialogs(Sub() ShowInfo.EquipInfo_ByCode(no),
+                        Sub(f)
+                            CType(f, frmEquipCard).btnAbandonLabel.PerformClick()
+                            f.Close()
+                        End Sub)
+            For i As Integer = 1 To 300
+                If File.Exists(label) Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Threading.Thread.Sleep(200)
+        Finally
+            File.Delete(program)
+        End Try
+        Dim text As String = File.ReadAllText(label)
+        Assert.Contains(no, text)
+        Assert.Contains("試験老朽化", text)
+    End Sub
+
+    <Fact>
+    Public Sub EquipCard_ShowCatalog_OpensTheCatalogTheMachineWasMadeInto()
+        Dim no As String = AddMachine()
+        WithDialogs(Sub() Catalog.CatalogCard_MakeByEquipCard(no), Sub(f) CType(f, frmCatalogCard).tsbSave.PerformClick())
+        Dim shown As Integer = -1
+        WithDialogs(Sub() ShowInfo.EquipInfo_ByCode(no),
+                    Sub(f)
+                        If TypeOf f Is frmCatalogCard Then
+                            shown = CType(f, frmCatalogCard).CardSource.CatalogNo
+                            f.Close()
+                        Else
+                            CType(f, frmEquipCard).miShowCatalog.PerformClick()
+                            f.Close()
+                        End If
+                    End Sub)
+        Assert.Equal(CInt(StartTests.Sql("SELECT CatalogCode FROM M_Equipment WHERE EquipCode = @p0", no)), shown)
+    End Sub
+
+    <Fact>
+    Public Sub EquipCard_StatusHistory_ListsTheMachinesStatusChanges()
+        Dim no As String = AddMachine()
+        Dim listed As Integer = -1
+        WithDialogs(Sub() ShowInfo.EquipInfo_ByCode(no),
+                    Sub(f)
+                        If TypeOf f Is frmEquipCard Then
+                            CType(f, frmEquipCard).miBrowseStatusHistory.PerformClick()
+                            f.Close()
+                            Return
+                        End If
+                        Dim grids As New List(Of C1.Win.C1FlexGrid.C1FlexGrid)
+                        Dim walk As Action(Of Control) = Nothing
+                        walk = Sub(c)
+                                   If TypeOf c Is C1.Win.C1FlexGrid.C1FlexGrid Then grids.Add(CType(c, C1.Win.C1FlexGrid.C1FlexGrid))
+                                   For Each x As Control In c.Controls
+                                       walk(x)
+                                   Next
+                               End Sub
+                        walk(f)
+                        listed = grids.Single().Rows.Count - grids.Single().Rows.Fixed
+                        f.Close()
+                    End Sub)
+        Dim rows As Integer = CInt(StartTests.Sql("SELECT count(*) FROM T_StatusHistory WHERE EquipCode = @p0", no))
+        Assert.True(rows > 0)
+        Assert.Equal(rows, listed)
+    End Sub
+
+    <Fact>
+    Public Sub EquipCard_Delete_ClosesWithAbort_ForTheMainMenuToReloadItsList()
+        Dim no As String = AddMachine()
+        Definitions.GLOBALSETTINGSInfo.DeletePassword = "0000"
+        Assert.Equal(0, Global.Configuration.ADO.GetGlobalSettings_Set())
+        Dim result As DialogResult
+        MainMenuTests.Drive(Sub() result = ShowInfo.EquipInfo_ByCode(no),
+                            ("frmEquipCard", Sub(f) CType(f, frmEquipCard).btnDelete.PerformClick()),
+                            ("MessageBoxForm", MainMenuTests.Yes), ("frmEnterPassword", MainMenuTests.Password("0000")),
+                            ("MessageBoxForm", MainMenuTests.Yes), ("MessageBoxForm", MainMenuTests.OK))
+        Assert.Equal(DialogResult.Abort, result)
+        Assert.Equal(0, CInt(StartTests.Sql("SELECT count(*) FROM M_Equipment WHERE EquipCode = @p0", no)))
+    End Sub
+
+    <Fact>
+    Public Sub CatalogCard_ComboAddNew_AddsTheMakerAndSelectsIt()
+        Start()
+        Dim maker As String = "追加メーカ" & NewEquipNo()
+        Dim selected As String = Nothing
+        WithDialogs(Sub() Catalog.CatalogEntry_ShowDialog(-99, -99, (-99).ToString),
+                    Sub(f)
+                        If TypeOf f Is frmCatalogCard Then
+                            Dim card = CType(f, frmCatalogCard)
+                            card.cmnuComboBox.Show(card.cboMaker, Point.Empty)
+                            card.cmiAddNew.PerformClick()
+                            card.cmnuComboBox.Close()
+                            selected = card.cboMaker.Text
+                            card.Close()
+                        ElseIf TypeOf f Is frmMM_Maker Then
+                            CType(f, frmMM_Maker).txtMakerName.Text = maker
+                            CType(f, frmMM_Maker).cmdOK.PerformClick()
+                        End If
+                    End Sub)
+        Assert.Equal(maker, selected)
+        Assert.Equal(1, CInt(StartTests.Sql("SELECT count(*) FROM M_Maker WHERE MakerName = @p0", maker)))
+    End Sub
+
+    <Fact>
+    Public Sub RepairCard_RefusedDelete_LeavesTheCardOpenAndTheRepair()
+        Dim no As String = AddMachine()
+        Dim mc As New MaintenanceCard
+        ADO.GetData2Class(no, mc, クラス名.装置, Nothing)
+        mc.AddNew = True
+        Dim frm As New frmRepairCard With {.CardSource = mc}
+        WithDialogs(Sub() frm.ShowDialog(),
+                    Sub(f)
+                        frm.cboSource.SelectedIndex = frm.cboSource.Items.Count - 1
+                        frm.cboUser.SelectedIndex = MEisterLite.Common.GetSelectIndexFromSelectedValue(frm.cboUser, 1)
+                        frm.tsbSave.PerformClick()
+                    End Sub)
+        Dim id As Long = CLng(StartTests.Sql("SELECT max(MaintenanceID) FROM T_Maintenance WHERE EquipCode = @p0", no))
+        Dim open As Boolean
+        MainMenuTests.Drive(Sub() History.MainteHistory_ShowDetail(id),
+                            ("frmRepairCard", Sub(f)
+                                                  CType(f, frmRepairCard).tsbDelete.PerformClick()
+                                                  open = f.Visible
+                                                  f.Close()
+                                              End Sub),
+                            ("MessageBoxForm", Sub(f) MainMenuTests.Press(f, "No", "いいえ")))
+        Assert.True(open)
+        Assert.Equal(1, CInt(StartTests.Sql("SELECT count(*) FROM T_Maintenance WHERE MaintenanceID = @p0", id)))
+    End Sub
+
+    <Fact>
+    Public Sub FileCard_AFileFromOutsideTheSharedFolder_IsCopiedIntoIt_AndListedWhereItIs()
+        Dim no As String = AddMachine()
+        Dim doc As String = Path.Combine(Path.GetTempPath(), "outside-" & no & ".txt")
+        File.WriteAllText(doc, "外部の文書")
+        Dim listedPath As String = Nothing
+        WithDialogs(Sub() ShowInfo.EquipInfo_ByCode(no),
+                    Sub(f)
+                        If TypeOf f Is frmEquipCard Then
+                            Dim card = CType(f, frmEquipCard)
+                            card.btnATFAddNew.PerformClick()
+                            listedPath = CStr(card.lvDocuments2.Items(0).Tag).Split("|"c)(1)
+                            card.Close()
+                        ElseIf TypeOf f Is frmFileCard Then
+                            CType(f, frmFileCard).btnBrowse.PerformClick()
+                            CType(f, frmFileCard).btnOK.PerformClick()
+                        ElseIf f.GetType().Name = "DialogForm" Then
+                            f.Controls.OfType(Of ComboBox)().First(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = doc
+                            f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Open").PerformClick()
+                        End If
+                    End Sub)
+        Assert.Equal("外部の文書", File.ReadAllText(listedPath))
+    End Sub
+#End Region
+
 End Class
