@@ -1,6 +1,6 @@
 ''' <summary>
 ''' 機器カタログカードのコードビハインド (読込・保存・削除・関連機器の一括更新・購入機器一覧・添付ファイル・
-''' 定期点検間隔・項目名の編集)。保存・削除すると DialogResult.OK で閉じます。処理は CatalogCardView。
+''' 定期点検間隔・項目名の編集)。保存・削除すると DialogResult.OK で閉じます。共通の処理は CatalogCardView。
 ''' </summary>
 Partial Public Class frmCatalogCard
 

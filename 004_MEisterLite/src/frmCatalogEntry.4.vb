@@ -1,6 +1,6 @@
 ''' <summary>
 ''' 旧形式の機器カタログ入力画面 (MainMenu / ToolBar) のイベント処理。新規カタログを入力します。
-''' 処理は frmCatalogCard と同じ CatalogCardView。
+''' 画面の処理は frmCatalogCard と同じで、共通の処理は CatalogCardView。
 ''' </summary>
 Partial Public Class frmCatalogEntry
 

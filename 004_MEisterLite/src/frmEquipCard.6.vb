@@ -283,6 +283,10 @@ Partial Public Class frmEquipCard
             .特定保守管理区分名 = cboEXMainteDiv.Text
             .管理部署コード = CInt(cboPost_Management.SelectedValue)
             .管理部署名 = cboPost_Management.Text
+            If .IsAddNew Then
+                .配備部署コード = .管理部署コード
+                .配備部署名 = .管理部署名
+            End If
             .メンテナンス担当者コード = If(cboMainteUser.SelectedIndex >= 0, CInt(cboMainteUser.SelectedValue), -99)
             .メンテナンス担当者名 = cboMainteUser.Text
             .現運転時間 = CLng(nudOperationTotal.Value)
@@ -553,10 +557,10 @@ Partial Public Class frmEquipCard
     End Sub
 
     ''' <summary>
-    ''' 新規の機器は、選んだ管理部署に配備する
+    ''' 使用中（貸出中）でない機器は、選んだ管理部署に配備する
     ''' </summary>
     Private Sub cboPost_Management_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cboPost_Management.SelectedIndexChanged
-        If Not _IsLoaded OrElse Not _EquipSource.IsAddNew OrElse cboPost_Management.SelectedIndex < 0 Then Exit Sub
+        If Not _IsLoaded OrElse _EquipSource.ステータス = enmステータス.使用中 OrElse cboPost_Management.SelectedIndex < 0 Then Exit Sub
         _EquipSource.配備部署コード = CInt(cboPost_Management.SelectedValue)
         _EquipSource.配備部署名 = cboPost_Management.Text
     End Sub

@@ -326,19 +326,12 @@ Public Class CardsTests
 
 #Region "issue 16: the card commands"
     <Fact>
-    Public Sub EquipCard_ManagementPost_IsWhereANewMachineIsDeployed()
-        Start()
+    Public Sub EquipCard_ManagementPost_MovesAMachineNotInUseThere()
+        Dim no As String = AddMachine()
         Seed("M_Post", "PostCode, PostName, SortOrder, FacilityCode", 88, "試験病棟", 88, 0)
-        Dim no As String = NewEquipNo()
-        WithDialogs(Sub() Equip.MEEntry_Show(Nothing, True),
+        WithDialogs(Sub() ShowInfo.EquipInfo_ByCode(no),
                     Sub(f)
-                        Dim card = TryCast(f, frmEquipCard)
-                        If card Is Nothing Then Return
-                        card.txtEquipCode.Text = no
-                        card.txtEquipName.Text = "病棟の機器"
-                        card.cboCategory.SelectedIndex = MEisterLite.Common.GetSelectIndexFromSelectedValue(card.cboCategory, "C8")
-                        card.cboCategorySub1.SelectedIndex = MEisterLite.Common.GetSelectIndexFromSelectedValue(card.cboCategorySub1, "s88")
-                        card.cboMaker.SelectedIndex = MEisterLite.Common.GetSelectIndexFromSelectedValue(card.cboMaker, MakerCode)
+                        Dim card = CType(f, frmEquipCard)
                         card.cboPost_Management.SelectedIndex = MEisterLite.Common.GetSelectIndexFromSelectedValue(card.cboPost_Management, 88)
                         card.btnSave.PerformClick()
                         If card.Visible Then card.Close()
@@ -350,13 +343,14 @@ Public Class CardsTests
     Public Sub EquipCard_AbandonLabel_PrintsTheDisposalOfTheMachine()
         Dim no As String = AddMachine()
         Seed("M_AbondonmentReason", "AbondonmentCode, AbondonmentReason", 88, "試験老朽化")
-        WithDialogs(Sub() StatusChange.StatusAbondon_Set(no, True),
+        Dim disposed = WithDialogs(Sub() StatusChange.StatusAbondon_Set(no, True),
                     Sub(f)
                         Dim card = CType(f, frmAbandonmentCard)
                         card.cboDivision.SelectedIndex = MEisterLite.Common.GetSelectIndexFromSelectedValue(card.cboDivision, 88)
                         card.btnSave.PerformClick()
                         card.Close()
                     End Sub)
+        Assert.Empty(disposed)
         Dim id As Long = ADO.GetLastHistoryID(no, enm履歴一覧.状態変更履歴)
         Dim label As String = Path.Combine(PATHInfo.SharedFolder, LabelManager.Constants.FOLDERNAME_ABANDON, id & ".txt")
         File.Delete(label)
@@ -366,11 +360,11 @@ Public Class CardsTests
         File.Copy(Path.Combine(bin, "LabelManager.LE.exe"), program, True)
         Environment.SetEnvironmentVariable("MONO_PATH", bin)
         Try
-            WithDialogs(Sub() ShowInfo.EquipInfo_ByCode(no),
-                        Sub(f)
-                            CType(f, frmEquipCard).btnAbandonLabel.PerformClick()
-                            f.Close()
-                        End Sub)
+            Assert.Empty(WithDialogs(Sub() ShowInfo.EquipInfo_ByCode(no),
+                                     Sub(f)
+                                         CType(f, frmEquipCard).btnAbandonLabel.PerformClick()
+                                         f.Close()
+                                     End Sub))
             For i As Integer = 1 To 300
                 If File.Exists(label) Then Exit For
                 Threading.Thread.Sleep(100)
@@ -406,11 +400,12 @@ Public Class CardsTests
     Public Sub EquipCard_StatusHistory_ListsTheMachinesStatusChanges()
         Dim no As String = AddMachine()
         Dim listed As Integer = -1
+        Dim card As frmEquipCard = Nothing
         WithDialogs(Sub() ShowInfo.EquipInfo_ByCode(no),
                     Sub(f)
                         If TypeOf f Is frmEquipCard Then
-                            CType(f, frmEquipCard).miBrowseStatusHistory.PerformClick()
-                            f.Close()
+                            card = CType(f, frmEquipCard)
+                            card.miBrowseStatusHistory.PerformClick()
                             Return
                         End If
                         Dim grids As New List(Of C1.Win.C1FlexGrid.C1FlexGrid)
@@ -424,6 +419,7 @@ Public Class CardsTests
                         walk(f)
                         listed = grids.Single().Rows.Count - grids.Single().Rows.Fixed
                         f.Close()
+                        card.Close()
                     End Sub)
         Dim rows As Integer = CInt(StartTests.Sql("SELECT count(*) FROM T_StatusHistory WHERE EquipCode = @p0", no))
         Assert.True(rows > 0)
@@ -453,9 +449,9 @@ Public Class CardsTests
                     Sub(f)
                         If TypeOf f Is frmCatalogCard Then
                             Dim card = CType(f, frmCatalogCard)
-                            card.cmnuComboBox.Show(card.cboMaker, Point.Empty)
+                            ' the right click on the combo box, which is where Mono sets the menu's SourceControl
+                            card.cmnuComboBox.GetType().GetMethod("SetSourceControl", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(card.cmnuComboBox, {card.cboMaker})
                             card.cmiAddNew.PerformClick()
-                            card.cmnuComboBox.Close()
                             selected = card.cboMaker.Text
                             card.Close()
                         ElseIf TypeOf f Is frmMM_Maker Then
@@ -479,6 +475,7 @@ Public Class CardsTests
                         frm.cboSource.SelectedIndex = frm.cboSource.Items.Count - 1
                         frm.cboUser.SelectedIndex = MEisterLite.Common.GetSelectIndexFromSelectedValue(frm.cboUser, 1)
                         frm.tsbSave.PerformClick()
+                        If frm.Visible Then frm.Close()
                     End Sub)
         Dim id As Long = CLng(StartTests.Sql("SELECT max(MaintenanceID) FROM T_Maintenance WHERE EquipCode = @p0", no))
         Dim open As Boolean
