@@ -362,7 +362,9 @@ Public Class CardsTests
         Try
             Assert.Empty(WithDialogs(Sub() ShowInfo.EquipInfo_ByCode(no),
                                      Sub(f)
-                                         CType(f, frmEquipCard).btnAbandonLabel.PerformClick()
+                                         Dim card = CType(f, frmEquipCard)
+                                         card.tabMain.SelectedTab = card.tbpAbondonInfo
+                                         card.btnAbandonLabel.PerformClick()
                                          f.Close()
                                      End Sub))
             For i As Integer = 1 To 300
