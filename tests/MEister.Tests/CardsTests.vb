@@ -402,25 +402,25 @@ Public Class CardsTests
     Public Sub EquipCard_StatusHistory_ListsTheMachinesStatusChanges()
         Dim no As String = AddMachine()
         Dim listed As Integer = -1
-        Dim card As frmEquipCard = Nothing
         WithDialogs(Sub() ShowInfo.EquipInfo_ByCode(no),
                     Sub(f)
-                        If TypeOf f Is frmEquipCard Then
-                            card = CType(f, frmEquipCard)
-                            card.miBrowseStatusHistory.PerformClick()
-                            Return
-                        End If
-                        Dim grids As New List(Of C1.Win.C1FlexGrid.C1FlexGrid)
-                        Dim walk As Action(Of Control) = Nothing
-                        walk = Sub(c)
-                                   If TypeOf c Is C1.Win.C1FlexGrid.C1FlexGrid Then grids.Add(CType(c, C1.Win.C1FlexGrid.C1FlexGrid))
-                                   For Each x As Control In c.Controls
-                                       walk(x)
-                                   Next
-                               End Sub
-                        walk(f)
-                        listed = grids.Single().Rows.Count - grids.Single().Rows.Fixed
-                        f.Close()
+                        Dim card = TryCast(f, frmEquipCard)
+                        If card Is Nothing Then Return
+                        Dim before As New List(Of Form)(Application.OpenForms.Cast(Of Form))
+                        card.miBrowseStatusHistory.PerformClick()
+                        For Each shown As Form In Application.OpenForms.Cast(Of Form).Except(before).ToList()
+                            Dim grids As New List(Of C1.Win.C1FlexGrid.C1FlexGrid)
+                            Dim walk As Action(Of Control) = Nothing
+                            walk = Sub(c)
+                                       If TypeOf c Is C1.Win.C1FlexGrid.C1FlexGrid Then grids.Add(CType(c, C1.Win.C1FlexGrid.C1FlexGrid))
+                                       For Each x As Control In c.Controls
+                                           walk(x)
+                                       Next
+                                   End Sub
+                            walk(shown)
+                            listed = grids.Single().Rows.Count - grids.Single().Rows.Fixed
+                            shown.Close()
+                        Next
                         card.Close()
                     End Sub)
         Dim rows As Integer = CInt(StartTests.Sql("SELECT count(*) FROM T_StatusHistory WHERE EquipCode = @p0", no))
@@ -434,10 +434,16 @@ Public Class CardsTests
         Definitions.GLOBALSETTINGSInfo.DeletePassword = "0000"
         Assert.Equal(0, Global.Configuration.ADO.GetGlobalSettings_Set())
         Dim result As DialogResult
+        Dim card As Form = Nothing
         MainMenuTests.Drive(Sub() result = ShowInfo.EquipInfo_ByCode(no),
-                            ("frmEquipCard", Sub(f) CType(f, frmEquipCard).btnDelete.PerformClick()),
+                            ("frmEquipCard", Sub(f)
+                                                 card = f
+                                                 CType(f, frmEquipCard).btnDelete.PerformClick()
+                                             End Sub),
                             ("MessageBoxForm", MainMenuTests.Yes), ("frmEnterPassword", MainMenuTests.Password("0000")),
                             ("MessageBoxForm", MainMenuTests.Yes), ("MessageBoxForm", MainMenuTests.OK))
+        ' the program leaves its modal card to the finalizer, which cannot dispose a form here
+        card.Dispose()
         Assert.Equal(DialogResult.Abort, result)
         Assert.Equal(0, CInt(StartTests.Sql("SELECT count(*) FROM M_Equipment WHERE EquipCode = @p0", no)))
     End Sub
@@ -481,13 +487,16 @@ Public Class CardsTests
                     End Sub)
         Dim id As Long = CLng(StartTests.Sql("SELECT max(MaintenanceID) FROM T_Maintenance WHERE EquipCode = @p0", no))
         Dim open As Boolean
+        Dim card As Form = Nothing
         MainMenuTests.Drive(Sub() History.MainteHistory_ShowDetail(id),
                             ("frmRepairCard", Sub(f)
+                                                  card = f
                                                   CType(f, frmRepairCard).tsbDelete.PerformClick()
                                                   open = f.Visible
                                                   f.Close()
                                               End Sub),
                             ("MessageBoxForm", Sub(f) MainMenuTests.Press(f, "No", "いいえ")))
+        card.Dispose()
         Assert.True(open)
         Assert.Equal(1, CInt(StartTests.Sql("SELECT count(*) FROM T_Maintenance WHERE MaintenanceID = @p0", id)))
     End Sub
