@@ -15,6 +15,7 @@ Public Class LedgerTests
     Private Shared _LoggedIn As Boolean
 
     Public Sub New()
+        Dispose()
         If Not _LoggedIn Then
             StartTests.StartUp()
             Assert.Equal(0, ADO.ChkLogin("admin", ""))

@@ -9,6 +9,19 @@ Imports Xunit
 ''' </summary>
 Public Class PeriodicCheckTests
 
+    Private Shared _LoggedIn As Boolean
+
+    Public Sub New()
+        For Each f In Application.OpenForms.Cast(Of Form)().ToList()
+            f.Dispose()
+        Next
+        If Not _LoggedIn Then
+            StartTests.StartUp()
+            Assert.Equal(0, ADO.ChkLogin("admin", ""))
+            _LoggedIn = True
+        End If
+    End Sub
+
     Private Shared Function Status(no As String) As Integer
         Return CInt(StartTests.Sql("SELECT StatusCode FROM M_Equipment WHERE EquipCode = @p0", no))
     End Function
