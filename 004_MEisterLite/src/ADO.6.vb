@@ -456,10 +456,10 @@ Partial Module ADO
                     temp.保守開始日 = Nothing
                     temp.保守終了日 = Nothing
                     temp.部品コード = ds.Tables(0).Rows(cnt).Item("PartsCode")
-                    temp.メーカ名 = ds.Tables(0).Rows(cnt).Item("MakerName")
-                    temp.仕入先名 = ds.Tables(0).Rows(cnt).Item("SupplierName")
+                    temp.メーカ名 = Common.DBNull2ZeroStr(ds.Tables(0).Rows(cnt).Item("MakerName"))
+                    temp.仕入先名 = Common.DBNull2ZeroStr(ds.Tables(0).Rows(cnt).Item("SupplierName"))
                     temp.部品名 = ds.Tables(0).Rows(cnt).Item("PartsName")
-                    temp.部品規格 = ds.Tables(0).Rows(cnt).Item("Spec")
+                    temp.部品規格 = Common.DBNull2ZeroStr(ds.Tables(0).Rows(cnt).Item("Spec"))
                     temp.数量 = 1
                     ' A null Price cannot convert to Double, so such a row raises here.
                     temp.単価 = CType(ds.Tables(0).Rows(cnt).Item("Price"), Double)

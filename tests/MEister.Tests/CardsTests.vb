@@ -18,15 +18,17 @@ Public Class CardsTests
 
     ''' <summary>The start's own set-up (behind the licence gate), then the masters a machine needs.</summary>
     Private Shared Sub Start()
-        If _Started Then Return
-        Definitions.Definitions_Load()
-        Definitions.RegInfo_Load()
-        Assert.Equal(0, ADO.DB_Connect())
-        ADO.GetAdditionalInfoCaption()
-        Global.Configuration.ADO.GetGlobalSettings_Get()
-        LOGINInfo.UserCode = 1
-        LOGINInfo.UserName = "管理者"
-        LOGINInfo.LoginName = "admin"
+        If Not _Started Then
+            Definitions.Definitions_Load()
+            Definitions.RegInfo_Load()
+            Assert.Equal(0, ADO.DB_Connect())
+            ADO.GetAdditionalInfoCaption()
+            Global.Configuration.ADO.GetGlobalSettings_Get()
+            LOGINInfo.UserCode = 1
+            LOGINInfo.UserName = "管理者"
+            LOGINInfo.LoginName = "admin"
+        End If
+        ' Every time: the backup and install tests restore medb in between.
         Seed("M_Category", "CategoryCode, CategoryName, CurrentSeqNo", "C8", "試験カテゴリ", 0)
         Seed("M_Category", "CategoryCode, CategoryName, CurrentSeqNo", "s88", "試験サブカテゴリ", 0)
         Seed("M_Maker", "MakerCode, MakerName, MakerKana, SortOrder", MakerCode, "試験メーカ", "シケンメーカ", 0)
