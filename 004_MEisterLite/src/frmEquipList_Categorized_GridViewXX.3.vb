@@ -294,9 +294,11 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
         ' Group node rows are not equipment rows and are skipped.
         If _CurrentFlexGrid.Rows(_CurrentFlexGrid.RowSel).IsNode Then Exit Sub
 
-        ' The list reloads only when the detail dialog returns OK, so a cancelled dialog keeps the
-        ' current rows and selection.
-        If ShowInfo.EquipInfo_ByCode(CStr(_CurrentFlexGrid.Item(_CurrentFlexGrid.RowSel, "管理コード"))) = DialogResult.OK Then fgList_Load()
+        ' The list reloads when the detail dialog saves (OK) or deletes (Abort) the machine, so a
+        ' cancelled dialog keeps the current rows and selection.
+        Select Case ShowInfo.EquipInfo_ByCode(CStr(_CurrentFlexGrid.Item(_CurrentFlexGrid.RowSel, "管理コード")))
+            Case DialogResult.OK, DialogResult.Abort : fgList_Load()
+        End Select
     End Sub
 
 #Region "ツールバーボタンクリックイベント"

@@ -113,9 +113,9 @@ Public Class frmEquipList_GridView_CatalogRelay
         Dim f As DialogResult
 
         f = ShowInfo.EquipInfo_ByCode(EquipCode)
-        ' Reload only on OK, so cancelling the details dialog keeps the current list and its
-        ' position.
-        If f = Windows.Forms.DialogResult.OK Then
+        ' Reload on OK (saved) or Abort (deleted), so cancelling the details dialog keeps the
+        ' current list and its position.
+        If f = Windows.Forms.DialogResult.OK OrElse f = Windows.Forms.DialogResult.Abort Then
             Call fgList_Load()
         End If
 

@@ -5,6 +5,9 @@ Public Class frmMenu
     Public Sub New()
         ' この呼び出しは、Windows フォーム デザイナで必要です。
         InitializeComponent()
+        ' Mono sized the window from ClientSize while Text was still empty and so left the caption
+        ' out, which then took the bottom margin; set again, it keeps the designer's client area.
+        Me.ClientSize = Me.ClientSize
 
         ' InitializeComponent() 呼び出しの後で初期化を追加します。
         With My.Settings

@@ -60,6 +60,10 @@ Public Class frmStart
     ' Mono sized the window from ClientSize while Text was still empty and so left the caption
     ' out, which then took the buttons' row; set again, it keeps the designer's client area.
     Me.ClientSize = Me.ClientSize
+    ' libgdiplus draws a line of text only in a box taller than the font's line, which the version
+    ' label is not; it grows upward by the difference.
+    Dim grow As Integer = Math.Max(0, Me.lblVersion.Font.Height + 1 - Me.lblVersion.Height)
+    Me.lblVersion.SetBounds(Me.lblVersion.Left, Me.lblVersion.Top - grow, Me.lblVersion.Width, Me.lblVersion.Height + grow)
     Me.lblVersion.Text = String.Format("Ver. {0} (build:{1})", Application.ProductVersion, My.Application.Info.Version)
 
     Me.lblMessage1.Text = "システム構成チェック"

@@ -200,7 +200,7 @@ Public Class ToolsTests
     End Sub
 
     <Fact>
-    Public Sub Ledger_Detail_OpensTheCardOfTheSelectedMachine()
+    Public Sub Ledger_Detail_OpensTheCardOfTheSelectedMachine_WhoseDeleteLeavesTheList()
         Dim no As String = AddMachine("台帳詳細機")
         Dim f = Ledger(1)
         SelectRow(LedgerGrid(f), "管理コード", no)
@@ -208,9 +208,11 @@ Public Class ToolsTests
         Drive(Sub() Click(f, "tsmiDetail_Show"),
               ("frmEquipCard", Sub(c)
                                    shown = DirectCast(c, frmEquipCard).EquipSource.管理No
-                                   c.Close()
-                               End Sub))
+                                   Click(c, "btnDelete")
+                               End Sub),
+              ("MessageBoxForm", Yes), ("frmEnterPassword", Password), ("MessageBoxForm", Yes), ("MessageBoxForm", Yes))
         Assert.Equal(no, shown)
+        Assert.DoesNotContain(no, Rows(LedgerGrid(f), "管理コード"))
     End Sub
 
     <Fact>
