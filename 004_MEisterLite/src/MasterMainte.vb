@@ -86,6 +86,14 @@ Module MasterMainte
                 ID = p.PostCode
                 card = p
 
+            Case Definitions.enmマスタ.ユーザマスタ
+                Dim p As New UserCard
+                p.Init()
+                p.IsAddNew = True
+                p.UserCode = CInt(ADO.GetNewKey(master, ""))
+                ID = p.UserCode
+                card = p
+
             ' These four classification masters share one generic card and one generic form, told
             ' apart only by SelectedMaster and the captions.
             Case Definitions.enmマスタ.品目分類, Definitions.enmマスタ.資産区分, Definitions.enmマスタ.クラス分類, Definitions.enmマスタ.特定保守区分
@@ -170,6 +178,15 @@ Module MasterMainte
                     ' Post codes are generated with CInt above but read back with CLng, so ID
                     ' holds a boxed Long for this master.
                     ID = CLng(.txtPostCode.Text)
+                    .Dispose()
+                End With
+
+            Case Definitions.enmマスタ.ユーザマスタ
+                Dim f As New frmMM_User
+                With f
+                    .CardSource = CType(card, UserCard)
+                    ord = .ShowDialog()
+                    ID = CInt(.txtUserCode.Text)
                     .Dispose()
                 End With
 

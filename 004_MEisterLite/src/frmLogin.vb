@@ -15,7 +15,7 @@ Public Class frmLogin
     ''' ログイン名とパスワードを照合し、一致すればメインメニューを開く
     ''' </summary>
     Private Sub btnOK_Click(sender As Object, e As EventArgs) Handles btnOK.Click
-        Select Case ADO.ChkLogin(txtLoginName.Text, txtPassword.Text)
+        Select Case ADO.ChkLogin(txtLoginName.Text, AldaDex.Common.Base.LegacyDecrypter.Encrypt(txtPassword.Text))
             Case 0
                 _LoginHistoryID = ADO.LoginHistory_Start()
                 txtPassword.Text = ""

@@ -84,6 +84,13 @@ Public Class frmMasterMainte_List
                     f.CardSource = c
                     ret = f.ShowDialog()
                 End Using
+            Case enmマスタ.ユーザマスタ
+                Dim c As New UserCard
+                ADO.GetData2Class(Cell(0), c, クラス名.User, Nothing)
+                Using f As New frmMM_User
+                    f.CardSource = c
+                    ret = f.ShowDialog()
+                End Using
             Case enmマスタ.サブカテゴリマスタ
                 Dim c As New CategoryCard
                 c.Init()

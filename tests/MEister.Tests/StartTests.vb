@@ -55,7 +55,7 @@ Public Class StartTests
     End Class
 
     ''' <summary>Logs in through frmLogin and returns the main menu it opened.</summary>
-    Private Shared Function LogIn(form As frmLogin, name As String, password As String) As frmMainMenu
+    Friend Shared Function LogIn(form As frmLogin, name As String, password As String) As frmMainMenu
         form.txtLoginName.Text = name
         form.txtPassword.Text = password
         AppDefinitions.GfrmMain = Nothing
@@ -64,7 +64,7 @@ Public Class StartTests
         Return AppDefinitions.GfrmMain
     End Function
 
-    Private Shared Sub LogOff(menu As frmMainMenu)
+    Friend Shared Sub LogOff(menu As frmMainMenu)
         Using New MessageBoxAnswer(DialogResult.Yes)
             menu.tsmiLogOff.PerformClick()
         End Using
@@ -75,6 +75,21 @@ Public Class StartTests
         menu.mcboEquipNo.Text = equipNo
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(menu.mcboEquipNo, {New KeyEventArgs(Keys.Enter)})
         Application.DoEvents()
+    End Sub
+
+    ''' <summary>start_user (制限ユーザ, post 1, password pw), saved through the user card as the master list's 新規追加 opens it.</summary>
+    Private Shared Sub AddUser()
+        Dim card As New UserCard
+        card.Init()
+        card.IsAddNew = True
+        card.UserCode = CInt(ADO.GetNewKey(Definitions.enmマスタ.ユーザマスタ, ""))
+        Using f As New frmMM_User With {.CardSource = card}
+            f.Show()
+            f.txtUserName.Text = "一般" : f.txtLoginID.Text = "start_user" : f.txtPassword.Text = "pw"
+            f.cboAuthority.SelectedIndex = MEisterLite.Common.GetSelectIndexFromSelectedValue(f.cboAuthority, 3)
+            f.cboPost.SelectedIndex = MEisterLite.Common.GetSelectIndexFromSelectedValue(f.cboPost, 1)
+            f.cmdOK.PerformClick()
+        End Using
     End Sub
 
     ''' <summary>A machine saved through ADO.UpdateEquip, as the equipment card saves one.</summary>
@@ -155,7 +170,7 @@ Public Class StartTests
     Public Sub Login_WrongPasswordOrUnknownName_ShowsItsMessage()
         WithLogin(
             Sub(form)
-                Sql("INSERT INTO M_User (UserCode, UserName, LoginName, Password, AuthorityCode, PostCode) VALUES (901, '一般', 'start_user', 'pw', 3, 1)")
+                AddUser()
                 Using answer As New MessageBoxAnswer(DialogResult.OK)
                     Assert.Null(LogIn(form, "start_user", "wrong"))
                     Assert.Null(LogIn(form, "nobody", ""))
@@ -171,7 +186,7 @@ Public Class StartTests
             Sub(form)
                 AddMachine("990001", "輸液ポンプ", Definitions.enmステータス.待機中)
                 AddMachine("990002", "古い輸液ポンプ", Definitions.enmステータス.廃棄済)
-                Sql("INSERT INTO M_User (UserCode, UserName, LoginName, Password, AuthorityCode, PostCode) VALUES (901, '一般', 'start_user', 'pw', 3, 1)")
+                AddUser()
 
                 Dim menu = LogIn(form, "admin", "")
                 TypeIn(menu, "990001")

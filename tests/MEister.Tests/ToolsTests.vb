@@ -665,6 +665,35 @@ Public Class ToolsTests
     End Sub
 
     <Fact>
+    Public Sub ToolsMenu_MasterList_AddsAndEditsAUser_WhoThenLogsIn()
+        Dim login As String = "u" & _Tag
+        Dim list = MasterList("ユーザ")
+        Drive(Sub() Click(list, "cmdAddNew"),
+              ("frmMM_User", Sub(f)
+                                 Field(Of TextBox)(f, "txtUserName").Text = "試験ユーザ"
+                                 Field(Of TextBox)(f, "txtLoginID").Text = login
+                                 Field(Of TextBox)(f, "txtPassword").Text = "pw"
+                                 Choose(Field(Of ComboBox)(f, "cboAuthority"), 2)
+                                 Click(f, "cmdOK")
+                             End Sub))
+        Dim code As Object = StartTests.Sql("SELECT UserCode FROM M_User WHERE LoginName = @p0", login)
+        SelectRow(Member(Of C1FlexGrid)(list, "fgList"), "ユーザコード", CStr(code))
+        Drive(Sub() Click(list, "cmdEdit"),
+              ("frmMM_User", Sub(f)
+                                 Field(Of TextBox)(f, "txtUserName").Text = "改名ユーザ"
+                                 Click(f, "cmdOK")
+                             End Sub))
+        Assert.Equal("改名ユーザ", StartTests.Sql("SELECT UserName FROM M_User WHERE UserCode = @p0", code))
+        Using form As New frmLogin
+            form.Show()
+            Dim menu = StartTests.LogIn(form, login, "pw")
+            Assert.Equal(login, Definitions.LOGINInfo.LoginName)
+            StartTests.LogOff(menu)
+        End Using
+        Assert.Equal(0, ADO.ChkLogin("admin", ""))
+    End Sub
+
+    <Fact>
     Public Sub ToolsMenu_MasterList_AddsAndEditsAModel()
         Dim maker As Object = Nothing
         Drive(Sub() MasterMainte.AddNew_ShowDialog(Definitions.enmマスタ.メーカマスタ, maker),
