@@ -205,12 +205,16 @@ Public Class ToolsTests
         Dim f = Ledger(1)
         SelectRow(LedgerGrid(f), "管理コード", no)
         Dim shown As String = Nothing
+        Dim card As Form = Nothing
         Drive(Sub() Click(f, "tsmiDetail_Show"),
               ("frmEquipCard", Sub(c)
+                                   card = c
                                    shown = DirectCast(c, frmEquipCard).EquipSource.管理No
                                    Click(c, "btnDelete")
                                End Sub),
               ("MessageBoxForm", Yes), ("frmEnterPassword", Password), ("MessageBoxForm", Yes), ("MessageBoxForm", Yes))
+        ' the program leaves its modal card to the finalizer, which cannot dispose a form here
+        card.Dispose()
         Assert.Equal(no, shown)
         Assert.DoesNotContain(no, Rows(LedgerGrid(f), "管理コード"))
     End Sub
