@@ -100,7 +100,8 @@ Module CatalogCardView
         If cbo.SelectedIndex < 0 AndAlso cbo.Items.Count > 0 Then cbo.SelectedIndex = 0
     End Sub
 
-    Private Sub IntervalRow_Delete(sender As Object, e As EventArgs)
+    ''' <summary>点検間隔の行の削除ボタン: その行 (ボタンの親のパネル) を除きます。</summary>
+    Public Sub IntervalRow_Delete(sender As Object, e As EventArgs)
         Dim pnl As Control = CType(sender, Control).Parent
         pnl.Parent.Controls.Remove(pnl)
     End Sub

@@ -619,17 +619,13 @@ Partial Public Class frmEquipCard
         Dim cbo As New ComboBox With {.Bounds = cboDescription0.Bounds, .DropDownStyle = ComboBoxStyle.DropDownList}
         Dim dtp As New DateTimePicker With {.Bounds = dtpNextCheck0.Bounds, .Format = dtpNextCheck0.Format, .CustomFormat = dtpNextCheck0.CustomFormat, .Value = If(nextDate > dtpNextCheck0.MinDate, nextDate, Today)}
         Dim del As New Button With {.Bounds = cmdInterval_Delete0.Bounds, .Text = cmdInterval_Delete0.Text}
-        AddHandler del.Click, AddressOf IntervalRow_Delete
+        AddHandler del.Click, AddressOf CatalogCardView.IntervalRow_Delete
         pnl.Controls.AddRange(New Control() {nud, cbo, dtp, del,
                               New Label With {.Bounds = lblDescriptionA0.Bounds, .Text = lblDescriptionA0.Text},
                               New Label With {.Bounds = lblDescriptionB0.Bounds, .Text = lblDescriptionB0.Text}})
         pnlIntervalParent.Controls.Add(pnl)
         ADO.GetMaster2Combo(cbo, マスタテーブル.定点検次回予定メモ, False, True)
         Combo_Select(cbo, memoID)
-    End Sub
-
-    Private Sub IntervalRow_Delete(ByVal sender As Object, ByVal e As EventArgs)
-        pnlIntervalParent.Controls.Remove(CType(sender, Control).Parent)
     End Sub
 
     ''' <summary>

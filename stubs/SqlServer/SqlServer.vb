@@ -844,10 +844,11 @@ Class Session
                 File.WriteAllText(bak, "-- files: " & If(files, name & " D, " & name & "_log L") & vbLf & File.ReadAllText(bak))
             Case Else
                 If Not File.Exists(bak) Then Throw New TdsError(3201, "Cannot open backup device '" & bak & "'. Operating system error 2(The system cannot find the file specified.).")
+                Dim files As String = LogicalFiles(bak)
                 If w = "RESTORE FILELISTONLY" Then
                     Dim r As New Result
                     For Each n In {"LogicalName", "PhysicalName", "Type"} : r.Cols.Add(New Col With {.Name = n, .T = &HE7, .Len = 520}) : Next
-                    For Each f In If(LogicalFiles(bak), "").Split(","c, StringSplitOptions.RemoveEmptyEntries)
+                    For Each f In If(files, "").Split(","c, StringSplitOptions.RemoveEmptyEntries)
                         Dim nt = f.Trim().Split(" "c)
                         r.Rows.Add({nt(0), Path.Combine(DataDir, nt(0) & If(nt(1) = "L", ".ldf", ".mdf")), nt(1)})
                     Next
@@ -857,7 +858,7 @@ Class Session
                 AdminSql("DROP DATABASE IF EXISTS " & q & " WITH (FORCE)")
                 AdminSql("CREATE DATABASE " & q & " TEMPLATE template0 ENCODING 'UTF8' LOCALE 'C.UTF-8'")
                 Tool("psql", "-X", "-q", "-v", "ON_ERROR_STOP=1", "-1", "-d", name, "-f", bak)
-                If LogicalFiles(bak) IsNot Nothing Then AdminSql("COMMENT ON DATABASE " & q & " IS '" & LogicalFiles(bak).Replace("'", "''") & "'")
+                If files IsNot Nothing Then AdminSql("COMMENT ON DATABASE " & q & " IS '" & files.Replace("'", "''") & "'")
         End Select
         Done(If(rpc, &HFF, &HFD), 1, 0, 0)
     End Sub
