@@ -214,10 +214,6 @@ Partial Public Class frmEquipCard
         lblNextCheckA.Text = If(nudCheckCycleA.Value = 0, "", Format(nudLastCheckA.Value + nudCheckCycleA.Value, "#,##0"))
     End Sub
 
-    Private Function Price(ByVal t As String) As Double
-        Return Val(t.Replace("\", "").Replace("¥", "").Replace(",", ""))
-    End Function
-
     ''' <summary>
     ''' 入力項目のチェック。誤りがあればメッセージを表示して False
     ''' </summary>

@@ -95,7 +95,7 @@ Partial Public Class frmPeriodicCheckCard_A
             .点検開始日 = CDate(startStr)
             .点検完了フラグ = (endStr <> "")
             .点検終了日 = If(.点検完了フラグ, CDate(endStr), Nothing)
-            .保守費用 = Val(txtCost.Text.Replace("\", "").Replace("¥", "").Replace(",", ""))
+            .保守費用 = CatalogCardView.Price(txtCost.Text)
             .定期点検履歴備考 = txtMemo.Text
             .評価 = If(optOK.Checked, enmEvaluation.OK, If(optNG.Checked, enmEvaluation.NG, enmEvaluation.None))
             .使用部品 = RequiredParts.CodeList(lvParts)

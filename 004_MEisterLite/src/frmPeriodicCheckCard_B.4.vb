@@ -102,7 +102,7 @@ Partial Public Class frmPeriodicCheckCard_B
                 .次回点検年月日 = Nothing
             End If
             If Not IsNothing(cboPeriodicCheckInterval.SelectedValue) Then .定期点検区分ID = CInt(cboPeriodicCheckInterval.SelectedValue)
-            .保守費用 = Val(txtCost.Text.Replace("\", "").Replace("¥", "").Replace(",", ""))
+            .保守費用 = CatalogCardView.Price(txtCost.Text)
             .定期点検履歴備考 = txtMemo.Text
             .評価 = If(optOK.Checked, enmEvaluation.OK, If(optNG.Checked, enmEvaluation.NG, enmEvaluation.None))
             .使用部品 = RequiredParts.CodeList(lvParts)
