@@ -94,12 +94,12 @@ Public Class CardsTests
         Return messages
     End Function
 
-    ''' <summary>An unused 管理No of six characters, as the card expects.</summary>
+    ''' <summary>An unused 管理No of six characters, as the card expects, below the top of the range, which the card's own numbering (EquipNo_Last + 1) would overrun.</summary>
     Private Shared Function NewEquipNo() As String
         Dim rnd As New Random()
         Dim no As String
         Do
-            no = "C" & rnd.Next(0, 100000).ToString("00000")
+            no = "C" & rnd.Next(0, 90000).ToString("00000")
         Loop While Equip.IsExist(no)
         Return no
     End Function

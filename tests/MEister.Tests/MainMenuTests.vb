@@ -50,10 +50,12 @@ Public Class MainMenuTests
         Dim m As New MEMachine
         m.Init()
         m.IsAddNew = True
-        ' Machine codes are six characters (frmMainMenu pads or cuts what is scanned to six).
+        ' Machine codes are six characters (frmMainMenu pads or cuts what is scanned to six). The
+        ' saved code becomes EquipNo_Last, so it stays below the top of the range, which the card's
+        ' own numbering (last + 1) would overrun.
         Dim rnd As New Random
         Do
-            m.管理No = "M" & rnd.Next(100000).ToString("00000")
+            m.管理No = "M" & rnd.Next(90000).ToString("00000")
         Loop While ADO.IsExistCode_Equipment(m.管理No)
         m.機器名称 = "メニュー試験機"
         m.カテゴリコード = "T001"
