@@ -170,9 +170,12 @@ Public Class F_Confirm
             Threading.Thread.Sleep(50)
 
             ' This check skips entries already moved through a duplicate match. File.Move throws
-            ' an IOException if the new name already exists.
+            ' an IOException if the new name already exists, and such a file keeps its name.
             If IO.File.Exists(kvp.Key) Then
-                IO.File.Move(kvp.Key, kvp.Value)
+                Try
+                    IO.File.Move(kvp.Key, kvp.Value)
+                Catch ex As IO.IOException
+                End Try
             End If
 
             pbFiles.Value += 1
