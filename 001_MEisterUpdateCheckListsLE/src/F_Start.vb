@@ -144,7 +144,7 @@ Public Class F_Start
 
         Const KeyName As String = "SOFTWARE\AldaDex\MEisterLE\Server\Database"
 
-        Dim regkey As RegistryKey
+        Dim regkey As RegistryKey = Nothing
         Dim result As String
 
         Try
@@ -155,10 +155,11 @@ Public Class F_Start
             ' A missing value makes GetValue return Nothing, so ToString throws; the catch
             ' below turns that into a Nothing result instead of an empty string.
             result = regkey.GetValue(ValueName).ToString()
-            regkey.Close()
 
         Catch ex As NullReferenceException
             result = Nothing
+        Finally
+            If regkey IsNot Nothing Then regkey.Close()
         End Try
 
         Return result
