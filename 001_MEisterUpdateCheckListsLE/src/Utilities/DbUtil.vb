@@ -13,8 +13,12 @@ Friend Class DbUtil
     Friend Shared Function GenerateConnection(server As String, userId As String,
                                               password As String, database As String) As SqlConnection
 
-        Dim connectionString As String = String.Format("Server={0};Database={1};User Id={2};Password={3};",
-                                                       server, database, userId, password)
+        Dim builder As New SqlConnectionStringBuilder()
+        builder.DataSource = If(server, String.Empty)
+        builder.InitialCatalog = If(database, String.Empty)
+        builder.UserID = If(userId, String.Empty)
+        builder.Password = If(password, String.Empty)
+        Dim connectionString As String = builder.ConnectionString
         Return New SqlConnection(connectionString)
 
     End Function
