@@ -104,6 +104,7 @@ Public Module REG
 
       Return Value
     Catch ex As NullReferenceException
+      If SubKey IsNot Nothing Then SubKey.Close()
       Return Nothing
     End Try
   End Function
@@ -188,6 +189,7 @@ Public Class SortInfo
       Serialize = -1
     Finally
       xs = Nothing
+      If fs IsNot Nothing Then fs.Close()
       fs = Nothing
     End Try
   End Function
@@ -218,6 +220,7 @@ Public Class SortInfo
       Deserialize = -1
     Finally
       xs = Nothing
+      If fs IsNot Nothing Then fs.Close()
       fs = Nothing
     End Try
   End Function
@@ -274,6 +277,7 @@ Public Module XML
       Return -1
     Finally
       xs = Nothing
+      If fs IsNot Nothing Then fs.Close()
       fs = Nothing
     End Try
   End Function
@@ -311,6 +315,7 @@ Public Module XML
       Return -1
     Finally
       xs = Nothing
+      If fs IsNot Nothing Then fs.Close()
       fs = Nothing
     End Try
   End Function
@@ -319,7 +324,7 @@ Public Module XML
     TW.WriteLine("<?xml version=""1.0""?>")
     TW.WriteLine("<Bootlog xmlns:xsd=""http://www.w3.org/2001/XMLSchema"" xmlns:xsi=""http://www.w3.org/2001/XMLSchema-instance"">")
     ' StartupPath has no trailing separator, so one is appended.
-    TW.WriteLine("  <StartupDir>" & Application.StartupPath & "\" & "</StartupDir>")
+    TW.WriteLine("  <StartupDir>" & System.Security.SecurityElement.Escape(Application.StartupPath & "\") & "</StartupDir>")
     TW.WriteLine("  <FirstBoot>" & Format(Now(), "yyyy/MM/dd HH:mm:ss") & "</FirstBoot>")
     TW.WriteLine("</Bootlog>")
     TW.Flush()
