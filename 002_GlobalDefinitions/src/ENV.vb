@@ -133,6 +133,7 @@ Public Module ENV
         Continue For
       End If
       Dim name As Object = regkApp.GetValue("DisplayName")
+      regkApp.Close()
       If IsNothing(name) Then
         Continue For
       End If
