@@ -75,6 +75,13 @@ Public Class EnvironmentSetting
   '
   Public Sub Data_Load()
 
+    _Server_MEDB = DBInfo.Server
+    _DataBase_MEDB = DBInfo.DataBase
+    ' The settings file keeps the login encrypted, as Data_Update writes it.
+    _UID_MEDB = LegacyDecrypter.Encrypt(DBInfo.UID)
+    _PWD_MEDB = LegacyDecrypter.Encrypt(DBInfo.PWD)
+    _AuthorizationMode = DBInfo.AuthorizationMode
+
     ' The SPD credentials are copied as DBInfo holds them. Data_Update passes them through
     ' LegacyDecrypter.Encrypt only when writing them out.
     _Server_SPDDB = DBInfo.SPDServer
