@@ -18,7 +18,12 @@ Public Class PictureBoxForAnimationGif
     ''' Gifアニメーション
     ''' </summary>
     Public Sub ImageSet()
+        Dim oldImage As Image = Me.Image
         Me.Image = Nothing
+        If oldImage IsNot Nothing Then
+            ImageAnimator.StopAnimate(oldImage, New EventHandler(AddressOf Image_FrameChanged))
+            oldImage.Dispose()
+        End If
     End Sub
 
     ''' <summary>
