@@ -128,7 +128,9 @@ Public Class SelectAnswerBox
     End Sub
 
     Public Sub New(ByVal titleValue As String, ByVal promptValue As String, ByVal icon As SelectAnswerBoxIcons)
-        Me.New(titleValue, promptValue)
+        Me.New()
+        Me.Title = titleValue
+        Me.Prompt = promptValue
         Me.SelectAnswerBoxIcon = icon
     End Sub
 
