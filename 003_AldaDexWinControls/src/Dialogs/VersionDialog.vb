@@ -129,7 +129,12 @@ Namespace Dialogs
             '------------------------------
             '　ファイル情報
             '------------------------------
-            Dim fInfo As New FileInfo(asm.GetFiles()(0).Name)
+            Dim files As FileStream() = asm.GetFiles()
+            Dim fileName As String = files(0).Name
+            For Each fs As FileStream In files
+                fs.Close()
+            Next
+            Dim fInfo As New FileInfo(fileName)
 
             sb = New System.Text.StringBuilder
             sb.Length = 0
@@ -138,7 +143,7 @@ Namespace Dialogs
             sb.AppendFormat("ファイル名:{0}", "").AppendLine()
             ' The first file returned by GetFiles supplies the name here and all file details
             ' below.
-            sb.AppendFormat("{0}", asm.GetFiles()(0).Name).AppendLine()
+            sb.AppendFormat("{0}", fileName).AppendLine()
             sb.AppendLine()
 
             sb.AppendFormat("サイズ:{0}", "").AppendLine()
@@ -184,7 +189,7 @@ Namespace Dialogs
             Dim strs As String() = versionString.Split(New Char() {"."c})
 
             Dim tmp As String = String.Empty
-            For count As Integer = 0 To strs.Count - 1
+            For count As Integer = 0 To Math.Min(strs.Length, 4) - 1
 
                 Dim val As String = strs(count)
 
@@ -203,6 +208,8 @@ Namespace Dialogs
             ' If no leading part is numeric, the version shows as "0.0".
             If String.IsNullOrEmpty(tmp) Then
                 Return GetVersionString(New Version("0.0.0.0"))
+            ElseIf Not tmp.Contains(".") Then
+                Return GetVersionString(New Version(tmp & ".0"))
             Else
                 Return GetVersionString(New Version(tmp))
             End If
