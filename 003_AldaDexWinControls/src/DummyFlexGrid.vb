@@ -54,7 +54,7 @@ Public Class DummyFlexGrid
 			Return CBool(Me.FlexGridBase1.AllowDragging)
 		End Get
 		Set(value As Boolean)
-			Me.FlexGridBase1.AllowDragging = CType(CInt(value), C1.Win.C1FlexGrid.AllowDraggingEnum)
+			Me.FlexGridBase1.AllowDragging = CType(Convert.ToInt32(value), C1.Win.C1FlexGrid.AllowDraggingEnum)
 		End Set
 	End Property
 
@@ -81,7 +81,7 @@ Public Class DummyFlexGrid
 			Return CBool(Me.FlexGridBase1.AllowFreezing)
 		End Get
 		Set(value As Boolean)
-			Me.FlexGridBase1.AllowFreezing = CType(CInt(value), C1.Win.C1FlexGrid.AllowFreezingEnum)
+			Me.FlexGridBase1.AllowFreezing = CType(Convert.ToInt32(value), C1.Win.C1FlexGrid.AllowFreezingEnum)
 		End Set
 	End Property
 
@@ -90,7 +90,7 @@ Public Class DummyFlexGrid
 			Return CBool(Me.FlexGridBase1.AllowMerging)
 		End Get
 		Set(value As Boolean)
-			Me.FlexGridBase1.AllowMerging = CType(CInt(value), C1.Win.C1FlexGrid.AllowMergingEnum)
+			Me.FlexGridBase1.AllowMerging = CType(Convert.ToInt32(value), C1.Win.C1FlexGrid.AllowMergingEnum)
 		End Set
 	End Property
 
@@ -101,7 +101,7 @@ Public Class DummyFlexGrid
 		End Get
 		Set(value As Boolean)
 			' Fixed-cell merging uses the same enum as AllowMerging.
-			Me.FlexGridBase1.AllowMergingFixed = CType(CInt(value), C1.Win.C1FlexGrid.AllowMergingEnum)
+			Me.FlexGridBase1.AllowMergingFixed = CType(Convert.ToInt32(value), C1.Win.C1FlexGrid.AllowMergingEnum)
 		End Set
 	End Property
 
@@ -111,7 +111,7 @@ Public Class DummyFlexGrid
 			Return CBool(Me.FlexGridBase1.AllowResizing)
 		End Get
 		Set(value As Boolean)
-			Me.FlexGridBase1.AllowResizing = CType(CInt(value), C1.Win.C1FlexGrid.AllowResizingEnum)
+			Me.FlexGridBase1.AllowResizing = CType(Convert.ToInt32(value), C1.Win.C1FlexGrid.AllowResizingEnum)
 		End Set
 	End Property
 
@@ -121,7 +121,7 @@ Public Class DummyFlexGrid
 			Return CBool(Me.FlexGridBase1.AllowSorting)
 		End Get
 		Set(value As Boolean)
-			Me.FlexGridBase1.AllowSorting = CType(CInt(value), C1.Win.C1FlexGrid.AllowSortingEnum)
+			Me.FlexGridBase1.AllowSorting = CType(Convert.ToInt32(value), C1.Win.C1FlexGrid.AllowSortingEnum)
 		End Set
 	End Property
 
@@ -221,9 +221,10 @@ Public Class DummyFlexGrid
 	''' </summary>
 	Public Overrides Property BindingContext() As System.Windows.Forms.BindingContext
 		Get
-			Return Me.FlexGridBase1.BindingContext
+			Return MyBase.BindingContext
 		End Get
 		Set(value As System.Windows.Forms.BindingContext)
+			MyBase.BindingContext = value
 			Me.FlexGridBase1.BindingContext = value
 		End Set
 	End Property
