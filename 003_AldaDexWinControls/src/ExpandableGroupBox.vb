@@ -168,9 +168,9 @@ Partial Public Class ExpandableGroupBox
         Me._Expanding = True
         RaiseEvent BeforeExpand(Me, New EventArgs)
 
-        ' Needs a parent. Suspending its layout lets siblings reflow once, after the height
+        ' When there is a parent, suspending its layout lets siblings reflow once, after the height
         ' change.
-        Me.Parent.SuspendLayout()
+        If Me.Parent IsNot Nothing Then Me.Parent.SuspendLayout()
         Me.SuspendLayout()
 
         Me.Height = _ExpandedHeight
@@ -180,7 +180,7 @@ Partial Public Class ExpandableGroupBox
         Me._IsExpanded = True
 
         Me.ResumeLayout(False)
-        Me.Parent.ResumeLayout()
+        If Me.Parent IsNot Nothing Then Me.Parent.ResumeLayout()
 
         RaiseEvent AfterExpanded(Me, New EventArgs())
         Me.Update()
@@ -194,16 +194,16 @@ Partial Public Class ExpandableGroupBox
         Me._Collapsing = True
         RaiseEvent BeforeCollapse(Me, New EventArgs)
 
-        Me.Parent.SuspendLayout()
+        If Me.Parent IsNot Nothing Then Me.Parent.SuspendLayout()
         Me.SuspendLayout()
         ' Captured before shrinking so Expand returns to the last height, including resizes made
         ' while expanded.
-        Me._ExpandedHeight = Me.Height
+        If Me._IsExpanded Then Me._ExpandedHeight = Me.Height
         Me.Height = Me._CollapsedHeight
         Me.ExpandButton.Image = New Bitmap(Me.ExpandButton.Size.Width, Me.ExpandButton.Size.Height)
         Me._IsExpanded = False
         Me.ResumeLayout(False)
-        Me.Parent.ResumeLayout()
+        If Me.Parent IsNot Nothing Then Me.Parent.ResumeLayout()
         RaiseEvent AfterCollapsed(Me, New EventArgs)
         Me.Update()
 
@@ -223,21 +223,17 @@ Partial Public Class ExpandableGroupBox
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
         Dim _textSize As Size = TextRenderer.MeasureText(Me.Text, Me.Font)
 
-        Dim bounds As Rectangle = e.ClipRectangle
+        Dim bounds As Rectangle = Me.ClientRectangle
         ' The border starts half a text height down so its top line runs through the caption. Text
         ' 16 px high moves it 8 px.
         bounds.Y += _textSize.Height / 2
         bounds.Height -= _textSize.Height / 2
         '# Paint GroupBor
-        Dim p As New Pen(New SolidBrush(Me._BorderColor))
+        Dim p As New Pen(Me._BorderColor)
         Dim minX As Integer = bounds.X
         Dim maxX As Integer = bounds.X + bounds.Width - 1
         Dim minY As Integer = bounds.Y
         Dim maxY As Integer = bounds.Y + bounds.Height - 2
-
-        ' Goes through the property, so every paint also raises BorderStyleChanged and replaces a
-        ' caller's value.
-        Me.BorderStyle = Windows.Forms.ButtonBorderStyle.None
 
         '# Hooks for problematic top border
         If (Me.Top < 0) Then minY = minY + Me.Top
@@ -249,7 +245,7 @@ Partial Public Class ExpandableGroupBox
         e.Graphics.DrawLine(p, New Point(maxX, minY), New Point(maxX, maxY))
 
         ' Offset is how far the box sits above its parent, e.g. Top = -4 gives 4. The bottom line
-        ' is drawn only when the clipped height plus offset equals Height - 9.
+        ' is drawn only when the border height plus offset equals Height - 9.
         Dim offset As Integer
         If (Me.Top < 0) Then
             offset = Me.Top * (-1)
@@ -263,11 +259,14 @@ Partial Public Class ExpandableGroupBox
         End If
 
 
+        p.Dispose()
         Me.Update()
     End Sub
 
     Protected Sub ExpandButton_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles ExpandButton.Paint
+        Dim oldImage As Image = Me.ExpandButton.Image
         Me.ExpandButton.Image = Nothing
+        If oldImage IsNot Nothing Then oldImage.Dispose()
         Dim ExpandRectangle As Rectangle = New Rectangle(Me.ExpandButton.Location, Me.ExpandButton.Size)
 
         '# Paint Expand or Collepse button
@@ -283,14 +282,18 @@ Partial Public Class ExpandableGroupBox
             pt1 = New Point(ExpandRectangle.X + 9 - 1, ExpandRectangle.Y)
             pt2 = New Point(pt1.X, ExpandRectangle.Y + 9)
             pt3 = New Point(pt2.X - 9, pt2.Y)
-            e.Graphics.FillPolygon(New SolidBrush(_MarkerColor), New Point() {pt1, pt2, pt3})
+            Using markerBrush As New SolidBrush(_MarkerColor)
+                e.Graphics.FillPolygon(markerBrush, New Point() {pt1, pt2, pt3})
+            End Using
         Else
             ' Collapsed gives an outlined right-pointing triangle. X 6 + 6.363 rounds to 12 and Y
             ' (2 + 12.726) / 2 rounds to 7, so the points are (6,2), (12,7), (6,14).
             pt1 = New Point(ExpandRectangle.X + offset, ExpandRectangle.Y)
             pt2 = New Point(pt1.X + 6.363, (pt1.Y + 12.726) / 2)
             pt3 = New Point(pt1.X, pt2.Y * 2)
-            e.Graphics.DrawPolygon(New Pen(New SolidBrush(_MarkerColor), penWide), New Point() {pt1, pt2, pt3})
+            Using markerPen As New Pen(_MarkerColor, penWide)
+                e.Graphics.DrawPolygon(markerPen, New Point() {pt1, pt2, pt3})
+            End Using
         End If
 
         ' The caption uses the same 6 px threshold as the top border line.
@@ -309,8 +312,12 @@ Partial Public Class ExpandableGroupBox
             Using captionGraphics As Graphics = Me.CreateGraphics()
 
                 ' The back-color fill hides the top border line behind the text.
-                captionGraphics.FillRectangle(New SolidBrush(_CaptionBackColor), bounds)
-                captionGraphics.DrawString(Me.Text, Me.Font, New SolidBrush(_CaptionForeColor), bounds)
+                Using backBrush As New SolidBrush(_CaptionBackColor)
+                    captionGraphics.FillRectangle(backBrush, bounds)
+                End Using
+                Using foreBrush As New SolidBrush(_CaptionForeColor)
+                    captionGraphics.DrawString(Me.Text, Me.Font, foreBrush, bounds)
+                End Using
 
             End Using
 
