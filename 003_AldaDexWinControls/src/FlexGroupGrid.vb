@@ -456,7 +456,7 @@ Partial Public Class FlexGroupGrid
     <DesignerSerializationVisibility(DesignerSerializationVisibility.Hidden)> _
     Public ReadOnly Property StyleGroupArea() As CellStyle
         Get
-            Return _styleGroup
+            Return _styleEmpty
         End Get
     End Property
 
@@ -990,13 +990,16 @@ Partial Public Class FlexGroupGrid
                     _flex.Sort(col.Sort, col.Index)
                     RaiseEvent AfterSort(_flex, New SortColEventArgs(col.Index, col.Sort))
                     Return
-                Else
-                    RaiseEvent AfterSort(_flex, New SortColEventArgs(col.Index, col.Sort))
                 End If
 
             End If
 
         Else
+
+            If _dragCanceled Then
+                Me.Invalidate()
+                Return
+            End If
 
             If _insGroup Then
 
@@ -1279,6 +1282,9 @@ Partial Public Class FlexGroupGrid
             ' treats as a sort toggle.
             If (MouseButtons And MouseButtons.Left) = 0 AndAlso Me.Visible Then
                 Me.Visible = False
+                If Not _dragging Then
+                    _owner._flex_BeforeSort(_owner, New SortColEventArgs(_column.Index, SortFlags.None))
+                End If
                 _owner.FinishDragging(_column, _dragging)
             End If
         End Sub
@@ -1520,6 +1526,8 @@ Partial Public Class FlexGroupGrid
             Cursor.Current = Cursors.WaitCursor
 
             pd = Nothing
+            flex = Nothing
+            Try
             If asWindowsFormsApplication Then
                 pd = New AldaDex.Win.Controls.Forms.ProgressDialog("処理中...")
                 pd.MarqueeAnimationSpeed = 10
@@ -1536,7 +1544,7 @@ Partial Public Class FlexGroupGrid
                 pd.Message = "グリッドをエクスポートしています..."
             End If
 
-            Select Case ext
+            Select Case ext.ToLowerInvariant()
                 Case ".xls"
                     If IsNothing(ps) Then
                         If CInt(flags) = -1 Then
@@ -1583,15 +1591,24 @@ Partial Public Class FlexGroupGrid
                 Case Else
                     Cursor.Current = Cursors.Default
                     MessageBox.Show("指定されたフォーマットにはエクスポートできません。", "データのエクスポート", MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                    Return
 
             End Select
 
+            Catch ex As Exception
+                Cursor.Current = Cursors.Default
+                MessageBox.Show(ex.Message, "データのエクスポート", MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                Return
+            Finally
             ' Closes the temporary host form made in GenerateDummyGrid.
-            flex.FindForm().Close()
+            If Not IsNothing(flex) AndAlso Not IsNothing(flex.FindForm()) Then
+                flex.FindForm().Close()
+            End If
 
             If Not IsNothing(pd) Then
                 pd.Close()
             End If
+            End Try
 
             Cursor.Current = Cursors.Default
 
@@ -1683,7 +1700,7 @@ Partial Public Class FlexGroupGrid
                     ff.Refresh()
                 End If
             Next
-            flex.Cols.Fixed = -1
+            flex.Cols.Fixed = 0
 
             If ForDebug Then
 
