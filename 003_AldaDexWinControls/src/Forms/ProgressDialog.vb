@@ -114,5 +114,12 @@ Friend Class ProgressDialog
         _timer.Enabled = True
         _timer.Start()
     End Sub
+
+    ''' <summary>
+    ''' The timer is released however the dialog closes: on OperationDone or by the caller's Close.
+    ''' </summary>
+    Private Sub ProgressDialog_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
+        _timer.Dispose()
+    End Sub
 End Class
 End Namespace
