@@ -94,7 +94,9 @@ Public Class MarqueeLabel
             ' Drawing goes straight to the control's surface, outside OnPaint, and each tick
             ' clears it first.
             g.Clear(Me.BackColor)
-            g.DrawString(Me.Text, Me.Font, New SolidBrush(Me.ForeColor), _pos.X, _pos.Y)
+            Using b As New SolidBrush(Me.ForeColor)
+                g.DrawString(Me.Text, Me.Font, b, _pos.X, _pos.Y)
+            End Using
             Select Case _ScrollDirection
                 Case ScrollDirectionEnum.Left
                     _pos.X -= _ScrollAmount
