@@ -23,8 +23,8 @@ Public Class MultiColumnComboBox
         End Get
         Set(ByVal value As String)
             ' Value is a semicolon list of widths in characters, one per column. The text is
-            ' stored before validation, so a rejected value stays in FieldsWidth while the
-            ' drawn widths keep their earlier sizes.
+            ' stored before validation, so a rejected value stays in FieldsWidth and its
+            ' non-numeric entries get the default width.
             _FieldsWidth = value
 
             Dim widths() As String
@@ -35,7 +35,7 @@ Public Class MultiColumnComboBox
                 If twd <> "" AndAlso IsNumeric(twd) = False Then
                     MessageBox.Show("各項目の長さは数字で指定し、;(セミコロン) で区切られている必要があります。",
                         Me.Name, MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    Return
+                    Exit For
                 End If
             Next
 
@@ -46,13 +46,15 @@ Public Class MultiColumnComboBox
                 ' Missing or empty entries use 10 characters. With "5;;20" and four columns
                 ' the widths are 5, 10, 20 and 10.
                 If (widths.Length - 1) >= i AndAlso IsNumeric(widths(i)) Then
-                    w = Integer.Parse(widths(i))
+                    w = CInt(widths(i))
                 Else
                     w = 10
                 End If
                 ' Each width is the size of that many '#' characters in the current Font. A
                 ' later Font change does not re-measure them.
-                _DrawWidth(i) = CreateGraphics().MeasureString(StrDup(w, "#"), Font)
+                Using g As Graphics = CreateGraphics()
+                    _DrawWidth(i) = g.MeasureString(StrDup(w, "#"), Font)
+                End Using
             Next i
 
             '// 余白
@@ -156,7 +158,7 @@ Public Class MultiColumnComboBox
             ' Suggestions come from every row of the underlying table, so a DataView's filter
             ' does not narrow them.
             For i As Integer = 0 To tbl.Rows.Count - 1
-                ac.Add(tbl.Rows(i).Item(Me.DisplayMember))
+                ac.Add(tbl.Rows(i).Item(Me.DisplayMember).ToString())
             Next
             Me.AutoCompleteCustomSource = ac
         End If
@@ -186,12 +188,12 @@ Public Class MultiColumnComboBox
             rect = New Rectangle(e.Bounds.X, e.Bounds.Y, upGetHabaTotal(), e.Bounds.Height)
             If Me.Enabled = True Then
                 If (e.State And DrawItemState.Selected) <> 0 Then
-                    e.Graphics.FillRectangle(New SolidBrush(System.Drawing.SystemColors.Highlight), rect)
+                    e.Graphics.FillRectangle(System.Drawing.SystemBrushes.Highlight, rect)
                 Else
-                    e.Graphics.FillRectangle(New SolidBrush(System.Drawing.SystemColors.Window), rect)
+                    e.Graphics.FillRectangle(System.Drawing.SystemBrushes.Window, rect)
                 End If
             Else
-                e.Graphics.FillRectangle(New SolidBrush(System.Drawing.SystemColors.Control), rect)
+                e.Graphics.FillRectangle(System.Drawing.SystemBrushes.Control, rect)
             End If
 
             If e.Index > -1 Then
@@ -218,24 +220,24 @@ Public Class MultiColumnComboBox
                         ' is drawn.
                         If Me.DroppedDown = True Then
                             If (e.State And DrawItemState.Selected) <> 0 Then
-                                e.Graphics.DrawString(str, e.Font, New SolidBrush(System.Drawing.SystemColors.HighlightText), re)
+                                e.Graphics.DrawString(str, e.Font, System.Drawing.SystemBrushes.HighlightText, re)
                             Else
-                                e.Graphics.DrawString(str, e.Font, New SolidBrush(System.Drawing.SystemColors.ControlText), re)
+                                e.Graphics.DrawString(str, e.Font, System.Drawing.SystemBrushes.ControlText, re)
                             End If
-                            e.Graphics.DrawLine(New Pen(CType(System.Drawing.SystemColors.ControlDark, System.Drawing.Color)), CSng(boxes(i)), CSng(e.Bounds.Top), CSng(boxes(i)), CSng(e.Bounds.Bottom))
+                            e.Graphics.DrawLine(System.Drawing.SystemPens.ControlDark, CSng(boxes(i)), CSng(e.Bounds.Top), CSng(boxes(i)), CSng(e.Bounds.Bottom))
                         Else
                             If i = 0 Then
                                 If (e.State And DrawItemState.Selected) <> 0 Then
-                                    e.Graphics.DrawString(str, e.Font, New SolidBrush(System.Drawing.SystemColors.HighlightText), re)
+                                    e.Graphics.DrawString(str, e.Font, System.Drawing.SystemBrushes.HighlightText, re)
                                 Else
-                                    e.Graphics.DrawString(str, e.Font, New SolidBrush(System.Drawing.SystemColors.ControlText), re)
+                                    e.Graphics.DrawString(str, e.Font, System.Drawing.SystemBrushes.ControlText, re)
                                 End If
                             End If
                         End If
                     End If
                 Next
             Else
-                e.Graphics.DrawString("", e.Font, New SolidBrush(System.Drawing.SystemColors.ControlText), rect)
+                e.Graphics.DrawString("", e.Font, System.Drawing.SystemBrushes.ControlText, rect)
             End If
         Catch ex As Exception
             ' Drawing errors are shown in a message box with the stack trace instead of being
