@@ -31,6 +31,7 @@ Public Class PasswordTextBox
         Me.Height = txtBG.Height
         txtPassword.AcceptsReturn = False
         txtPassword.AcceptsTab = False
+        Me.AllowShowPlaneText = False
     End Sub
 #Region " Public Properties "
 
@@ -68,10 +69,11 @@ Public Class PasswordTextBox
 
     Public Overrides Property BackColor() As System.Drawing.Color
         Get
-            Return txtBG.BackColor
+            Return MyBase.BackColor
         End Get
         Set(ByVal Value As System.Drawing.Color)
             txtBG.BackColor = Value
+            MyBase.BackColor = Value
         End Set
     End Property
 
@@ -101,10 +103,11 @@ Public Class PasswordTextBox
 
     Public Overrides Property ForeColor() As System.Drawing.Color
         Get
-            Return txtBG.ForeColor
+            Return MyBase.ForeColor
         End Get
         Set(ByVal Value As System.Drawing.Color)
             txtBG.ForeColor = Value
+            MyBase.ForeColor = Value
         End Set
     End Property
 
@@ -217,9 +220,11 @@ Public Class PasswordTextBox
             Using g As System.Drawing.Graphics = txtPassword.CreateGraphics
                 Using sf As New StringFormat
                     sf.LineAlignment = StringAlignment.Near
-                    g.DrawString(_WaterMarkText, Font, _
-                                 New SolidBrush(_WaterMarkColor), _
-                                 txtPassword.ClientRectangle, sf)
+                    Using br As New SolidBrush(_WaterMarkColor)
+                        g.DrawString(_WaterMarkText, Font, _
+                                     br, _
+                                     txtPassword.ClientRectangle, sf)
+                    End Using
                 End Using
             End Using
         End If
