@@ -50,15 +50,15 @@ Public Class VisualTabControl
     ''' 描画処理
     ''' </summary>
     Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
-        ' Paint handlers run here, before the full background fill below, so anything they draw is
-        ' painted over.
+        'TabControlの背景を描画（これは再描画の乱れをなくすため）
+        e.Graphics.FillRectangle(SystemBrushes.Control, Me.ClientRectangle)
+        ' Paint handlers run here, after the full background fill above, so the fill does not
+        ' cover what they draw.
         MyBase.OnPaint(e)
 
         ' Any exception while painting is swallowed, which can leave the control partly drawn with
         ' no error reported.
         Try
-            'TabControlの背景を描画（これは再描画の乱れをなくすため）
-            e.Graphics.FillRectangle(SystemBrushes.Control, Me.ClientRectangle)
             'TabPageがないときは、これ以上描画しない
             If TabPages.Count = 0 Then
                 Exit Sub
@@ -176,6 +176,7 @@ Public Class VisualTabControl
                 Next
             Else
                 '透過色の問題なし
+                ControlPaint.DrawBorder3D(e.Graphics, pageRect, Border3DStyle.Raised)
 
                 Dim i As Integer
                 For i = 0 To TabPages.Count - 1
@@ -197,6 +198,8 @@ Public Class VisualTabControl
                     '描き込むためのImageオブジェクトを作成する
                     Dim bmp As Bitmap = New Bitmap(tabImageSize.Width, tabImageSize.Height)
                     Dim g As Graphics = Graphics.FromImage(bmp)
+                    ControlPaint.DrawBorder3D(g, New Rectangle(0, 0, bmp.Width, bmp.Height), Border3DStyle.Raised)
+                    g.Dispose()
                     Dim sf As StringFormat = New StringFormat()
                     sf.Alignment = StringAlignment.Center
                     sf.LineAlignment = StringAlignment.Center
@@ -207,6 +210,13 @@ Public Class VisualTabControl
                         New RectangleF(0, 0, bmp.Width, bmp.Height), sf)
                     bg.Dispose()
                     sf.Dispose()
+                    If Me.Alignment = TabAlignment.Left Then
+                        bmp.RotateFlip(RotateFlipType.Rotate270FlipNone)
+                    ElseIf Me.Alignment = TabAlignment.Right Then
+                        bmp.RotateFlip(RotateFlipType.Rotate90FlipNone)
+                    End If
+                    e.Graphics.DrawImage(bmp, tabRect.X, tabRect.Y, _
+                        bmp.Width, bmp.Height)
                     bmp.Dispose()
                 Next
 
