@@ -58,7 +58,9 @@ Public Class WaterMarkedTextBox
                         ' Near puts the hint at the top of the client area instead of centring it
                         ' vertically.
                         sf.LineAlignment = StringAlignment.Near
-                        g.DrawString(_WaterMarkText, Me.Font, New SolidBrush(Me._WaterMarkColor), Me.ClientRectangle, sf)
+                        Using br As SolidBrush = New SolidBrush(Me._WaterMarkColor)
+                            g.DrawString(_WaterMarkText, Me.Font, br, Me.ClientRectangle, sf)
+                        End Using
                     End Using
                 End Using
             End If
