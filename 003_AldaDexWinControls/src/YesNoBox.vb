@@ -115,10 +115,9 @@ Public Class YesNoBox
             Return optYes.Text
         End Get
         Set(ByVal value As String)
-            ' This goes through Text so the size is adjusted. A caption containing the delimiter
-            ' is split again: Yes "A|B" with No "C" gives Text "A|B|C", so Yes becomes "A" and No
-            ' becomes "B".
-            Me.Text = String.Concat(value, _TextDelimiterChar.ToString, optNo.Text)
+            ' The caption is set directly so that a delimiter in it is kept, and the size is adjusted.
+            optYes.Text = value
+            AdjustSize()
         End Set
     End Property
 
@@ -131,7 +130,8 @@ Public Class YesNoBox
             Return optNo.Text
         End Get
         Set(ByVal value As String)
-            Me.Text = String.Concat(optYes.Text, _TextDelimiterChar.ToString, value)
+            optNo.Text = value
+            AdjustSize()
         End Set
     End Property
 
@@ -148,9 +148,9 @@ Public Class YesNoBox
             ' Without a delimiter, the whole value becomes the Yes caption and the No caption is
             ' cleared.
             If value.IndexOf(_TextDelimiterChar) >= 0 Then
-                ' Only the first two pieces are kept, so "A|B|C" sets Yes to "A" and No to "B".
-                optYes.Text = value.Split(_TextDelimiterChar)(0)
-                optNo.Text = value.Split(_TextDelimiterChar)(1)
+                ' The value is split at the first delimiter, so "A|B|C" sets Yes to "A" and No to "B|C".
+                optYes.Text = value.Substring(0, value.IndexOf(_TextDelimiterChar))
+                optNo.Text = value.Substring(value.IndexOf(_TextDelimiterChar) + 1)
             Else
                 optYes.Text = value
                 optNo.Text = String.Empty
@@ -183,6 +183,7 @@ Public Class YesNoBox
         Me.Controls.Add(optDummy)
         optDummy.Location = New Point(-100, -100)
         optDummy.Visible = False
+        AddHandler optDummy.CheckedChanged, AddressOf optDummy_CheckedChanged
 
         optYes.AutoSize = True
         optNo.AutoSize = True
@@ -197,6 +198,19 @@ Public Class YesNoBox
     '全てのRadioボタンを未チェック状態にするためのダミー（無理矢理）
     Private optDummy As RadioButton
 
+    Private _LastCheckedValue As CheckedValueEnum
+
+    Private Sub RaiseIfCheckedValueChanged(ByVal changed As RadioButton)
+        If changed.Checked AndAlso CheckedValue <> _LastCheckedValue Then
+            _LastCheckedValue = CheckedValue
+            RaiseEvent CheckedValueChanged(Me, New EventArgs)
+        End If
+    End Sub
+
+    Private Sub optDummy_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs)
+        RaiseIfCheckedValueChanged(optDummy)
+    End Sub
+
 
 #Region "Confirmed -------- ラジオボタンの状態変化をコントロール ユーザーに通知するイベントハンドラ --------"
 
@@ -209,28 +223,22 @@ Public Class YesNoBox
 
     Private Sub optYes_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
             Handles optYes.CheckedChanged
-        ' The event is raised only for the button last pressed with the mouse, so one click raises
-        ' it once, not once for each button that changes. Until the first press
-        ' _CurrentCheckedOption is 0, which is YES.
-        If _CurrentCheckedOption = CheckedOption.YES Then
-            RaiseEvent CheckedValueChanged(Me, New EventArgs)
-        End If
+        ' The event is raised only for the button that becomes checked, so one change raises
+        ' it once, not once for each button that changes.
+        RaiseIfCheckedValueChanged(optYes)
     End Sub
 
     ''' <summary>
     ''' optYesラジオボタンがクリックされた場合に、クリックされたオプションボタンを更新します。
     ''' </summary>
     Private Sub optYes_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles optYes.MouseDown
-        ' Only MouseDown updates this, so a change made by keyboard or in code is reported
-        ' according to the last button pressed with the mouse.
+        ' Only MouseDown updates this.
         _CurrentCheckedOption = CheckedOption.YES
     End Sub
 
 
     Private Sub optNo_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optNo.CheckedChanged
-        If _CurrentCheckedOption = CheckedOption.NO Then
-            RaiseEvent CheckedValueChanged(Me, New EventArgs)
-        End If
+        RaiseIfCheckedValueChanged(optNo)
     End Sub
 
     ''' <summary>
@@ -241,8 +249,7 @@ Public Class YesNoBox
     End Sub
 
     ''' <summary>
-    ''' Clearing the value raises CheckedValueChanged only if the button being unchecked was the
-    ''' last one pressed.
+    ''' Clearing the value raises CheckedValueChanged only if Yes or No was checked.
     ''' </summary>
     Public Sub Reset()
         CheckedValue = CheckedValueEnum.NotChecked
