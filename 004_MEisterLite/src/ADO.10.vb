@@ -429,10 +429,10 @@ Partial Module ADO
                                  , Definitions.enm貸出記録の状態遷移.EndAndNewStart_and_Again
                                 '貸出レコードの返却済更新と新規貸出レコードの作成
                                 Dim pID As Long = GetLastRentHistoryID(pEquip.管理No)
-                                ' With no earlier loan record there is nothing to close. Exit
-                                ' Select also skips creating the new record for
-                                ' EndAndNewStart_and_Again.
-                                If pID = -1 Then
+                                ' With no earlier loan record there is nothing to close, so
+                                ' Return stops here and EndAndNewStart_and_Again only creates
+                                ' the new record.
+                                If pID = -1 And enmRentTransition = Definitions.enm貸出記録の状態遷移.Return Then
                                     Exit Select
                                 End If
 
@@ -446,9 +446,9 @@ Partial Module ADO
                                     .ReturnedFlag = 1
                                     .Memo = ""
                                 End With
-                                pResult = UpdateHistory(pID, pParamTo, Definitions.enm履歴一覧.Rental)
+                                If pID <> -1 Then pResult = UpdateHistory(pID, pParamTo, Definitions.enm履歴一覧.Rental)
 
-                                ' The new loan record is added only after the previous one has
+                                ' The new loan record is added only after any previous one has
                                 ' been marked returned. Return on its own only closes the record.
                                 If enmRentTransition = Definitions.enm貸出記録の状態遷移.EndAndNewStart_and_Again Then
                                     Dim pParam As New Params_RentHistory
