@@ -191,6 +191,9 @@ Partial Module ADO
             If (BeforeStatus = enmステータス.ステータス_休止中) And (AfterStatus = enmステータス.ステータス_稼働中) Then
                 'Before が 休止中 から　After が　稼働中　へのステータス変更
                 OutputValue = GetOperationTime(EquipCode, DateOfStatusStart)
+                If OutputValue = -1 Then
+                    Return -1
+                End If
                 ' Operation time is computed from the status history up to DateOfStatusStart
                 ' before SP_SetStatus records this change, so the new change is not yet part of
                 ' it.
@@ -409,12 +412,14 @@ Partial Module ADO
             End If
             Return returnCode
         Catch sqex As SqlException
-            ' Neither handler returns a value, so after a logged exception the function returns
-            ' the default 0, the same value as zero rows updated.
+            ' Both handlers return -1 after logging, so an exception is not mistaken for zero
+            ' rows updated.
             [Error].AppendLogFile(System.Reflection.MethodInfo.GetCurrentMethod().Name & " (SQLError)", Err.Number, Err.Description, sqex.StackTrace, True)
+            Return -1
         Catch ex As Exception
             [Error].AppendLogFile(System.Reflection.MethodInfo.GetCurrentMethod().Name, Err.Number, Err.Description, ex.StackTrace, True)
             Debugger.Break()
+            Return -1
         Finally
 
             If Not (IsNothing(Command)) Then
@@ -427,7 +432,7 @@ Partial Module ADO
 
     ''' <summary>
     ''' Reads the operation time of a device up to BaseDatetime from
-    ''' SP_GetOperationTimeFromStatusHistory. Returns -1 after logging a SqlException.
+    ''' SP_GetOperationTimeFromStatusHistory. Returns -1 after logging any exception.
     ''' </summary>
     Public Function GetOperationTime(ByVal EquipCode As String, ByVal BaseDatetime As DateTime) As Long
         Dim Command As SqlCommand
@@ -471,7 +476,7 @@ Partial Module ADO
                 result_RetVal = .ExecuteNonQuery()                                    'SP実行
             End With
             ' A NULL output cannot convert to Long. The resulting exception goes to the general
-            ' handler, which returns the default 0 instead of -1.
+            ' handler, which logs it and returns -1.
             Dim result As Long = Param3.Value
 
 
@@ -480,7 +485,9 @@ Partial Module ADO
             [Error].AppendLogFile(System.Reflection.MethodInfo.GetCurrentMethod().Name & " (SQLError)", Err.Number, Err.Description, sqex.StackTrace, True)
             Return -1
         Catch ex As Exception
+            [Error].AppendLogFile(System.Reflection.MethodInfo.GetCurrentMethod().Name, Err.Number, Err.Description, ex.StackTrace, True)
             Debugger.Break()
+            Return -1
         Finally
             If Command IsNot Nothing Then
                 Command.Dispose()
