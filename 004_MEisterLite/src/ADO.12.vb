@@ -110,7 +110,6 @@ Partial Module ADO
 			ReturnID = -1
 		Catch ex As Exception
 			AppendLogFile(MethodBase.GetCurrentMethod.Name, Err.Number, Err.Description, ex.StackTrace, True)
-			Stop
 			ReturnID = -1
 		End Try
 
