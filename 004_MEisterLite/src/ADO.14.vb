@@ -21,18 +21,21 @@ Partial Module ADO
                                         ByVal pParts As String) As Integer
 
         Dim mSql As String
+        Dim mTrans As SqlTransaction = Nothing
         Dim mComm As New SqlCommand
         Dim rtn As Integer
 
         Try
             ' GdbCONN is shared and is left open after return.
             If Not GdbCONN.State = ConnectionState.Open Then GdbCONN.Open()
+            mTrans = GdbCONN.BeginTransaction()
 
             With mComm
-                ' The earlier list is removed before any part code is parsed, so a later failure
-                ' leaves it cleared.
+                ' The earlier list is removed before any part code is parsed; a later failure
+                ' rolls the removal back.
                 .CommandText = "EXEC SP_Clear_Maintenance_Parts " & _
                                pMaintenanceID.ToString
+                .Transaction = mTrans
                 .CommandType = CommandType.Text
                 .Connection = GdbCONN
                 rtn = .ExecuteNonQuery
@@ -46,7 +49,7 @@ Partial Module ADO
 
             If Not IsNothing(pParts) And pParts <> "" Then
                 ' Every element must pass CLng. An input such as "5,,9", or any non-number,
-                ' throws, is logged and returns -1 after the old list has already been cleared.
+                ' throws, is logged and returns -1, and the clear is rolled back.
                 Dim mParts() As String = Split(pParts, ",")
                 Dim i, lb, ub As Integer
                 lb = LBound(mParts)
@@ -68,6 +71,7 @@ Partial Module ADO
                            pMaintenanceID & ", '" & mPart(i) & "')"
                     With mComm
                         .CommandText = mSql
+                        .Transaction = mTrans
                         .CommandType = CommandType.Text
                         .Connection = GdbCONN
                         .ExecuteNonQuery()
@@ -80,6 +84,7 @@ Partial Module ADO
                 mComm = New SqlCommand
                 With mComm
                     .CommandText = mSql
+                    .Transaction = mTrans
                     .CommandType = CommandType.StoredProcedure
                     .Connection = GdbCONN
                     ' From here the result is this procedure's row count, which replaces the
@@ -90,6 +95,7 @@ Partial Module ADO
             Else
 
             End If
+            mTrans.Commit()
 
         Catch eSQL As SqlException
             AppError.AppendLogFile(GetCurrentMethod.Name & " (SQLError)", _
@@ -103,8 +109,10 @@ Partial Module ADO
                               Err.Description, _
                               ex.StackTrace, True)
             rtn = -1
-            Stop
+            If System.Diagnostics.Debugger.IsAttached Then Stop
         Finally
+            If mTrans IsNot Nothing AndAlso mTrans.Connection IsNot Nothing Then mTrans.Rollback()
+            If mTrans IsNot Nothing Then mTrans.Dispose()
             ' This disposes the last command created. Earlier ones were disposed inside their With
             ' blocks.
             mComm.Dispose()
