@@ -12,7 +12,7 @@ Partial Module ADO
         ' when nothing matches, so the method returns -1 for no history and -2 on error.
         SqlString = "SELECT Max(RentID) AS RentID"
         SqlString &= vbCrLf + "	FROM T_RentHistory"
-        SqlString &= vbCrLf + "	WHERE T_RentHistory.DateOfRent ="
+        SqlString &= vbCrLf + "	WHERE T_RentHistory.EquipCode = @EquipCode AND T_RentHistory.DateOfRent ="
         SqlString &= vbCrLf + "		("
         SqlString &= vbCrLf + "		SELECT Max(T_RentHistory.DateOfRent)"
         SqlString &= vbCrLf + "		FROM T_RentHistory"
@@ -92,10 +92,11 @@ Partial Module ADO
                 ' CatalogCode. The loop below then re-inserts every row, so an update replaces the
                 ' whole set for that key.
                 If IsDBNull(IntervalInfos.Rows(0).Item(1)) = False Then
-                    DeletePeriodicCheckInterval_ByEquipNo(IntervalInfos.Rows(0).Item(1))
+                    RetValue = DeletePeriodicCheckInterval_ByEquipNo(IntervalInfos.Rows(0).Item(1))
                 Else
-                    DeletePeriodicCheckInterval_ByCatalogCode(IntervalInfos.Rows(0).Item(2))
+                    RetValue = DeletePeriodicCheckInterval_ByCatalogCode(IntervalInfos.Rows(0).Item(2))
                 End If
+                If RetValue <> 0 Then Return RetValue
             End If
 
             SqlString = "SP_AddNew_PeriodicCheckInterval"
@@ -312,7 +313,9 @@ Partial Module ADO
             RetValue = GetData2Class(EquipNo, ウィル, クラス名.None, Nothing)
 
             '新規履歴ID(シーケンシャル番号)の設定
-            Dim NewHistID As Long = GetLastDailyCheckID() + 1
+            Dim LastHistID As Long = GetLastDailyCheckID()
+            If LastHistID < 0 Then Return -1
+            Dim NewHistID As Long = LastHistID + 1
 
             'T_DailyCheckレコードの追加（新規履歴ID,管理対象機器コード,ステータスコード,点検日,点検者,備考,前回作業日時,異常判断を設定)
             SqlStr = "INSERT INTO T_DailyCheck("
@@ -514,7 +517,9 @@ Partial Module ADO
             '   履歴がない場合でも履歴ファイル削除済み扱いとする
             Return -9
         Finally
-            ADm.Dispose()
+            If IsNothing(ADm) = False Then
+                ADm.Dispose()
+            End If
         End Try
     End Function
 
