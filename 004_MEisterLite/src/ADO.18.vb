@@ -86,7 +86,7 @@ Partial Module ADO
         Catch ex As Exception
 
             Call AppendLogFile(System.Reflection.MethodBase.GetCurrentMethod.Name, Err.Number, Err.Description, ex.StackTrace, True)
-            Stop
+            If System.Diagnostics.Debugger.IsAttached Then Stop
 
         Finally
 
@@ -369,11 +369,13 @@ Partial Module ADO
 
                     Dim SQLCommand = "DELETE FROM M_CategoryColor WHERE CategoryCode = @CategoryCode"
 
+                    tmpComm.Dispose()
                     tmpComm = New SqlClient.SqlCommand
                     tmpComm.CommandType = CommandType.Text
                     tmpComm.CommandText = SQLCommand
                     tmpComm.Parameters.AddWithValue("@CategoryCode", key.ToString)
                     tmpComm.Connection = GdbCONN
+                    If Not IsNothing(GdbTX) Then tmpComm.Transaction = GdbTX
 
                     tmpComm.ExecuteNonQuery()
 
@@ -390,7 +392,7 @@ Partial Module ADO
 
             Call AppendLogFile(System.Reflection.MethodBase.GetCurrentMethod.Name, Err.Number, Err.Description, ex.StackTrace, True)
             DeleteMaster = -1
-            Stop
+            If System.Diagnostics.Debugger.IsAttached Then Stop
 
         Finally
 
