@@ -272,6 +272,7 @@ Partial Module ADO
             ' the first column of each row.
             intResult = GetData2Class(DS.Tables(0).Rows(i).Item(0), cls, クラス名.機器マスタ, Nothing)
             intResult = EquipInfo_UpdateByCatalogInfo(cls, params, UpdateFields, dtPeriodicCheckInterval)
+            Dim intEquipResult As Integer = intResult
             If UpdateFields.AdditionalInfo1 Then
                 ' Custom field values are saved here, after EquipInfo_UpdateByCatalogInfo has
                 ' already called UpdateEquip for this device with the captions only.
@@ -339,8 +340,9 @@ Partial Module ADO
 
             ' intResult holds only the last call made for this device. That is the last selected
             ' custom field, or EquipInfo_UpdateByCatalogInfo when none is selected. A device
-            ' counts as updated when that last step returned 0, even if an earlier step failed.
-            If intResult = 0 Then intCount += 1
+            ' counts as updated when its main update and that last step both returned 0, even if
+            ' an earlier custom field failed.
+            If intResult = 0 AndAlso intEquipResult = 0 Then intCount += 1
         Next
 
         Return intCount
@@ -422,10 +424,11 @@ Partial Module ADO
 
 
                         ' The intervals are written before UpdateEquip runs, so they stay saved
-                        ' even if the device update fails. This result is not checked; the
-                        ' method's return value comes from UpdateEquip alone.
+                        ' even if the device update fails. A failed result returns -1 before
+                        ' UpdateEquip is reached.
                         Dim intResult As Integer = _
                             UpdatePeriodicCheckInterval(_dt, False, True)
+                        If intResult <> 0 Then Return -1
                     End If
             End If
                 If UpdateFields.Pict = True Then .機器画像パス = CatalogInfo.PictPath
