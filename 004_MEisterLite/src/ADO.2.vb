@@ -227,6 +227,7 @@ Partial Friend Module ADO
             'SELECTの実行
             _dad = New SqlDataAdapter(strSQL, GdbCONN)
             _dad.SelectCommand.Parameters.AddWithValue("@Key", objKey)
+            If IsNothing(GdbTX) = False Then _dad.SelectCommand.Transaction = GdbTX
 
             'データの取得
             With _dad
@@ -331,6 +332,7 @@ Partial Friend Module ADO
             'SELECTの実行
             _dad = New SqlDataAdapter(strSQL, GdbCONN)
             _dad.SelectCommand.Parameters.AddWithValue("@Value", Value)
+            If IsNothing(GdbTX) = False Then _dad.SelectCommand.Transaction = GdbTX
 
             'データの取得
             With _dad
