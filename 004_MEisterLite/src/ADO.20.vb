@@ -8,6 +8,7 @@ Partial Friend Module ADO
     ''' <summary>
     ''' Returns the lowest positive code missing from the table's code column, or one past the
     ''' highest when the codes run 1 to n with no gap. The Long result comes back boxed as Object.
+    ''' After a logged error it is -1, as GetNewKey gives.
     ''' </summary>
     Public Function GetKeyCode(ByVal enmTable As マスタテーブル, ByVal TableName As String) As Object
         Dim sSQL As String
@@ -103,14 +104,14 @@ Partial Friend Module ADO
 
         Catch ex As SqlException
             Call [Error].AppendLogFile(MethodBase.GetCurrentMethod.Name & " (SQLError)", Err.Number, Err.Description, ex.StackTrace, True)
+            Return -1
         Catch ex As Exception
             Call [Error].AppendLogFile(MethodBase.GetCurrentMethod.Name, Err.Number, Err.Description, ex.StackTrace, True)
-            Stop
+            Return -1
         Finally
             daList.Dispose()
         End Try
-        ' After a logged error this is whatever the scan had reached, or 0 if the failure came
-        ' before scanning.
+        ' A logged error returns -1, so this is reached only after a completed scan.
         Return lngKeyCode
     End Function
 
