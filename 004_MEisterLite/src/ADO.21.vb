@@ -23,6 +23,7 @@ Partial Module ADO
         Dim procName As String
         Dim cmd As SqlCommand = Nothing
         Dim ret As Integer
+        Dim succeeded As Boolean = False
         Try
             ' The command runs on the shared Definitions.GdbCONN connection. It is opened here
             ' only when it is not already open, and this method never closes it, so later calls
@@ -783,6 +784,7 @@ Partial Module ADO
             ' procedure turns off row counts with SET NOCOUNT ON, it returns -1 even on success,
             ' which is the same value this method uses for failure.
             ret = cmd.ExecuteNonQuery()
+            succeeded = True
 
         Catch ex As SqlException
             ' Inside a Catch block VB fills Err from the caught exception, so Err.Number and
@@ -798,7 +800,7 @@ Partial Module ADO
             ret = -1
             ' Only non-SQL failures, such as a failed DirectCast or Integer.Parse, stop in an
             ' attached debugger. SQL errors are logged and return -1 without stopping.
-            System.Diagnostics.Debugger.Break()
+            If System.Diagnostics.Debugger.IsAttached Then System.Diagnostics.Debugger.Break()
         Finally
             ' cmd is still Nothing only when the failure happened before the command was created,
             ' that is, while opening the connection.
@@ -806,9 +808,10 @@ Partial Module ADO
                 cmd.Dispose()
             End If
         End Try
-        ' This step runs after the Try whatever its outcome, including when the procedure call
-        ' returned -1. It has no handler of its own, so an exception raised here goes to the
+        ' This step runs after the Try only when the procedure call completed without an
+        ' exception. It has no handler of its own, so an exception raised here goes to the
         ' caller. An update (IsAddNew False) leaves any existing colour row untouched.
+        If succeeded Then
         Select Case master
             Case Definitions.enmマスタ.S_Category
                 ' S_Category and SubCategory both add to M_CategoryColor, keyed by the same
@@ -824,7 +827,11 @@ Partial Module ADO
                     ' the colour row to belong to that category.
                     cmd.Parameters.AddWithValue("@CategoryCode", DirectCast(params, CodeNameMemo).Code.ToString)
                     cmd.Connection = Definitions.GdbCONN
-                    cmd.ExecuteNonQuery()
+                    Try
+                        cmd.ExecuteNonQuery()
+                    Finally
+                        cmd.Dispose()
+                    End Try
                 End If
             Case Definitions.enmマスタ.SubCategory
                 If DirectCast(params, CategoryCard).IsAddNew = True Then
@@ -834,9 +841,14 @@ Partial Module ADO
                     cmd.CommandText = sqlStr
                     cmd.Parameters.AddWithValue("@CategoryCode", DirectCast(params, CategoryCard).CategoryCode.ToString)
                     cmd.Connection = Definitions.GdbCONN
-                    cmd.ExecuteNonQuery()
+                    Try
+                        cmd.ExecuteNonQuery()
+                    Finally
+                        cmd.Dispose()
+                    End Try
                 End If
         End Select
+        End If
         ' The count from the colour insert is not added in, so ret reflects only the stored
         ' procedure call.
         Return ret
