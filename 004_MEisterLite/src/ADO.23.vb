@@ -147,7 +147,7 @@ Partial Module ADO
         Catch ex As Exception
             AppendLogFile(System.Reflection.MethodBase.GetCurrentMethod.Name, Err.Number, Err.Description, ex.StackTrace, True)
             errCode = -1
-            System.Diagnostics.Debugger.Break()
+            If System.Diagnostics.Debugger.IsAttached Then System.Diagnostics.Debugger.Break()
 
         Finally
             'Dispose()の実行
