@@ -477,9 +477,13 @@ Partial Module ADO
             Return -1
         Catch ex As Exception
             Call AppendLogFile(System.Reflection.MethodBase.GetCurrentMethod.Name, Err.Number, Err.Description, ex.StackTrace, True)
-            Call Debugger.Break()
+            If Debugger.IsAttached Then Call Debugger.Break()
             Return -1
         Finally
+            If IsNothing(SQLcmd) = False Then
+                SQLcmd.Dispose()
+                SQLcmd = Nothing
+            End If
         End Try
 
         Return Cnt
