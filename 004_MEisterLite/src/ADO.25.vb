@@ -63,6 +63,7 @@ Partial Module ADO
                         Else
                             PartsCode = 0
                         End If
+                        .Dispose()
                     End With
                 Else
                     PartsCode = 0
@@ -83,6 +84,7 @@ Partial Module ADO
                     .TopMost = True
                     .ShowDialog()
                     PartsCode = .SCH_PartsCode
+                    .Dispose()
                 End With
         End Select
 
@@ -90,7 +92,7 @@ Partial Module ADO
 
 CatchErr:
         ds.Dispose()
-        Adp.Dispose()
+        If Adp IsNot Nothing Then Adp.Dispose()
 
         Return -1
 
@@ -182,6 +184,7 @@ NORMAL_EXIT:
             cnt = .ExecuteNonQuery
         End With
 
+        cmd.Dispose()
         Return cnt
 
 CatchErr:
@@ -566,12 +569,12 @@ CatchErr:
 
         Catch ex As Exception
             [Error].AppendLogFile(System.Reflection.MethodBase.GetCurrentMethod.Name, Err.Number, Err.Description, ex.StackTrace, True)
-            Debugger.Break()
+            If Debugger.IsAttached Then Debugger.Break()
 
         Finally
             ds.Dispose()
             equipData = Nothing
-            da.Dispose()
+            If da IsNot Nothing Then da.Dispose()
 
         End Try
 
