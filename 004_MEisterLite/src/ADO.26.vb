@@ -89,7 +89,12 @@ Partial Module ADO
             Else
                 prmDateOfScheduledMaintenance.Value = clsMC.予定されていた点検年月日
             End If
-            prmTimeOfScheduledMaintenance.Value = clsMC.予定されていた点検運転時間
+            ' No screen sets a scheduled running time; its 0 is stored as NULL, as before.
+            If clsMC.予定されていた点検運転時間 = 0 Then
+                prmTimeOfScheduledMaintenance.Value = DBNull.Value
+            Else
+                prmTimeOfScheduledMaintenance.Value = clsMC.予定されていた点検運転時間
+            End If
             prmEquipCode.Value = clsMC.管理No
             prmYearyMainteContract.Value = clsMC.年間保守契約有無
             prmYearyMainteCost.Value = clsMC.年間保守費用
@@ -99,7 +104,6 @@ Partial Module ADO
             prmDispositionPostName.Value = clsMC.配備部署名
             prmMainteDivCode.Value = clsMC.保守モード
 
-            prmTimeOfScheduledMaintenance.Value = DBNull.Value
             prmNeededDays.Value = clsMC.保守日数
             prmNeededHours.Value = clsMC.保守時間
             prmNeededCost.Value = clsMC.保守費用
@@ -216,7 +220,6 @@ Partial Module ADO
             SetMaintenanceData2TMaintenance = -1
         Catch ex As Exception
             AppendLogFile(System.Reflection.MethodInfo.GetCurrentMethod().Name, Err.Number, Err.Description, ex.StackTrace, True)
-            Stop
             SetMaintenanceData2TMaintenance = -1
         Finally
             sqlCom.Dispose()
@@ -387,8 +390,8 @@ Partial Module ADO
     Public Function CatalogList_Import(fields() As String) As Integer
 
         ' Inserts one M_Catalog row from a split import line. fields needs at least 24 entries,
-        ' indexes 0 to 23; a shorter array throws and is only logged. The result is never
-        ' assigned, so it is 0 whether or not the row was inserted.
+        ' indexes 0 to 23; a shorter array throws and is logged. The result is 0 when the row
+        ' was inserted and -1 when an error was logged.
         Dim NewID As Integer
         Dim SQL As String
         Dim sqlCom As SqlCommand
@@ -465,16 +468,17 @@ Partial Module ADO
             For Each idx As Integer In New Integer() {0, 1, 2, 3, 4, 5, 7, 9, 11, 12, 13, 14, 15, 16, 17, 18, 19, 20, 21, 23}
                 sqlCom.Parameters.AddWithValue("@F" & idx.ToString(), ImportFieldValue(fields(idx)))
             Next
-            ' These two bypass ImportFieldValue. They are neither trimmed nor unquoted, and the
-            ' text NULL is not turned into a database NULL.
-            sqlCom.Parameters.AddWithValue("@F6", If(fields(6), ""))
-            sqlCom.Parameters.AddWithValue("@F22", If(fields(22), ""))
+            ' These two are normalized through ImportFieldValue as well.
+            sqlCom.Parameters.AddWithValue("@F6", ImportFieldValue(fields(6)))
+            sqlCom.Parameters.AddWithValue("@F22", ImportFieldValue(fields(22)))
             Call sqlCom.ExecuteNonQuery()
 
         Catch ex As SqlException
             AppendLogFile(System.Reflection.MethodInfo.GetCurrentMethod().Name & " (SQLError)", Err.Number, Err.Description, ex.StackTrace, True)
+            CatalogList_Import = -1
         Catch ex As Exception
             AppendLogFile(System.Reflection.MethodInfo.GetCurrentMethod().Name, Err.Number, Err.Description, ex.StackTrace, True)
+            CatalogList_Import = -1
         Finally
             If Not IsNothing(sqlCom) Then sqlCom.Dispose()
         End Try
