@@ -142,6 +142,7 @@ Partial Module ADO
 
                 [Error].AppendLogFile(GetCurrentMethod().Name, Err.Number, Err.Description, ex.StackTrace, True)
                 GdbTX.Rollback()
+                Return -1
 
             End Try
         End If
@@ -241,7 +242,7 @@ Partial Module ADO
         ' those rolls back and returns -1 on failure.
         GdbTX.Commit()
 
-        ' 0 is success. -1 is an error in the insert or in the equipment update.
+        ' 0 is success. -1 is an error in the end-date update, the insert or the equipment update.
         Return 0
     End Function
 
