@@ -64,7 +64,7 @@ Partial Module ADO
             iRet = -1
         Catch ex As Exception
             Call AppendLogFile(System.Reflection.MethodBase.GetCurrentMethod.Name, Err.Number, Err.Description, ex.StackTrace, True)
-            Stop
+            If System.Diagnostics.Debugger.IsAttached Then Stop
             iRet = -1
         End Try
         Return iRet
