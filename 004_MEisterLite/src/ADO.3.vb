@@ -2017,7 +2017,7 @@ Partial Module ADO
 			AppendLogFile(Reflection.MethodBase.GetCurrentMethod().Name & " (SQLError)", Err.Number, Err.Description, ex.StackTrace, True)
 		Catch ex As Exception
 			AppendLogFile(Reflection.MethodBase.GetCurrentMethod().Name, Err.Number, Err.Description, ex.StackTrace, True)
-			_PrmRet01.Value = _Cmd.Parameters(0).Value
+			If _Cmd.Parameters.Count > 0 Then _PrmRet01.Value = _Cmd.Parameters(0).Value
 		Finally
 			_Adp = Nothing
 			_Cmd = Nothing
