@@ -196,6 +196,9 @@ Partial Module ADO
 
 			Dim ID As Long
 			ID = GetNewKey(enmマスタ.ログイン履歴)
+			If ID = -1 Then
+				Return -1
+			End If
 
 			SQL = "INSERT INTO T_LoginHistory("
 			SQL &= "HistoryID, SystemName, IPAddress, MachineName, UserCode, Time_Login, Time_Logout"
@@ -455,6 +458,9 @@ Partial Module ADO
 					' データ未設定時の処理 (テーブルにフィールドはあるが値が未設定)
 					Dim lngFirstID As Long
 					lngFirstID = GetNewKey(enmマスタ.設備情報)
+					If lngFirstID = -1 Then
+						Return Nothing
+					End If
 
 					NewNo = Format(lngFirstID, "00000#")
 					Return NewNo
