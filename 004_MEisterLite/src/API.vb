@@ -189,10 +189,12 @@ Public Module API
         Dim pElevType As IntPtr = Marshal.AllocHGlobal(CType(cbTokenElevationType, Integer))
 
         Try
-            If GetTokenInformation(System.Security.Principal.WindowsIdentity.GetCurrent().Token, TOKEN_INFORMATION_CLASS.TokenElevationType,
-            pElevType, cbTokenElevationType, returnedSize) Then
-                ret = CType(Marshal.ReadInt32(pElevType), TOKEN_ELEVATION_TYPE)
-            End If
+            Using identity As System.Security.Principal.WindowsIdentity = System.Security.Principal.WindowsIdentity.GetCurrent()
+                If GetTokenInformation(identity.Token, TOKEN_INFORMATION_CLASS.TokenElevationType,
+                pElevType, cbTokenElevationType, returnedSize) Then
+                    ret = CType(Marshal.ReadInt32(pElevType), TOKEN_ELEVATION_TYPE)
+                End If
+            End Using
         Finally
             Marshal.FreeHGlobal(pElevType)
         End Try
