@@ -315,6 +315,11 @@ Module AttachedFiles
         AttachFileInfo.PeriodicCheckID = PeriodicCheckInfo.定期点検履歴ID
         AttachFileInfo.Comment = "テンプレートからチェックリストの登録(定期点検)"
         Dim ret As Integer = UpdateAttachedFileList(AttachFileInfo)
+        If ret = -1 Then
+            MessageBox.Show("チェックリストの添付ファイル登録に失敗しました。", _
+             "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return Nothing
+        End If
 
         '関連付けされたアプリケーションでファイルを実行
         System.Diagnostics.Process.Start(TargetFile)
@@ -357,6 +362,11 @@ Module AttachedFiles
 
         AttachFileInfo.Comment = "テンプレートからチェックリストの登録(日常点検)"
         Dim ret As Integer = UpdateAttachedFileList(AttachFileInfo)
+        If ret = -1 Then
+            MessageBox.Show("チェックリストの添付ファイル登録に失敗しました。", _
+             "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Return Nothing
+        End If
         ' A daily checklist also needs a relation row to its history. By this point the copy and
         ' the attachment record already exist, so on failure they remain while the file is not
         ' opened.
