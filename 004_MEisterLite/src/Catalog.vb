@@ -71,6 +71,7 @@ Module Catalog
             ' The equipment is linked to the catalog number returned by the dialog and saved. A
             ' nonzero result from UpdateEquip is treated as failure.
             EquipInfo.カタログコード = f.EdittedCardSource.CatalogNo
+            f.Dispose()
             '設備情報に設定
             ret = UpdateEquip(EquipInfo, Definitions.enm貸出記録の状態遷移.新規作成, False)
             If ret <> 0 Then
@@ -80,6 +81,7 @@ Module Catalog
                 Return System.Windows.Forms.DialogResult.Cancel
             End If
         Else
+            f.Dispose()
             Return System.Windows.Forms.DialogResult.Cancel
         End If
         MessageBox.Show("機器カタログ情報を登録しました。", "情報", _
@@ -172,7 +174,8 @@ Module Catalog
         Dim RecordCount As Integer = 0
         ' Encoding.Default is the system ANSI code page, so the file must be saved in that
         ' encoding.
-        With New System.IO.StreamReader(ListFile, System.Text.Encoding.Default)
+        Using sr As New System.IO.StreamReader(ListFile, System.Text.Encoding.Default)
+        With sr
             Dim i As Integer
             Dim buff As String = ""
             Dim vals() As String
@@ -188,6 +191,7 @@ Module Catalog
             End While
             .Close()
         End With
+        End Using
         Return RecordCount
 
     End Function
