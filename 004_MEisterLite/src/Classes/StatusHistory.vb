@@ -225,7 +225,7 @@ Public Class StatusHistory
         ' ExecuteScalar returns the first column of the first row. If several history rows share
         ' this ID, only one is used.
         Dim obj = ADO.ExecuteScalar(sb.ToString, tx)
-        If IsDBNull(obj) Then
+        If IsNothing(obj) OrElse IsDBNull(obj) Then
             Return Nothing
         Else
             Dim statusHistoryId As Integer = Integer.Parse(obj.ToString())
@@ -421,7 +421,7 @@ Public Class StatusHistory
         ' The result is the first matching row, so only one history record per periodic check is
         ' expected.
         Dim obj = ADO.ExecuteScalar(sb.ToString, tx)
-        If IsDBNull(obj) Then
+        If IsNothing(obj) OrElse IsDBNull(obj) Then
             Return Nothing
         Else
             Dim statusHistoryId As Integer = Integer.Parse(obj.ToString())
