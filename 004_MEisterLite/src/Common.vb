@@ -954,10 +954,10 @@ Module Common
                     retW = monW - margine * 2
                     retH = imW * (monW / imH) - (margine * 2)
 
-                    If retH - (margine * 2) > monH Then
+                    If retH > monH - (margine * 2) Then
                         Rate = retH
-                        retH = (retH - (margine * 2)) * (monH / Rate)
-                        retW = retW * (monH / Rate)
+                        retH = retH * ((monH - margine * 2) / Rate)
+                        retW = retW * ((monH - margine * 2) / Rate)
                     End If
                 End If
             Else
@@ -973,10 +973,10 @@ Module Common
                 Else
                     retH = monH - margine * 2
                     retW = imH * (monH / imW) - (margine * 2)
-                    If retW - (margine * 2) > monW Then
+                    If retW > monW - (margine * 2) Then
                         Rate = retW
-                        retW = (retW - (margine * 2)) * (monW / Rate)
-                        retH = retH * (monW / Rate)
+                        retW = retW * ((monW - margine * 2) / Rate)
+                        retH = retH * ((monW - margine * 2) / Rate)
                     End If
                 End If
             End If
@@ -1767,6 +1767,7 @@ Module Common
             .StartInfo.Arguments = "/E, /Select ," & """" & FilePath & """"
             .Start()
         End With
+        fi.Dispose()
 
     End Sub
 
