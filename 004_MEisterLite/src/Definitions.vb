@@ -678,11 +678,11 @@ Public Class AttachedFile
         _Comment = ""
         _CustomIcon = ""
         _PeriodicCheckID = -99
-        ' This sets the field directly without going through the property, so
-        ' RelationalCategoryName is not rebuilt here. It keeps whatever the last setter call
-        ' produced, or Nothing if the setter was never called. The code array gets one element
+        ' This sets the fields directly without going through the property, so no name lookup
+        ' runs here. The code array and the RelationalCategoryName array each get one element
         ' whose value is Nothing.
         ReDim _RelationalCategoryCode(0)
+        ReDim _RelationalCategoryName(0)
         _HistoryID = -1
         _EquipNo = ""
         _CatalogCode = -1
