@@ -58,8 +58,8 @@ Module ENV
             If String.IsNullOrEmpty(GlobalDefinitions.Definitions.DBInfo.Server) Then
                 .SPDServer = "(local)"
                 .SPDDataBase = "spddb"
-                .SPDUID = "sa"
-                .SPDPWD = "sa"
+                .SPDUID = ""
+                .SPDPWD = ""
                 .SPDAuthorizationMode = GlobalDefinitions.Definitions.AuthoMode.SQL
             End If
         End With
