@@ -57,6 +57,7 @@ Module Equip
             If modal Then
                 .StartPosition = FormStartPosition.CenterScreen
                 MEEntry_Show = .ShowDialog()
+                .Dispose()
             Else
                 ' A modeless card opens at the top-left corner of the screen.
                 .StartPosition = FormStartPosition.Manual
