@@ -61,6 +61,7 @@ Friend Module Export
                     ' Exit Sub skips the reset after the Try block, so the cursor has to be
                     ' restored here.
                     Cursor.Current = Cursors.Default
+                    .Dispose()
                     Exit Sub
                 Catch ex As Exception
                     If Err.Number = 57 Then
@@ -80,6 +81,7 @@ Friend Module Export
                                         MessageBoxIcon.Error)
                     End If
                     Cursor.Current = Cursors.Default
+                    .Dispose()
                     Exit Sub
                 End Try
                 Cursor.Current = Cursors.Default
