@@ -106,12 +106,12 @@ Public Class ListViewItemComparer
         ' throw too.
         result = Integer.Parse(CType(CInt((DirectCast(x, ListViewItem).SubItems(Me.[_column]).Text)), String)) - Integer.Parse(CType(CInt((DirectCast(y, ListViewItem).SubItems(Me.[_column]).Text)), String))
       Case ComparerMode.[Long]             '長い整数
-        result = CInt(Long.Parse(CType(CLng((DirectCast(x, ListViewItem).SubItems(Me.[_column]).Text)), String)) - Long.Parse(CType(CLng((DirectCast(y, ListViewItem).SubItems(Me.[_column]).Text)), String)))
+        result = Long.Parse(CType(CLng((DirectCast(x, ListViewItem).SubItems(Me.[_column]).Text)), String)).CompareTo(Long.Parse(CType(CLng((DirectCast(y, ListViewItem).SubItems(Me.[_column]).Text)), String)))
       Case ComparerMode.DateTime         '日付時刻
         ' Cells must hold text that CDate accepts under the current culture. Blank cells throw.
         result = [DateTime].Compare([DateTime].Parse(CType(CDate((DirectCast(x, ListViewItem).SubItems(Me.[_column]).Text)), String)), [DateTime].Parse(CType(CDate((DirectCast(y, ListViewItem).SubItems(Me.[_column]).Text)), String)))
       Case ComparerMode.[Double]         '倍精度浮動小数                                                    ↓小さいほうから
-        result = CInt([Double].Parse(CType(CDbl((DirectCast(x, ListViewItem).SubItems(Me.[_column]).Text)), String)) - [Double].Parse(CType(CDbl((DirectCast(y, ListViewItem).SubItems(Me.[_column]).Text)), String)))
+        result = [Double].Parse(CType(CDbl((DirectCast(x, ListViewItem).SubItems(Me.[_column]).Text)), String)).CompareTo([Double].Parse(CType(CDbl((DirectCast(y, ListViewItem).SubItems(Me.[_column]).Text)), String)))
     End Select
     ' Descending only negates the result. None reports every pair as equal, so it imposes no
     ' order.
