@@ -211,7 +211,7 @@ Module MasterMainte
                     ord = .ShowDialog()
                     ' CInt fails unless the code box holds an integer string, so the key from
                     ' GetNewKey must fit in an Integer.
-                    ID = CInt(.txtCode.Text)
+                    If ord = DialogResult.OK Then ID = CInt(.txtCode.Text)
                     .Dispose()
                 End With
 
