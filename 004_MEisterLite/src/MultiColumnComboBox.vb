@@ -72,7 +72,7 @@ Public Class MultiColumnComboBox
             ' Entries beyond the list or not numeric fall back to 10 characters. For example,
             ' "8;;20" with four columns gives 8, 10, 20 and 10.
             If Wids.Length - 1 >= i AndAlso IsNumeric(Wids(i)) Then
-                j = Integer.Parse(Wids(i))
+                j = Math.Max(0, CInt(Wids(i)))
             Else
                 'デフォルト値
                 j = 10
@@ -80,7 +80,9 @@ Public Class MultiColumnComboBox
             ' Width is the measured width of j '#' characters in the current Font. A later Font
             ' change is not picked up until SetDataSource runs again. A width of 0 measures an
             ' empty string, which gives 0 and hides that column.
-            _DrawWidth(i) = Me.CreateGraphics().MeasureString(StrDup(j, "#"), Me.Font)
+            Using g As Graphics = Me.CreateGraphics()
+                _DrawWidth(i) = g.MeasureString(StrDup(j, "#"), Me.Font)
+            End Using
         Next
         For i = 0 To _ItemsCount - 1
             If _DrawWidth(i).Width <> 0 Then
@@ -126,12 +128,12 @@ Public Class MultiColumnComboBox
             If Me.Enabled = True Then
                 If (e.State And DrawItemState.Selected) <> 0 Then
                     'イベントのオブジェクトを得る
-                    e.Graphics.FillRectangle(New SolidBrush(SystemColors.Highlight), mr)
+                    e.Graphics.FillRectangle(SystemBrushes.Highlight, mr)
                 Else
-                    e.Graphics.FillRectangle(New SolidBrush(SystemColors.Window), mr)
+                    e.Graphics.FillRectangle(SystemBrushes.Window, mr)
                 End If
             Else
-                e.Graphics.FillRectangle(New SolidBrush(SystemColors.Control), mr)
+                e.Graphics.FillRectangle(SystemBrushes.Control, mr)
             End If
 
             If e.Index > -1 Then    'マイナス1の時に値を参照するとエラーになるため
@@ -159,21 +161,21 @@ Public Class MultiColumnComboBox
                     s = itm(i).ToString
                     If (e.State And DrawItemState.Selected) <> 0 Then
                         e.Graphics.DrawString(s, _
-                        e.Font, New SolidBrush(SystemColors.HighlightText), itemrr)
+                        e.Font, SystemBrushes.HighlightText, itemrr)
                     Else
                         e.Graphics.DrawString(s, _
-                        e.Font, New SolidBrush(SystemColors.ControlText), itemrr)
+                        e.Font, SystemBrushes.ControlText, itemrr)
                     End If
                     ' A separator line is drawn at the right edge of every visible column.
                     e.Graphics.DrawLine( _
-                        New Pen(SystemColors.ControlDark), _
+                        SystemPens.ControlDark, _
                         ColPosition(i), e.Bounds.Top, ColPosition(i), _
                         e.Bounds.Bottom)
 
                 Next
             Else
                 e.Graphics.DrawString("", _
-                e.Font, New SolidBrush(SystemColors.ControlText), mr)
+                e.Font, SystemBrushes.ControlText, mr)
             End If
         Catch exp As Exception
             ' Any drawing error is shown in a message box with its stack trace and is not
