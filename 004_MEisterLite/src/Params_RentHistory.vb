@@ -352,7 +352,7 @@ Public Class Params_RentHistory
             _DispositionPostCodeValue = value
         End Set
     End Property
-    Private _DispositionPostCodeValue As Integer
+    Private _DispositionPostCodeValue As String
 
 
     Public Property DispositionPostName() As String
@@ -373,7 +373,7 @@ Public Class Params_RentHistory
             _DepartmentCodeValue = value
         End Set
     End Property
-    Private _DepartmentCodeValue As Integer
+    Private _DepartmentCodeValue As String
 
 
     Public Property DepartmentName() As String
@@ -550,6 +550,7 @@ Public Class Params_RentHistory
         Me.SPD_CommodityCode = ""
         Me.BihinNo = ""
         Me.EquipName = ""
+        Me.EquipPict = ""
         Me.CategoryCode = ""
         Me.CategoryName = ""
         Me.CategoryCodeSub1 = ""
