@@ -221,7 +221,7 @@ Public Class PeriodicCheckInfo
 
         ' The query selects intervals by the management number, using _EquipNo.
         Res = ADO.GetDatasetFromSPWithParams(dsMaint, enmStoredProcWithParams.定期点検間隔_SelectByCode, p)
-        If dsMaint.Tables(0).Rows.Count > 1 Then
+        If dsMaint.Tables(0).Rows.Count > 0 Then
             ' Row i goes to slot i + 1 because slot 0 is taken. Each row grows all four arrays by
             ' one, so they keep the same length. For example, 3 rows give arrays of length 4, with
             ' rows 0 to 2 in slots 1 to 3.
