@@ -38,8 +38,9 @@ Module REG
             obj = Registry.LocalMachine.OpenSubKey(Path)
             ' A missing key or value gives Nothing here, so ToString throws
             ' NullReferenceException, which is caught below and returned as Nothing.
-            Value = obj.GetValue(ValueName).ToString
+            Dim Raw As Object = obj.GetValue(ValueName)
             obj.Close()
+            Value = Raw.ToString
 
             Return Value
         Catch ex As System.NullReferenceException
