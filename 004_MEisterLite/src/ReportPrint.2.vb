@@ -120,11 +120,12 @@ Partial Module ReportPrint
         Dim exePath As String = Path.Combine(Application.StartupPath, "LabelManager.LE.exe")
 
         If File.Exists(exePath) Then
-            Dim p As New Process
-            p.StartInfo.FileName = exePath
-            p.StartInfo.Arguments = cmdL
-            ' Start does not wait, so this returns as soon as the label program is launched.
-            p.Start()
+            Using p As New Process
+                p.StartInfo.FileName = exePath
+                p.StartInfo.Arguments = cmdL
+                ' Start does not wait, so this returns as soon as the label program is launched.
+                p.Start()
+            End Using
         Else
             MessageBox.Show("ラベル印刷アプリケーションがインストールされていません。", "ラベル印刷", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End If
