@@ -36,8 +36,9 @@ Module ShowInfo
             ' The cursor is reset before ShowDialog because the modal dialog blocks until it is
             ' closed.
             Windows.Forms.Cursor.Current = Windows.Forms.Cursors.Default
-            Return .ShowDialog()
+            EquipInfo_ByCode = .ShowDialog()
         End With
+        frm.Dispose()
 
     End Function
 
@@ -48,9 +49,9 @@ Module ShowInfo
     ''' <returns></returns>
     ''' <remarks></remarks>
     Public Function PictureViewer_ShowDialog(ByVal PictFullPath As String) As DialogResult
-        ' No value is returned, so callers always get DialogResult.None whatever the viewer
-        ' returns.
+        ' Returns the result of the viewer dialog.
         Dim frm As frmPictureViewer
+        Dim result As DialogResult
         Dim pictureinfo As PictureInfo
         Dim lngRet As Integer
 
@@ -59,6 +60,11 @@ Module ShowInfo
         pictureinfo = New PictureInfo
         If System.IO.File.Exists(PictFullPath) Then
             lngRet = Common.GetData2Class(PictFullPath, pictureinfo, Definitions.クラス名.画像情報)
+            If lngRet = -1 Then
+                MessageBox.Show("画像情報の取得に失敗しました。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Windows.Forms.Cursor.Current = Windows.Forms.Cursors.Default
+                Return Windows.Forms.DialogResult.Cancel
+            End If
         Else
             ' A missing file passes Nothing to the viewer instead of an empty PictureInfo.
             pictureinfo = Nothing
@@ -67,10 +73,12 @@ Module ShowInfo
         frm = New frmPictureViewer
         With frm
             .PictureSource = pictureinfo
-            .ShowDialog()
+            result = .ShowDialog()
         End With
+        frm.Dispose()
 
         Windows.Forms.Cursor.Current = Windows.Forms.Cursors.Default
+        Return result
     End Function
 
     ''' <summary>
