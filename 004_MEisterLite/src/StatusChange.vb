@@ -100,6 +100,7 @@ Module StatusChange
         With frm
             .CardSource = tmpCard
             StatusRepair_Set = .ShowDialog()
+            .Dispose()
         End With
 
         Windows.Forms.Cursor.Current = Windows.Forms.Cursors.Default
@@ -287,6 +288,7 @@ Module StatusChange
                     '' ステータス情報更新
                     .StartPosition = FormStartPosition.CenterScreen
                     StatusPeriodicCheck_Set = .ShowDialog()
+                    .Dispose()
                 End With
 
             Case Definitions.定期点検.一定期間毎点検
@@ -297,6 +299,7 @@ Module StatusChange
                     '' ステータス情報更新
                     .StartPosition = FormStartPosition.CenterScreen
                     StatusPeriodicCheck_Set = .ShowDialog()
+                    .Dispose()
                 End With
         End Select
 
