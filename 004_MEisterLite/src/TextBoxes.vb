@@ -18,6 +18,7 @@ Friend Module TextBoxes
             CType(sender, TextBox).ForeColor = SystemColors.WindowText
         End If
 
+        If thisValue IsNot Nothing AndAlso thisValue.StartsWith("\") Then thisValue = thisValue.Substring(1)
         If IsNumeric(thisValue) Then
             CType(sender, TextBox).Text = Format(CDbl(thisValue), "\\#,##0")
         Else
