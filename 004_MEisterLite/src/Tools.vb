@@ -17,6 +17,7 @@ Friend Module Tools
             End With
         End Using
         owner.Visible = True
+        Return ret
     End Function
 
     ''' <summary>
@@ -66,7 +67,7 @@ Friend Module Tools
             Else
                 .管理部署コード = PostCode
             End If
-            .管理部署名 = GetNameByKey(PostCode, enmマスタ.m部署)
+            .管理部署名 = GetNameByKey(.管理部署コード, enmマスタ.m部署)
             .配備部署コード = .管理部署コード
             .配備部署名 = .管理部署名
             .登録者ユーザコード = LOGINInfo.UserCode
@@ -105,6 +106,7 @@ Friend Module Tools
             'Wait for process to exit
             .WaitForExit()
         End With
+        p.Dispose()
     End Sub
 
     Private Function EntryMethod_Select() As enmEntryMethod
@@ -118,6 +120,7 @@ Friend Module Tools
 
     Public Function CatalogAdd() As DialogResult
         Dim ret As DialogResult = Catalog.CatalogEntry_ShowDialog(-99, -99, (-99).ToString())
+        Return ret
     End Function
 
     ''' <summary>
@@ -144,6 +147,7 @@ Friend Module Tools
         If GNotSetting AndAlso ret = DialogResult.Cancel Then
             End
         End If
+        Return ret
     End Function
 
     ''' <summary>
