@@ -176,6 +176,7 @@ Public Class UserCard
         _UserName = ""
         _LoginID = ""
         _EncodedPassword = ""
+        _DecodedPassword = ""
         ' -99 is not the -1 the setters treat as none; passing it through PostCode or
         ' AuthorityCode would trigger a lookup.
         _PostCode = -99
