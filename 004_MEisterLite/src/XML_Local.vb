@@ -105,9 +105,9 @@ Module XML_local
             End If
 
             'ラベル情報XMLファイル作成
-            Serialize_Label(InfoType, info, XMLFile)
+            Return Serialize_Label(InfoType, info, XMLFile)
         Catch ex As Exception
-
+            Return -1
         End Try
     End Function
 
@@ -147,6 +147,7 @@ Module XML_local
             ret = -1
         Finally
             xs = Nothing
+            If fs IsNot Nothing Then fs.Close()
             fs = Nothing
         End Try
 
@@ -178,8 +179,7 @@ Module XML_local
             End If
 
             'シリアル化し、XMLファイルに作成する
-            Serialize_Memo(Memo, Outputfile)
-            Return 0
+            Return Serialize_Memo(Memo, Outputfile)
         Catch ex As Exception
             Return -1
         End Try
@@ -216,6 +216,7 @@ Module XML_local
             Return -1
         Finally
             xs = Nothing
+            If fs IsNot Nothing Then fs.Close()
             fs = Nothing
         End Try
 
@@ -253,6 +254,7 @@ Module XML_local
             Return -1
         Finally
             xs = Nothing
+            If fs IsNot Nothing Then fs.Close()
             fs = Nothing
         End Try
 
