@@ -178,7 +178,7 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
         '部署
         tsbAddNew.Enabled = Enabled
         tscboPost.Enabled = Enabled
-        tsbPost_Home.Enabled = Enabled
+        tsbPost_Home.Enabled = Enabled AndAlso POSTInfo.FacirityCode = GSelectedFacilityCode
         tsbPost_All.Enabled = Enabled
         '機器範囲
         tscboQuery.Enabled = Enabled
@@ -290,7 +290,7 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
         Next
         tsslblInfo.Text = ""
         tscboPost.Enabled = True
-        tsbPost_Home.Enabled = True
+        tsbPost_Home.Enabled = (POSTInfo.FacirityCode = GSelectedFacilityCode)
         tsbPost_All.Enabled = True
         tscboQuery.Enabled = True
         tscboStatus.Enabled = True
