@@ -132,8 +132,8 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
     End Sub
 
     Private Sub fgList_Format()
-        ' Any exception ends formatting silently. The remaining rows, the column hiding and
-        ' ResumeLayout are then skipped.
+        ' Any exception ends the row formatting silently. The column hiding and ResumeLayout
+        ' still run.
         Try
             _CurrentFlexGrid.SuspendLayout()
 
@@ -149,15 +149,15 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
                     _CurrentFlexGrid.Item(i, "使用期限") = DBNull.Value
                 End If
                 ' A 耐用年数 below 1 blanks 使用期限 even when the purchase date is kept.
-                If _CurrentFlexGrid.Item(i, "耐用年数") < 1 Then _CurrentFlexGrid.Item(i, "使用期限") = DBNull.Value
+                If IsNumeric(_CurrentFlexGrid.Item(i, "耐用年数")) AndAlso _CurrentFlexGrid.Item(i, "耐用年数") < 1 Then _CurrentFlexGrid.Item(i, "使用期限") = DBNull.Value
             Next
-
+        Catch ex As Exception
+        Finally
             ' The hidden columns stay in the data source and can still be read by name.
-            _CurrentFlexGrid.Cols("カテゴリコード").Visible = False
-            _CurrentFlexGrid.Cols("添付ファイル").Visible = False
+            If Not IsNothing(_CurrentFlexGrid.Cols("カテゴリコード")) Then _CurrentFlexGrid.Cols("カテゴリコード").Visible = False
+            If Not IsNothing(_CurrentFlexGrid.Cols("添付ファイル")) Then _CurrentFlexGrid.Cols("添付ファイル").Visible = False
 
             _CurrentFlexGrid.ResumeLayout()
-        Catch ex As Exception
         End Try
     End Sub
 
@@ -386,13 +386,14 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
         ' 行が選択されていない状態
         '-------------------------------------------------------------
         If _CurrentFlexGrid.RowSel < 0 Then Exit Sub
+        If _CurrentFlexGrid.Rows(_CurrentFlexGrid.RowSel).IsNode Then Exit Sub
 
         Dim ManageCode As String = _CurrentFlexGrid.Item(_CurrentFlexGrid.RowSel, "管理コード")
         Dim EquipName As String = _CurrentFlexGrid.Item(_CurrentFlexGrid.RowSel, "機器名称")
-        Dim ModelName As String = _CurrentFlexGrid.Item(_CurrentFlexGrid.RowSel, "型式名")
+        Dim ModelName As String = Convert.ToString(_CurrentFlexGrid.Item(_CurrentFlexGrid.RowSel, "型式名"))
         Dim PostName As String = _CurrentFlexGrid.Item(_CurrentFlexGrid.RowSel, "管理部署名")
         Dim CatName As String = _CurrentFlexGrid.Item(_CurrentFlexGrid.RowSel, "カテゴリ名")
-        Dim MakerName As String = _CurrentFlexGrid.Item(_CurrentFlexGrid.RowSel, "メーカ名")
+        Dim MakerName As String = Convert.ToString(_CurrentFlexGrid.Item(_CurrentFlexGrid.RowSel, "メーカ名"))
         Dim Status As String = _CurrentFlexGrid.Item(_CurrentFlexGrid.RowSel, "ステータス")
 
         ShowInfo.Property_ShowDialog(ManageCode, EquipName, ModelName, PostName, CatName, MakerName, Status)
@@ -524,12 +525,12 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
             .Init()
             .PostCode = tscboPost.ComboBox.SelectedValue
             .EquipRange = tscboQuery.ComboBox.SelectedValue
-            ' Status comes from tscboStatus rather than the tab's cboStatus used by fgList_Load,
-            ' and FacilityCode is not set here. The printed list follows these values, not the
-            ' grid's.
-            .StatusCode = tscboStatus.ComboBox.SelectedValue
+            ' Status comes from the tab's cboStatus and FacilityCode is set, as in fgList_Load,
+            ' so the printed list follows the grid's values.
+            .StatusCode = GetCurrentCombobox("cboStatus").SelectedValue
             .CategoryCode = GetCurrentCategoryCombobox().SelectedValue
             .AssetCode = tscboAsset.ComboBox.SelectedValue
+            .FacilityCode = GSelectedFacilityCode
         End With
 
         ReportPrint.Report_Print(enm印刷帳票.機器リスト_カテゴリ別, Params, Preview, False, False)
