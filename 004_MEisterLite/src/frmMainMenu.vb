@@ -20,6 +20,7 @@ Public Class frmMainMenu
     ''' </summary>
     Private _EquipNo_Got As String = ""
     Private _dlgRet As DialogResult = DialogResult.Cancel
+    Private _tltpBioHazarding As New ToolTip
     Private _IsComboBoxLoaded As Boolean = False 'データ読込のばたつきを防止するためのフラグ
     ''' <summary>
     ''' Closing from the title bar counts as Quit unless log-off set this first.
@@ -369,7 +370,7 @@ Public Class frmMainMenu
             ' button's ForeColor in the designer also changes this label.
             Select Case .ステータス
                 Case GlobalDefinitions.Definitions.enmステータス.定期点検中
-                    lblStatus.ForeColor = btnDailyCheckEntry.ForeColor
+                    lblStatus.ForeColor = btnPeriodicCheckEntry.ForeColor
                 Case GlobalDefinitions.Definitions.enmステータス.定期点検依頼中
                     lblStatus.ForeColor = btnPeriodicCheckEntry.ForeColor
                 Case GlobalDefinitions.Definitions.enmステータス.付属品待ち, GlobalDefinitions.Definitions.enmステータス.修理中
@@ -425,7 +426,7 @@ Public Class frmMainMenu
             ' picture runs tsmiBiohazardingF.
             If .感染症フラグ = True Then
                 Dim tltp As ToolTip
-                tltp = New ToolTip
+                tltp = _tltpBioHazarding
                 With tltp
                     .AutomaticDelay = 0
                     .InitialDelay = 50
@@ -757,6 +758,10 @@ Public Class frmMainMenu
     End Sub
 
     Private Sub btnReborn_Click(sender As Object, e As EventArgs) Handles btnReborn.Click, tsmiReborn.Click
+        If ChkEquipNoBeforeOperation() = False Then
+            Exit Sub
+        End If
+
         Dim ret As Integer
         ret = RebornEquipment(mcboEquipNo.Text)
         ' A return value of 0 from RebornEquipment means the machine was revived, and only then is
