@@ -168,7 +168,7 @@ Partial Public Class frmPeriodicCheckCard_A
                 '登録者ユーザコード()
                 cboUser.SelectedIndex = GetSelectIndexFromSelectedValue(cboUser, .登録者ユーザコード)
                 '購入年月日()
-                If CType(.機器情報.購入年月日, Date) <= "1900/01/01" Then
+                If IsNothing(.機器情報) OrElse CType(.機器情報.購入年月日, Date) <= "1900/01/01" Then
                     Me.lblDateOfPurchace.Text = ""
                 Else
                     Me.lblDateOfPurchace.Text = Format(CType(.機器情報.購入年月日, Date), "yyyy/MM/dd")
@@ -176,7 +176,7 @@ Partial Public Class frmPeriodicCheckCard_A
                 '点検時運転時間()
                 lblCurrentOperationTime.Text = Format(.点検時運転時間, "#,##0")
                 '点検予定時運転時間
-                If .機器情報.n時間運転毎点検 > 0 Then
+                If Not IsNothing(.機器情報) AndAlso .機器情報.n時間運転毎点検 > 0 Then
                     ' The due check comes from the last check, e.g. 1,200 + 500 = 1,700 hours. The
                     ' next check comes from the current hours, e.g. 1,650 + 500 = 2,150.
                     Dim t As Long = .機器情報.前回点検時運転時間 + .機器情報.n時間運転毎点検
@@ -208,7 +208,7 @@ Partial Public Class frmPeriodicCheckCard_A
                     tsbLabel.Enabled = True
                 End If
                 '点検間隔A_Base()
-                lblCheckIntervalA_Base.Text = .機器情報.n時間運転毎点検.ToString
+                lblCheckIntervalA_Base.Text = If(IsNothing(.機器情報), "", .機器情報.n時間運転毎点検.ToString)
                 '点検開始日()
                 If .点検開始日 = #12:00:00 AM# Then
                     Me.txtCheckStartDateB.Text = ""
@@ -228,7 +228,7 @@ Partial Public Class frmPeriodicCheckCard_A
                     nudEndMinute.Value = .点検終了日.Minute
                 End If
                 '前回点検時運転時間(機器マスタより)
-                lblLastCheckedTime.Text = Format(.機器情報.前回点検時運転時間, "#,##0")
+                lblLastCheckedTime.Text = If(IsNothing(.機器情報), "", Format(.機器情報.前回点検時運転時間, "#,##0"))
                 '購入後点検未実施フラグ
                 If Not .購入後点検未実施フラグ Then
                     pnlPeriodicAlertMsg.Visible = False
