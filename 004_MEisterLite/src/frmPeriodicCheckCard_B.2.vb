@@ -179,13 +179,13 @@ Partial Public Class frmPeriodicCheckCard_B
                 cboUser.SelectedIndex = Common.GetSelectIndexFromSelectedValue(cboUser, .登録者ユーザコード)
 
                 ' A purchase date on or before 1900/01/01 is shown blank.
-                If CDate(.機器情報.購入年月日) > CDate("1900/01/01") Then
+                If Not IsNothing(.機器情報) AndAlso CDate(.機器情報.購入年月日) > CDate("1900/01/01") Then
                     lblDateOfPurchace.Text = Format(CDate(.機器情報.購入年月日), "yyyy/MM/dd")
                 Else
                     lblDateOfPurchace.Text = ""
                 End If
 
-                If .機器情報.nヶ月毎点検 > 0 Then
+                If Not IsNothing(.機器情報) AndAlso .機器情報.nヶ月毎点検 > 0 Then
                     ' #12:00:00 AM# is the default Date value, which here means no end date. No
                     ' next due date is shown until one is entered.
                     If .点検終了日 = #12:00:00 AM# Then
@@ -224,7 +224,7 @@ Partial Public Class frmPeriodicCheckCard_B
                     End If
                 End If
 
-                lblCheckIntervalB_Base.Text = .機器情報.nヶ月毎点検.ToString
+                lblCheckIntervalB_Base.Text = If(IsNothing(.機器情報), "", .機器情報.nヶ月毎点検.ToString)
                 If .点検開始日 = #12:00:00 AM# Then
                     txtCheckStartDateB.Text = ""
                 Else
@@ -242,7 +242,7 @@ Partial Public Class frmPeriodicCheckCard_B
                     nudEndMinute.Value = .点検終了日.Minute
                 End If
 
-                If .機器情報.前回定期点検実施日 = #12:00:00 AM# Then
+                If IsNothing(.機器情報) OrElse .機器情報.前回定期点検実施日 = #12:00:00 AM# Then
                     lblLastCheckedDate.Text = ""
                 Else
                     lblLastCheckedDate.Text = Format(.機器情報.前回定期点検実施日, "yyyy/MM/dd HH:mm:ss")
@@ -329,7 +329,7 @@ Partial Public Class frmPeriodicCheckCard_B
 
         Catch ex As Exception
             Call [Error].AppendLogFile(Reflection.MethodInfo.GetCurrentMethod.Name, Err.Number, Err.Description, ex.StackTrace, True)
-            Stop
+            If System.Diagnostics.Debugger.IsAttached Then Stop
         End Try
     End Sub
 
