@@ -10,7 +10,7 @@ Partial Public Class frmPeriodicCheckCard_B
         lvParts.SelectedItems(0).Remove()
         lvParts.EndUpdate()
         RequiredPartsInfo_Show()
-        Cursor.Current = Cursors.WaitCursor
+        Cursor.Current = Cursors.Default
     End Sub
 
     Private Sub cmiDelAll_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmiDelAll.Click
@@ -20,7 +20,7 @@ Partial Public Class frmPeriodicCheckCard_B
             lvParts.Items.Clear()
             lvParts.EndUpdate()
             RequiredPartsInfo_Show()
-            Cursor.Current = Cursors.WaitCursor
+            Cursor.Current = Cursors.Default
         End If
     End Sub
 
