@@ -63,9 +63,18 @@ Public Class frmPictureViewer
     Private Sub PictureSource_Load()
 
         Dim iTooltip As New ToolTip
+        Dim iImage As Image = Nothing
 
-        ' With no source, the panels are blanked and the toolbar buttons disabled.
-        If IsNothing(_PictureSource) Then
+        If Not IsNothing(_PictureSource) Then
+            Try
+                iImage = Image.FromFile(_PictureSource.FileFullName)
+            Catch ex As Exception
+                iImage = Nothing
+            End Try
+        End If
+
+        ' With no source or no loadable image, the panels are blanked and the toolbar buttons disabled.
+        If IsNothing(iImage) Then
 
             '---------------------------------------------------------------------
             '   PictureSourceがセットされていない場合は処理をスキップする
@@ -88,8 +97,8 @@ Public Class frmPictureViewer
         End If
 
         ' Image.FromFile keeps the file open until the image is disposed on close; a missing or
-        ' unreadable file throws here.
-        pctEquip.Image = Image.FromFile(_PictureSource.FileFullName)
+        ' unreadable file leaves the display blank above.
+        pctEquip.Image = iImage
 
         iTooltip.SetToolTip(Me.pctEquip, _PictureSource.ImageFormat)
 
