@@ -95,7 +95,11 @@ Public Class frmPropertyWindow
                 ' The icon and type name come from the file path, formed as Address & "\" & Name.
                 Case ContentType.WindowsFile
                     lblObjectType.Text = API.GetTypeName(_AddressValue & "\" & _NameValue)
-                    pctIcon.Image = API.ExtractAssociatedIcon(_AddressValue & "\" & _NameValue, 1).ToBitmap
+                    Using oIcon As System.Drawing.Icon = API.ExtractAssociatedIcon(_AddressValue & "\" & _NameValue, 1)
+                        pctIcon.Image = oIcon.ToBitmap
+                        ' Icon.FromHandle does not own the shell's icon handle, so it is destroyed here.
+                        If Environment.OSVersion.Platform = PlatformID.Win32NT Then API.DestroyIcon(oIcon.Handle)
+                    End Using
                     lblContents.Text = "ファイル"
                     CommandButtons_SetVisible(False)
 
