@@ -130,10 +130,10 @@ Partial Public Class frmRepairCard
             AddHandler Me.txtMainteHours.Leave, AddressOf TextBoxes.TextBoxNumeric_Leave_Point2
 
         Catch ex As Exception
-            ' The error is logged first, then Stop breaks into the debugger.
+            ' The error is logged first, then Stop breaks into the debugger when one is attached.
             MEisterLite.Error.AppendLogFile(System.Reflection.MethodInfo.GetCurrentMethod.Name, Err.Number, Err.Description, ex.StackTrace, True)
             '不具合の発生
-            Stop
+            If System.Diagnostics.Debugger.IsAttached Then Stop
         Finally
         End Try
     End Sub
