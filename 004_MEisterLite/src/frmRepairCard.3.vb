@@ -233,7 +233,7 @@ SET_SKIP:
         Catch ex As Exception
             ' The error is logged under this method's name.
             [Error].AppendLogFile(Reflection.MethodBase.GetCurrentMethod.Name, Err.Number, Err.Description, ex.StackTrace, True)
-            Stop
+            If System.Diagnostics.Debugger.IsAttached Then Stop
         Finally
 
 
@@ -428,17 +428,13 @@ SET_SKIP:
 
         End If
 
+        f.Dispose()
+
     End Sub
 
     Private Sub miPartsMaster_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles miPartsMaster.Click
 
         Proc_HideMParts(miPartsMaster.Checked)
-
-        If miPartsMaster.Checked Then
-            miPartsMaster.Checked = False
-        Else
-            miPartsMaster.Checked = True
-        End If
 
     End Sub
 
@@ -807,7 +803,11 @@ SET_SKIP:
             Dim _filePath As String = Split(CStr(lvDocuments.SelectedItems(0).Tag), "|")(1)
             ' Process.Start opens the path with whatever application the shell associates with
             ' that file.
-            System.Diagnostics.Process.Start(_filePath)
+            Try
+                System.Diagnostics.Process.Start(_filePath)
+            Catch ex As System.ComponentModel.Win32Exception
+                MessageBox.Show(ex.Message & vbCrLf & _filePath, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            End Try
 
         End If
 
