@@ -47,10 +47,11 @@ Public Module Backup
         Dim DT As New DataTable
         Dim Cmd As SqlCommand = Nothing
         Dim DA As SqlDataAdapter = Nothing
+        Dim Conn As SqlConnection = Nothing
 
         Try
 
-            Dim Conn As SqlConnection = New SqlConnection("server=" & Definitions.DBInfo.Server & ";Initial Catalog=master;User Id=" & Definitions.DBInfo.UID & ";Password=" & Definitions.DBInfo.PWD & ";")
+            Conn = New SqlConnection("server=" & Definitions.DBInfo.Server & ";Initial Catalog=master;User Id=" & Definitions.DBInfo.UID & ";Password=" & Definitions.DBInfo.PWD & ";")
 
             Conn.Open()
 
@@ -102,6 +103,10 @@ Public Module Backup
             If IsNothing(Cmd) = False Then
                 Cmd.Dispose()
                 Cmd = Nothing
+            End If
+            If IsNothing(Conn) = False Then
+                Conn.Dispose()
+                Conn = Nothing
             End If
         End Try
     End Function
@@ -307,16 +312,17 @@ Public Module Backup
         Else
             ' Mid$ is 1-based and IndexOf is 0-based, so the result keeps the underscore. For
             ' "medb_Backup_yyyyMMddHHmm.bak" this gives "_Backup_yyyyMMddHHmm.bak".
-            backupdate = Mid$(BackupFile, BackupFile.IndexOf("_") + 1)
+            Dim BackupName As String = IO.Path.GetFileName(BackupFile)
+            backupdate = Mid$(BackupName, Math.Max(BackupName.IndexOf("_"), 0) + 1)
         End If
 
         If ext = ".db_" Then
             If MessageBox.Show("MEister LE のデータベースを作成します。" & vbCrLf & "よろしいですか？", "確認", MessageBoxButtons.OKCancel, MessageBoxIcon.Question) <> DialogResult.OK Then Exit Sub
         Else
             ' Splitting "_Backup_yyyyMMddHHmm.bak" on "_" gives "", "Backup" and the stamp, so the
-            ' stamp is index 2. The name must contain at least two underscores.
+            ' stamp is index 2. A name with fewer than two underscores gives no stamp.
             Dim dt1 As String() = backupdate.Split("_"c)
-            Dim dt2 As String = dt1(2)          'yyyyMMddHHmm.bak
+            Dim dt2 As String = If(dt1.Length > 2, dt1(2), "")          'yyyyMMddHHmm.bak
             dt1 = dt2.Split("."c)
             Dim dt3 As String = dt1(0)
             ' This turns "yyyyMMddHHmm" into "yyyy/MM/dd HH:mm" so IsDate can parse it. If it
@@ -368,6 +374,7 @@ Public Module Backup
             Case Else
                 Cursor.Current = Cursors.Default
                 MessageBox.Show("旧データベース(medb)の削除に失敗しました。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                DB_Close(DB.master)
                 Exit Sub
         End Select
 
@@ -380,6 +387,7 @@ Public Module Backup
         If RC <> 0 Then
             Cursor.Current = Cursors.Default
             MessageBox.Show("データベース(medb)を復元できません。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            DB_Close(DB.master)
             Exit Sub
         End If
 
