@@ -27,9 +27,9 @@ Module ADO
 			' SQL authentication uses UID and PWD. Any other mode connects with the current
 			' Windows account through a trusted connection.
 			If AuthoMode = Definitions.AuthoMode.SQLAuthorize Then
-				con = New SqlConnection("server=" & ServerName & ";Initial Catalog=master;" & _
-				"User Id=" & UID & ";" & _
-				"Password=" & PWD & ";")
+				Dim csb As New SqlConnectionStringBuilder()
+				csb.DataSource = ServerName : csb.InitialCatalog = "master" : csb.UserID = UID : csb.Password = PWD
+				con = New SqlConnection(csb.ConnectionString)
 			Else
 				con = New SqlConnection( _
 				  "SERVER=" & ServerName & ";" & _
@@ -48,9 +48,17 @@ Module ADO
 			Dim strsql As String
 			Dim recadd As Integer
 
-			' The folder is always looked up with UID and PWD, whatever AuthoMode is. If that
-			' lookup fails, a folder on the system drive is used instead.
-			Dim strDatabasePath As String = GetDatabaseDir(ServerName, UID, PWD)
+			' SQL authentication looks the folder up with UID and PWD, and a failed lookup falls
+			' back to a folder on the system drive. Other modes query it on the open connection.
+			Dim strDatabasePath As String
+			If AuthoMode = Definitions.AuthoMode.SQLAuthorize Then
+				strDatabasePath = GetDatabaseDir(ServerName, UID, PWD)
+			Else
+				Using dirCmd As New SqlCommand("SELECT filename FROM sysdatabases WHERE name = 'master'", con)
+					strDatabasePath = System.IO.Path.GetDirectoryName(CStr(dirCmd.ExecuteScalar())) & "\MEister\"
+				End Using
+				If Not System.IO.Directory.Exists(strDatabasePath) Then System.IO.Directory.CreateDirectory(strDatabasePath)
+			End If
 
 			ProgressRate.Value = 43 : ProgressRate.Refresh() : My.Application.DoEvents() : System.Threading.Thread.Sleep(200)
 			'リストア元のmdfファイル名,ldfファイル名
@@ -108,7 +116,7 @@ Module ADO
 			Return Definitions.FunctionReturn.ErrorOccured
 		Finally
 			If Not IsNothing(cmd) Then cmd.Dispose() : cmd = Nothing
-			If con.State = ConnectionState.Open Then con.Close()
+			If Not IsNothing(con) AndAlso con.State = ConnectionState.Open Then con.Close()
 		End Try
 	End Function
 
@@ -128,9 +136,9 @@ Module ADO
 
 		Try
 			'マスターのパスを取得
-			sqlconn = New SqlConnection("server=" & ServerName & ";Initial Catalog=master;" & _
-						"User Id=" & UID & ";" & _
-						"Password=" & PWD & ";")
+			Dim csb As New SqlConnectionStringBuilder()
+			csb.DataSource = ServerName : csb.InitialCatalog = "master" : csb.UserID = UID : csb.Password = PWD
+			sqlconn = New SqlConnection(csb.ConnectionString)
 			sqlconn.Open()
 
 			'テーブルを選択するSQL文を生成  
