@@ -33,8 +33,10 @@ Module REG
 		SubKey = "SOFTWARE\AldaDex\" & Application.ProductName & "\Server\Database"
 		Try
 			HKLMSoftware = Registry.LocalMachine.OpenSubKey(SubKey)
-			Value = HKLMSoftware.GetValue(ValueName).ToString
+			Dim Raw As Object = HKLMSoftware.GetValue(ValueName)
 			HKLMSoftware.Close()
+			If Raw Is Nothing Then Return Nothing
+			Value = Raw.ToString
 
 			Return Value
 		Catch ex As NullReferenceException
