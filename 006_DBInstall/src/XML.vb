@@ -43,6 +43,9 @@ Module XML
 			Return -1
 		Finally
 			s = Nothing
+			If fs IsNot Nothing Then
+				fs.Close()
+			End If
 			fs = Nothing
 		End Try
 
