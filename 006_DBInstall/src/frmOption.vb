@@ -100,7 +100,7 @@ Public Class frmOption
             Return False
         End If
         ' Rejects the current user name or machine name appearing anywhere in the password.
-        If InStr(txtSAPwd.Text, Environment.UserName) > 0 Or InStr(txtSAPwd.Text, Environment.MachineName) > 0 Then
+        If InStr(1, txtSAPwd.Text, Environment.UserName, CompareMethod.Text) > 0 Or InStr(1, txtSAPwd.Text, Environment.MachineName, CompareMethod.Text) > 0 Then
             MessageBox.Show("強力なパスワードを設定する必要があります。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
             txtSAPwd.SelectAll()
             txtSAPwd.Select()
@@ -243,6 +243,7 @@ Public Class frmOption
         End With
 
         form.ShowDialog()
+        form.Dispose()
     End Sub
 
     Private Sub MessageForm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
