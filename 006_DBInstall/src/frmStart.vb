@@ -39,7 +39,7 @@ Public Class frmStart
   Private _DBInstanceName As String = "MEister"
 
   ''' <summary>
-  ''' Set for the 2017 tool or after a 3010 exit from the tool setup.
+  ''' Set for the 2017 tool or after a 3010 exit from the database or tool setup.
   ''' </summary>
   Public NeedToReboot As Boolean = False
 
@@ -328,6 +328,7 @@ Public Class frmStart
       End With
       Me.Refresh()
       My.Application.DoEvents()
+      Me.Cursor = Cursors.Default
       Cursor.Current = Cursors.Default
       Return
     End If
@@ -657,7 +658,8 @@ Public Class frmStart
 
   ''' <summary>
   ''' Runs SQL Server Express setup unattended and blocks the UI thread until it exits. Returns 0 on
-  ''' success, -1 when setup exits non-zero, -2 when Summary.txt is absent whatever the exit code,
+  ''' success or a 3010 exit (which sets NeedToReboot), -1 on any other non-zero exit, -2 when
+  ''' Summary.txt is absent whatever the exit code,
   ''' and -3 on an exception while launching or waiting.
   ''' </summary>
   Private Function SQLEXPRESS_Install(ByVal currentStep As Integer, ByVal stepsCount As Integer) As Integer
@@ -737,7 +739,7 @@ Public Class frmStart
       ' && キャンセルも無効にする
       btnCancel.Enabled = False
 
-      Dim p As New Process
+      Using p As New Process
       With p
         .StartInfo.FileName = Me._SetupFileFullName
         .StartInfo.Arguments = sArguments
@@ -764,6 +766,9 @@ Public Class frmStart
           End With
           If ret = 0 Then
             Return 0
+          ElseIf ret = 3010 Then
+            Me.NeedToReboot = True
+            Return 0
           Else
             Return -1
           End If
@@ -777,6 +782,7 @@ Public Class frmStart
 
 
       End With
+      End Using
 
     Catch ex As Exception
       MessageBox.Show(ex.Message + vbNewLine + vbNewLine + ex.StackTrace, "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
