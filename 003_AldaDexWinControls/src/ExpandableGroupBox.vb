@@ -300,8 +300,8 @@ Partial Public Class ExpandableGroupBox
         If (Me.Top > -6) Then
             Dim _textSize As Size = TextRenderer.MeasureText(Me.Text, Me.Font)
             '# Paint Text
-            Dim bounds As Rectangle = e.ClipRectangle
-            ' The caption starts right of the button, at clip X plus 4 + 14.
+            Dim bounds As Rectangle = Me.ExpandButton.ClientRectangle
+            ' The caption starts right of the button, at X 4 + 14.
             bounds.X += ExpandButton.Location.X + ExpandButton.Size.Width
             '# Hooks for problematic top border
             If (Me.Top < 0) Then bounds.Y = bounds.Y + Me.Top
