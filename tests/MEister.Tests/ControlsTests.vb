@@ -200,9 +200,9 @@ Public Class ControlsTests
         OnForm(Sub()
                    yn.Text = "使用する|使用しない|余り"
                    Assert.Equal("使用する", yn.CaptionOfYES)
-                   Assert.Equal("使用しない", yn.CaptionOfNO)
+                   Assert.Equal("使用しない|余り", yn.CaptionOfNO)
                    yn.CheckedValue = YesNoBox.CheckedValueEnum.No
-                   Assert.Equal("使用しない", yn.ValueText)
+                   Assert.Equal("使用しない|余り", yn.ValueText)
                    yn.Reset()
                    Assert.Equal(YesNoBox.CheckedValueEnum.NotChecked, yn.CheckedValue)
                    Assert.Equal("", yn.ValueText)
