@@ -165,6 +165,8 @@ Public Class ControlsTests
         dt.Columns.Add("名称")
         dt.Rows.Add(10, "輸液ポンプ")
         dt.Rows.Add(20, "人工呼吸器")
+        ' a row without a name
+        dt.Rows.Add(30, DBNull.Value)
         Dim cbo As New MultiColumnComboBox()
         OnForm(Sub()
                    cbo.SetDataSource(dt, "3;10", "名称", "コード")
@@ -178,6 +180,10 @@ Public Class ControlsTests
 
     <Fact>
     Public Sub PasswordTextBox_PreviewShowsThePlainTextOnlyWhilePressed()
+        Using plain As New PasswordTextBox()
+            ' without AllowShowPlaneText the icon cannot be pressed
+            Assert.False(plain.Controls.OfType(Of PictureBox)().Single().Enabled)
+        End Using
         Dim pwd As New PasswordTextBox() With {.PasswordChar = "*"c, .AllowShowPlaneText = True}
         OnForm(Sub()
                    pwd.Text = "secret"
@@ -191,22 +197,41 @@ Public Class ControlsTests
                    Assert.Equal("secret", pwd.Text)
                    pwd.AllowShowPlaneText = False
                    Assert.False(pb.Visible)
+                   pwd.BackColor = Color.LightYellow
+                   Assert.Equal(Color.LightYellow, pwd.TextBox.BackColor)
                End Sub, pwd)
     End Sub
 
     <Fact>
     Public Sub YesNoBox_SplitsItsCaptionsAndClearsBothButtons()
         Dim yn As New YesNoBox()
+        Dim changes As Integer = 0
+        AddHandler yn.CheckedValueChanged, Sub() changes += 1
         OnForm(Sub()
                    yn.Text = "使用する|使用しない|余り"
                    Assert.Equal("使用する", yn.CaptionOfYES)
                    Assert.Equal("使用しない|余り", yn.CaptionOfNO)
+                   ' focus may already have checked Yes
+                   changes = 0
                    yn.CheckedValue = YesNoBox.CheckedValueEnum.No
                    Assert.Equal("使用しない|余り", yn.ValueText)
+                   Assert.Equal(1, changes)
                    yn.Reset()
                    Assert.Equal(YesNoBox.CheckedValueEnum.NotChecked, yn.CheckedValue)
                    Assert.Equal("", yn.ValueText)
+                   Assert.Equal(2, changes)
                End Sub, yn)
+    End Sub
+
+    <Fact>
+    Public Sub ExpandableGroupBox_CollapsesBeforeItHasAParentAndExpandsToItsHeight()
+        Using box As New ExpandableGroupBox() With {.Height = 200}
+            box.IsExpanded = False
+            Assert.Equal(box.CollapsedHeight, box.Height)
+            box.Collapse()
+            box.Expand()
+            Assert.Equal(200, box.Height)
+        End Using
     End Sub
 
     ''' <summary>Red pixels on screen inside the control.</summary>
