@@ -418,7 +418,7 @@ Partial Module ADO
             Return -1
         Catch ex As Exception
             [Error].AppendLogFile(System.Reflection.MethodInfo.GetCurrentMethod().Name, Err.Number, Err.Description, ex.StackTrace, True)
-            Debugger.Break()
+            If Debugger.IsAttached Then Debugger.Break()
             Return -1
         Finally
 
@@ -486,7 +486,7 @@ Partial Module ADO
             Return -1
         Catch ex As Exception
             [Error].AppendLogFile(System.Reflection.MethodInfo.GetCurrentMethod().Name, Err.Number, Err.Description, ex.StackTrace, True)
-            Debugger.Break()
+            If Debugger.IsAttached Then Debugger.Break()
             Return -1
         Finally
             If Command IsNot Nothing Then

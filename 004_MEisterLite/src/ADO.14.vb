@@ -210,7 +210,7 @@ Partial Module ADO
                               Err.Description, _
                               ex.StackTrace, True)
             rtn = -1
-            Stop
+            If System.Diagnostics.Debugger.IsAttached Then Stop
         Finally
             mComm.Dispose()
         End Try
