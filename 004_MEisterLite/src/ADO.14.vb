@@ -136,17 +136,20 @@ Partial Module ADO
                                           ByVal pParts As String) As Integer
 
         Dim mSql As String
+        Dim mTrans As SqlTransaction = Nothing
         Dim mComm As New SqlCommand
         Dim rtn As Integer
 
         Try
             If Not GdbCONN.State = ConnectionState.Open Then GdbCONN.Open()
+            mTrans = GdbCONN.BeginTransaction()
 
             With mComm
                 ' This uses the same clear procedure and work table as AddMaintenanceParts. Only
                 ' the final procedure differs.
                 .CommandText = "EXEC SP_Clear_Maintenance_Parts " & _
                                pHistoryID.ToString
+                .Transaction = mTrans
                 .CommandType = CommandType.Text
                 .Connection = GdbCONN
                 rtn = .ExecuteNonQuery
@@ -177,6 +180,7 @@ Partial Module ADO
                            pHistoryID.ToString & ", " & mPart(i).ToString & ")"
                     With mComm
                         .CommandText = mSql
+                        .Transaction = mTrans
                         .CommandType = CommandType.Text
                         .Connection = GdbCONN
                         .ExecuteNonQuery()
@@ -189,6 +193,7 @@ Partial Module ADO
                 mComm = New SqlCommand
                 With mComm
                     .CommandText = mSql
+                    .Transaction = mTrans
                     .CommandType = CommandType.StoredProcedure
                     .Connection = GdbCONN
                     rtn = .ExecuteNonQuery()
@@ -197,6 +202,7 @@ Partial Module ADO
             Else
 
             End If
+            mTrans.Commit()
 
         Catch eSQL As SqlException
             AppError.AppendLogFile(GetCurrentMethod.Name & " (SQLError)", _
@@ -212,6 +218,8 @@ Partial Module ADO
             rtn = -1
             If System.Diagnostics.Debugger.IsAttached Then Stop
         Finally
+            If mTrans IsNot Nothing AndAlso mTrans.Connection IsNot Nothing Then mTrans.Rollback()
+            If mTrans IsNot Nothing Then mTrans.Dispose()
             mComm.Dispose()
         End Try
 
