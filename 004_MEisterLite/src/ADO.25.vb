@@ -137,7 +137,7 @@ NORMAL_EXIT:
 
 CatchErr:
         ds.Dispose()
-        Adp.Dispose()
+        If Adp IsNot Nothing Then Adp.Dispose()
 
         Return -1
 
@@ -188,7 +188,7 @@ NORMAL_EXIT:
         Return cnt
 
 CatchErr:
-        cmd.Dispose()
+        If cmd IsNot Nothing Then cmd.Dispose()
     End Function
 
     '部品マスターの検索
