@@ -128,6 +128,7 @@ Partial Module ADO
                 Else
                     ' One new key is taken per inserted row.
                     NewKey = GetNewKey(enmマスタ.Sceキー, "")     '点検間隔キーを取得
+                    If NewKey = -1 Then Return -1
                     With IntervalInfos.Rows(Cnt)
                         'パラメータの設定
                         IntervalParameter = New SqlParameter("@IntervalID", SqlDbType.Int, 8, 1)

@@ -400,6 +400,7 @@ Partial Module ADO
             If GdbCONN.State <> ConnectionState.Open Then GdbCONN.Open()
 
             NewID = CInt(GetNewKey(enmマスタ.カタログマスタ, ""))  '新規マスターキー採番
+            If NewID = -1 Then Return -1
             SQL = "INSERT INTO M_Catalog("
             SQL = SQL & "CatalogCode, "
             SQL = SQL & "CatalogName, "

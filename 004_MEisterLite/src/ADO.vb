@@ -480,6 +480,9 @@ Partial Module ADO
 
 				Dim lngFirstID As Long
 				lngFirstID = GetNewKey(GlobalDefinitions.Definitions.enmマスタ.設備情報)
+				If lngFirstID = -1 Then
+					Return Nothing
+				End If
 
 				NewNo = Format(lngFirstID, "00000#")
 				Return NewNo
