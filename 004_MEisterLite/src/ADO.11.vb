@@ -294,6 +294,9 @@ Partial Module ADO
                 '待機状態には周期点検のみで点検の日条件が無い為、任意　を言う状態自体存在しない為、記録せずに稼働へ移行させる
 
                 NewHistoryID = AddNewDailyCheckHistory(EquipCode, MaintenanceDivisionCode, DateOfStatusStart, Memo, UserCode, Evaluation)
+                If NewHistoryID = -1 Then
+                    Return -1
+                End If
                 ' The latest standby record is linked to the daily check just added, so the daily
                 ' check must be inserted first.
                 StandbyHistoryID = GetLastStandbyHistoryID(EquipCode)
