@@ -135,9 +135,9 @@ Public Class MEMachine
                     ' six digits, so key 42 becomes "000042" and key 123456 stays "123456".
                     Dim newKeyValue As Long = CLng(ADO.GetNewKey(enmマスタ.階層63, ""))
                     _KanriNoValue = Format(newKeyValue, "00000#")
-                    ' A key of exactly 1000000, the first one that needs seven digits, leaves the
-                    ' number blank instead.
-                    If _KanriNoValue = "1000000" Then
+                    ' A key of exactly 1000000, the first one that needs seven digits, or the -1 of a
+                    ' failed GetNewKey leaves the number blank instead.
+                    If _KanriNoValue = "1000000" OrElse newKeyValue = -1 Then
                         _KanriNoValue = ""
                     End If
                 Else
