@@ -148,7 +148,7 @@ Module CatalogCardView
             If .AddNew Then .CatalogNo = CInt(ADO.GetNewKey(enmマスタ.カタログ, ""))
             If .AddNew Then .DateOfRegistration = Now
             .DateOfUpdate = Now
-            If ADO.UpdateCatalog(cs) <> 0 Then
+            If .CatalogNo = -1 OrElse ADO.UpdateCatalog(cs) <> 0 Then
                 MessageBox.Show("機器カタログ情報の保存に失敗しました。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 Return False
             End If
