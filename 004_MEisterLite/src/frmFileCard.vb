@@ -88,7 +88,7 @@ Public Class frmFileCard
             .FileFullName = txtFileFullName.Text
             .Comment = txtComment.Text
             If .IsAddNew Then .FileID = CLng(ADO.GetNewKey(enmマスタ.添付ファイルリスト, ""))
-            ret = ADO.UpdateAttachedFileList(_CardSourceValue)
+            ret = If(.FileID = -1, -1, ADO.UpdateAttachedFileList(_CardSourceValue))
             ' 新規登録では関連先との関連付けを登録する（定期点検は PeriodicCheckID で関連付け済）
             If ret <> -1 AndAlso .IsAddNew Then
                 Select Case .RelatedData
