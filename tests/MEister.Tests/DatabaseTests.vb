@@ -317,4 +317,24 @@ Public Class DatabaseTests
         Assert.Equal({before(0), before(1) + 1, before(2)}, counts())
     End Sub
 
+    <Fact>
+    Public Sub Rent_MovedOnWithNoEarlierRentRecord_StartsOne()
+        Dim no = AddMachine()
+        Dim m As New MEMachine
+        ADO.GetData2Class(no, m, クラス名.機器情報, Nothing)
+        m.IsAddNew = False
+        Assert.Equal(0, ADO.UpdateEquip(m, enm貸出記録の状態遷移.EndAndNewStart_and_Again))
+        Assert.Equal(1L, CLng(Sql("SELECT COUNT(*) FROM T_RentHistory WHERE EquipCode = @p0", no)))
+    End Sub
+
+    <Fact>
+    Public Sub CatalogImport_LineWithNullSalesStartDate_IsStored()
+        Dim name = "取込" & DateTime.Now.ToString("HHmmssfff")
+        Using answer As New StartTests.MessageBoxAnswer(DialogResult.OK)
+            Assert.Equal(0, ADO.CatalogList_Import(Split(name & ",D001,8001,1,1,,NULL,0,,0,,1,98000,0,0,0,6,0,12,,NULL,NULL,100VA,", ",")))
+            Assert.Empty(answer.Texts)
+        End Using
+        Assert.Equal(DBNull.Value, Sql("SELECT DateOfSalesBegin FROM M_Catalog WHERE CatalogName = @p0", name))
+    End Sub
+
 End Class
