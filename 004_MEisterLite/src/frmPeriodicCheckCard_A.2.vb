@@ -324,9 +324,9 @@ Partial Public Class frmPeriodicCheckCard_A
             cboUser.Focus()
         Catch ex As Exception
             ' The method name, error and stack trace are logged. Stop then breaks into the
-            ' debugger.
+            ' debugger when one is attached.
             AppendLogFile(Reflection.MethodInfo.GetCurrentMethod.Name, Err.Number, Err.Description, ex.StackTrace, True)
-            Stop
+            If System.Diagnostics.Debugger.IsAttached Then Stop
         Finally
         End Try
     End Sub
