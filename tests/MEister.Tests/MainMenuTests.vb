@@ -305,6 +305,15 @@ Public Class MainMenuTests
         Assert.Equal(CInt(Definitions.enmステータス.廃棄済), Status())
     End Sub
 
+    <Fact>
+    Public Sub Reborn_AfterAnotherNumberIsTyped_AsksForANewScan()
+        Disposed()
+        ' another machine's number typed over the scanned one, not looked up
+        _Menu.Controls.Find("mcboEquipNo", True)(0).Text = AddMachine()
+        Drive(Sub() Click("btnReborn"), ("MessageBoxForm", Sub(f) f.Close()))
+        Assert.False(_Menu.Controls.Find("btnReborn", True)(0).Enabled)
+    End Sub
+
     ''' <summary>Records a status change of the machine as the status cards do (ADO.UpdateStatus).</summary>
     Private Sub SetStatus(status As Definitions.enmステータス)
         Dim m As New MEMachine

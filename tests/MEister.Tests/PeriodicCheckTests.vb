@@ -56,6 +56,20 @@ Public Class PeriodicCheckTests
     End Sub
 
     <Fact>
+    Public Sub CardB_ACostLeftAgainUnchanged_IsKeptAndSaved()
+        Dim no As String = WaitingMachine()
+        Dim leave = GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance)
+        NewCheckB(no, Sub(card)
+                          ' the typed cost is shown as "\1,500" on leaving; leaving the box again takes that as it is
+                          card.txtCost.Text = "1500"
+                          leave.Invoke(card.txtCost, {EventArgs.Empty})
+                          leave.Invoke(card.txtCost, {EventArgs.Empty})
+                          card.tsbSave.PerformClick()
+                      End Sub)
+        Assert.Equal(1500D, CDec(StartTests.Sql("SELECT Cost FROM T_PeriodicCheck WHERE EquipCode = @p0", no)))
+    End Sub
+
+    <Fact>
     Public Sub CardB_EndDateOnAReopenedCheck_PutsTheMachineBackToWaiting()
         Dim no As String = WaitingMachine()
         ' 定期点検 登録, saved without an end date
