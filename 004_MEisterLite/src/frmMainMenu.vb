@@ -854,6 +854,10 @@ Public Class frmMainMenu
 #End Region
 
     Private Sub tsmiBiohazardingF_Click(sender As Object, e As EventArgs) Handles tsmiBiohazardingF.Click
+        If ChkEquipNoBeforeOperation() = False Then
+            Exit Sub
+        End If
+
         BiohazardingF_Down()
         mcboEquipNo.SelectAll()
         mcboEquipNo.Select()
