@@ -561,6 +561,7 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
 
     Private Sub StatusWait_Set()
         If _CurrentFlexGrid.RowSel < 0 Then Exit Sub
+        If _CurrentFlexGrid.Rows(_CurrentFlexGrid.RowSel).IsNode Then Exit Sub
 
         Dim ManageCode As String
         Dim Machine As New MEMachine
