@@ -51,7 +51,7 @@ Public Module Backup
 
         Try
 
-            Conn = New SqlConnection("server=" & Definitions.DBInfo.Server & ";Initial Catalog=master;User Id=" & Definitions.DBInfo.UID & ";Password=" & Definitions.DBInfo.PWD & ";")
+            Conn = New SqlConnection(New SqlConnectionStringBuilder With {.DataSource = Definitions.DBInfo.Server, .InitialCatalog = "master", .UserID = Definitions.DBInfo.UID, .Password = Definitions.DBInfo.PWD}.ConnectionString)
 
             Conn.Open()
 
