@@ -44,15 +44,16 @@ Public Module ADO
 
     ''' <summary>データベースに接続する (0:成功 -1:失敗)</summary>
     Public Function DB_Connect(ByVal target As DB, Optional ByVal ShowMessage As Boolean = True) As Integer
-        Dim ConnectionString As String = "Data Source=" & Definitions.DBInfo.Server & ";" &
-                                         "Initial Catalog=" & If(target = DB.master, "master", Definitions.DBName_medb) & ";"
+        ' The builder quotes each value, so a password holding ";" or "=" stays whole.
+        Dim Builder As New SqlConnectionStringBuilder With {.DataSource = If(Definitions.DBInfo.Server, ""),
+                                                            .InitialCatalog = If(target = DB.master, "master", Definitions.DBName_medb)}
         If Definitions.DBInfo.AuthorizationMode = Definitions.AuthoMode.SQLAuthorize Then
-            ConnectionString &= "User ID=" & Definitions.DBInfo.UID & ";Password=" & Definitions.DBInfo.PWD
+            Builder.UserID = If(Definitions.DBInfo.UID, "") : Builder.Password = If(Definitions.DBInfo.PWD, "")
         Else
-            ConnectionString &= "Integrated Security=SSPI"
+            Builder.IntegratedSecurity = True
         End If
         Try
-            Connections(target) = New SqlConnection(ConnectionString)
+            Connections(target) = New SqlConnection(Builder.ConnectionString)
             Connections(target).Open()
             Return 0
         Catch ex As Exception
