@@ -45,6 +45,21 @@ Public Class GlobalDefinitionsTests
     End Sub
 
     <Fact>
+    Public Sub SettingFile_ThatFailsToLoad_CanBeSavedAgain()
+        WithSettingFileKept(
+            Sub()
+                File.WriteAllText(Definitions.SETTINGFILE, "<EnvironmentSetting>")
+                Dim es As New EnvironmentSetting
+                Assert.Equal(-1, XML.Deserialize(es))
+                es.Init()
+                Using answers As New DialogAnswers()
+                    Assert.Equal(0, XML.Serialize(es))
+                    Assert.Empty(answers.Messages)
+                End Using
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RegInfoLoad_ReadsTheDatabaseLoginAndDecryptsThePassword()
         Dim key = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\AldaDex\MEisterLE\Server\Database")
         Dim old = key.GetValueNames().ToDictionary(Function(n) n, Function(n) key.GetValue(n))
