@@ -55,6 +55,23 @@ Public Class UpdateCheckListsTests
     End Sub
 
     <Fact>
+    Public Sub Go_KeepsAFileWhoseNewNameIsTaken()
+        Dim dir = Path.Combine(Path.GetTempPath(), "meister-checklists-taken")
+        If Directory.Exists(dir) Then Directory.Delete(dir, True)
+        Directory.CreateDirectory(dir)
+        File.WriteAllText(Path.Combine(dir, "[日常点検 A].xlsx"), "old")
+        File.WriteAllText(Path.Combine(dir, "日常点検_A_.xlsx"), "new")
+
+        Using frm = StartForm(dir, "YOUR_SA_PASSWORD"), answers As New DialogAnswers(DialogResult.OK)
+            CallPrivate(frm, "btnGo_Click", frm, EventArgs.Empty)
+            Assert.Equal({"この内容で更新します。よろしいですか？", "処理が完了しました。"}, answers.Messages)
+        End Using
+
+        Assert.Equal("old", File.ReadAllText(Path.Combine(dir, "[日常点検 A].xlsx")))
+        Assert.Equal("new", File.ReadAllText(Path.Combine(dir, "日常点検_A_.xlsx")))
+    End Sub
+
+    <Fact>
     Public Sub Confirm_ReportsAFailedLogin()
         Using frm = StartForm("", "wrong"), answers As New DialogAnswers()
             CallPrivate(frm, "btnDB_Confirm_Click", frm, EventArgs.Empty)
