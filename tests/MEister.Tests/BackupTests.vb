@@ -83,6 +83,19 @@ Public Class BackupTests
     End Sub
 
     <Fact>
+    Public Sub RestoreDB_TakesABackupNamedWithoutAStamp()
+        Dim dest = Path.Combine(Root, "plain")
+        Using menu = OpenMenu()
+            Click(menu, "btnBackup_DB_Click", Destination(dest), Nothing)
+            Dim plain = Path.Combine(dest, "medb.bak")
+            File.Move(BackupFile(dest), plain)
+            Sql("UPDATE MM_GlobalSettings SET FieldValue = @v WHERE FieldName = 'DBVersion'", "after")
+            Click(menu, "btnRestore_DB_Click", DialogAnswers.Enter("pw"), Nothing, plain, Nothing, Nothing)
+        End Using
+        Assert.Equal("before", Marker())
+    End Sub
+
+    <Fact>
     Public Sub BackupFiles_ThenRestoreFiles_BringsTheFilesBack()
         Dim dest = Path.Combine(Root, "files")
         Using menu = OpenMenu()
