@@ -104,7 +104,7 @@ Public Class ListViewItemComparer
       Case ComparerMode.[Integer]          '整数                                                           ↓小さいほうから
         ' Cell text must convert with CInt, or the call throws InvalidCastException. Empty cells
         ' throw too.
-        result = Integer.Parse(CType(CInt((DirectCast(x, ListViewItem).SubItems(Me.[_column]).Text)), String)) - Integer.Parse(CType(CInt((DirectCast(y, ListViewItem).SubItems(Me.[_column]).Text)), String))
+        result = Integer.Parse(CType(CInt((DirectCast(x, ListViewItem).SubItems(Me.[_column]).Text)), String)).CompareTo(Integer.Parse(CType(CInt((DirectCast(y, ListViewItem).SubItems(Me.[_column]).Text)), String)))
       Case ComparerMode.[Long]             '長い整数
         result = Long.Parse(CType(CLng((DirectCast(x, ListViewItem).SubItems(Me.[_column]).Text)), String)).CompareTo(Long.Parse(CType(CLng((DirectCast(y, ListViewItem).SubItems(Me.[_column]).Text)), String)))
       Case ComparerMode.DateTime         '日付時刻
