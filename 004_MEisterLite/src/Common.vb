@@ -1662,13 +1662,18 @@ Module Common
     ''' <param name="pClass">オーナーに対する可変情報を保持するクラス</param>
     Public Function GetData2Class(ByVal pKeyCode As Object, ByRef pClass As Object, ByVal pClassName As クラス名) As Integer
         Dim KeyCode = pKeyCode
-        ' Only PictureInfo is filled; other class names leave pClass untouched. The return value
-        ' is never assigned, so the function returns 0 in every case.
+        ' Only PictureInfo is filled; other class names leave pClass untouched. It returns -1
+        ' when the file can't be read as an image, and 0 otherwise.
         Select Case pClassName
             Case クラス名.PictureInfo
                 ' Image.FromFile throws if the file is missing or is not an image. The image is
                 ' disposed right after its size is read so the file lock is released.
-                Dim img As Image = Image.FromFile(KeyCode)
+                Dim img As Image
+                Try
+                    img = Image.FromFile(KeyCode)
+                Catch ex As Exception
+                    Return -1
+                End Try
                 pClass = New PictureInfo
                 CType(pClass, PictureInfo).FileFullName = KeyCode
                 CType(pClass, PictureInfo).ImageWidth = img.Width
