@@ -302,18 +302,21 @@ Partial Module ADO
                 Return -1
             End If
 
-            ' 状態履歴をバックアップ
-            rtn = DeleteHistory_Backup(CurrentStatusHistoryId.HistoryID, enm履歴一覧.状態履歴, tran)
-            If rtn <> 0 Then
-                tran.Rollback()
-                Return -1
-            End If
+            ' A check or repair that no status row names has no status row to delete.
+            If CurrentStatusHistoryId IsNot Nothing Then
+                ' 状態履歴をバックアップ
+                rtn = DeleteHistory_Backup(CurrentStatusHistoryId.HistoryID, enm履歴一覧.状態履歴, tran)
+                If rtn <> 0 Then
+                    tran.Rollback()
+                    Return -1
+                End If
 
-            ' 状態履歴を削除
-            rtn = DeleteHistory(CurrentStatusHistoryId.HistoryID, enm履歴一覧.状態履歴, tran)
-            If rtn <> 0 Then
-                tran.Rollback()
-                Return -1
+                ' 状態履歴を削除
+                rtn = DeleteHistory(CurrentStatusHistoryId.HistoryID, enm履歴一覧.状態履歴, tran)
+                If rtn <> 0 Then
+                    tran.Rollback()
+                    Return -1
+                End If
             End If
 
             ' The equipment's current row is read again inside tran so that it reflects the
@@ -329,7 +332,7 @@ Partial Module ADO
                 rtn = GetData2Class(csh.EquipCode, hoge, クラス名.装置明細データ, tran)
                 hoge.ステータス = csh.StatusCode
                 UpdateEquip(hoge, enm貸出記録の状態遷移.なし, False)
-            Else
+            ElseIf CurrentStatusHistoryId IsNot Nothing Then
                 ' 状態履歴を前に戻す
                 rtn = UpdateStatusHistory_AdjustToPrev(NextStatusHistoryId.HistoryID, PrevStatusHistoryId.DateOfEnd, tran)
                 If rtn <> 0 Then
@@ -564,18 +567,21 @@ Partial Module ADO
                 Return -1
             End If
 
-            ' 状態履歴をバックアップ（T_StatusHistory)
-            rtn = DeleteHistory_Backup(CurrentStatusHistoryId.HistoryID, enm履歴一覧.状態履歴, tran)
-            If rtn <> 0 Then
-                tran.Rollback()
-                Return -1
-            End If
+            ' A check or repair that no status row names has no status row to delete.
+            If CurrentStatusHistoryId IsNot Nothing Then
+                ' 状態履歴をバックアップ（T_StatusHistory)
+                rtn = DeleteHistory_Backup(CurrentStatusHistoryId.HistoryID, enm履歴一覧.状態履歴, tran)
+                If rtn <> 0 Then
+                    tran.Rollback()
+                    Return -1
+                End If
 
-            ' 状態履歴を削除（T_StatusHistory)
-            rtn = DeleteHistory(CurrentStatusHistoryId.HistoryID, enm履歴一覧.状態履歴, tran)
-            If rtn <> 0 Then
-                tran.Rollback()
-                Return -1
+                ' 状態履歴を削除（T_StatusHistory)
+                rtn = DeleteHistory(CurrentStatusHistoryId.HistoryID, enm履歴一覧.状態履歴, tran)
+                If rtn <> 0 Then
+                    tran.Rollback()
+                    Return -1
+                End If
             End If
 
             ' The equipment's current row is read again inside tran so that it reflects the
@@ -593,7 +599,7 @@ Partial Module ADO
                 hoge.ステータス = csh.StatusCode
 
                 UpdateEquip(hoge, enm貸出記録の状態遷移.なし, False)
-            Else
+            ElseIf CurrentStatusHistoryId IsNot Nothing Then
                 ' 状態履歴を前に戻す
                 rtn = UpdateStatusHistory_AdjustToPrev(NextStatusHistoryId.HistoryID, PrevStatusHistoryId.DateOfEnd, tran)
                 If rtn <> 0 Then
