@@ -528,4 +528,13 @@ Public Class CardsTests
     End Sub
 #End Region
 
+    <Fact>
+    Public Sub PictureViewer_AFileThatIsNoPicture_IsRefusedWithAMessage()
+        Dim pict As String = Path.Combine(Path.GetTempPath(), "not-a-picture.png")
+        File.WriteAllText(pict, "画像ではない")
+        Dim result As DialogResult
+        MainMenuTests.Drive(Sub() result = ShowInfo.PictureViewer_ShowDialog(pict), ("MessageBoxForm", MainMenuTests.OK))
+        Assert.Equal(DialogResult.Cancel, result)
+    End Sub
+
 End Class
