@@ -504,6 +504,36 @@ Public Class CardsTests
     End Sub
 
     <Fact>
+    Public Sub RepairCard_Delete_RemovesTheRepairUnderWay()
+        Dim no As String = AddMachine()
+        Definitions.GLOBALSETTINGSInfo.DeletePassword = "0000"
+        Assert.Equal(0, Global.Configuration.ADO.GetGlobalSettings_Set())
+        Dim mc As New MaintenanceCard
+        ADO.GetData2Class(no, mc, クラス名.装置, Nothing)
+        mc.AddNew = True
+        Dim frm As New frmRepairCard With {.CardSource = mc}
+        WithDialogs(Sub() frm.ShowDialog(),
+                    Sub(f)
+                        frm.cboSource.SelectedIndex = frm.cboSource.Items.Count - 1
+                        frm.cboUser.SelectedIndex = MEisterLite.Common.GetSelectIndexFromSelectedValue(frm.cboUser, 1)
+                        frm.tsbSave.PerformClick()
+                        If frm.Visible Then frm.Close()
+                    End Sub)
+        Dim id As Long = CLng(StartTests.Sql("SELECT max(MaintenanceID) FROM T_Maintenance WHERE EquipCode = @p0", no))
+        Dim card As Form = Nothing
+        MainMenuTests.Drive(Sub() History.MainteHistory_ShowDetail(id),
+                            ("frmRepairCard", Sub(f)
+                                                  card = f
+                                                  CType(f, frmRepairCard).tsbDelete.PerformClick()
+                                                  If f.Visible Then f.Close()
+                                              End Sub),
+                            ("MessageBoxForm", MainMenuTests.Yes), ("frmEnterPassword", MainMenuTests.Password("0000")),
+                            ("MessageBoxForm", MainMenuTests.Yes), ("MessageBoxForm", MainMenuTests.OK))
+        card.Dispose()
+        Assert.Equal(0, CInt(StartTests.Sql("SELECT count(*) FROM T_Maintenance WHERE MaintenanceID = @p0", id)))
+    End Sub
+
+    <Fact>
     Public Sub FileCard_AFileFromOutsideTheSharedFolder_IsCopiedIntoIt_AndListedWhereItIs()
         Dim no As String = AddMachine()
         Dim doc As String = Path.Combine(Path.GetTempPath(), "outside-" & no & ".txt")
