@@ -14,18 +14,18 @@ Public Class MonthlyReport
     Private _ReturnResult As Long 		'返却実績
     Private _RentMemo As String
     Private _DailyCheckResult As Long		'始業点検実績
-    Private _DailyCheckResult_OK As Long	'始業点検実績 '26 ADD 2023/08/31
-    Private _DailyCheckResult_NG As Long	'始業点検実績 '26 ADD 2023/08/31
-    Private _DailyCheckResult_None As Long	'始業点検実績 '26 ADD 2023/08/31
+    Private _DailyCheckResult_OK As Long	'始業点検実績
+    Private _DailyCheckResult_NG As Long	'始業点検実績
+    Private _DailyCheckResult_None As Long	'始業点検実績
     Private _DailyCheckMemo As String
     Private _PeriodicBResult As Long		'定期点検A 予定
-    Private _PeriodicBResult_OK As Long	    'A点検OK '26 ADD 2023/08/31
-    Private _PeriodicBResult_NG As Long	    'A点検NG '26 ADD 2023/08/31
-    Private _PeriodicBResult_None As Long	'A点検未実施 '26 ADD 2023/08/31
-    Private _PeriodicAResult As Long	    '定期点検B 予定 ※計画保全09-01 MOD
-    Private _PeriodicAResult_OK As Long	    'B点検OK '26 ADD 2023/08/31
-    Private _PeriodicAResult_NG As Long	    'B点検NG '26 ADD 2023/08/31
-    Private _PeriodicAResult_None As Long	'B点検未実施 '26 ADD 2023/08/31
+    Private _PeriodicBResult_OK As Long	    'A点検OK
+    Private _PeriodicBResult_NG As Long	    'A点検NG
+    Private _PeriodicBResult_None As Long	'A点検未実施
+    Private _PeriodicAResult As Long	    '定期点検B 予定
+    Private _PeriodicAResult_OK As Long	    'B点検OK
+    Private _PeriodicAResult_NG As Long	    'B点検NG
+    Private _PeriodicAResult_None As Long	'B点検未実施
     Private _PeriodicMemo As String
     Private _RepairResult As Long				    '修理件数
     Private _RepairMakerResult As Long			    'メーカ修理件数
@@ -159,7 +159,7 @@ Public Class MonthlyReport
         End Set
     End Property
 
-    Public Property PeriodicBResult_OK() As Long                       '26 ADD 2023/08/31
+    Public Property PeriodicBResult_OK() As Long
         Get
             Return _PeriodicBResult_OK
         End Get
@@ -168,7 +168,7 @@ Public Class MonthlyReport
         End Set
     End Property
 
-    Public Property PeriodicBResult_NG() As Long                       '26 ADD 2023/08/31
+    Public Property PeriodicBResult_NG() As Long
         Get
             Return _PeriodicBResult_NG
         End Get
@@ -177,7 +177,7 @@ Public Class MonthlyReport
         End Set
     End Property
 
-    Public Property PeriodicBResult_None() As Long                     '26 ADD 2023/08/31
+    Public Property PeriodicBResult_None() As Long
         Get
             Return _PeriodicBResult_None
         End Get
@@ -187,7 +187,7 @@ Public Class MonthlyReport
     End Property
 
 
-    Public Property PeriodicAResult() As Long                           '26 ADD 2023/08/31
+    Public Property PeriodicAResult() As Long
         Get
             Return _PeriodicAResult
         End Get
@@ -196,7 +196,7 @@ Public Class MonthlyReport
         End Set
     End Property
 
-    Public Property PeriodicAResult_OK() As Long                       '26 ADD 2023/08/31
+    Public Property PeriodicAResult_OK() As Long
         Get
             Return _PeriodicAResult_OK
         End Get
@@ -205,7 +205,7 @@ Public Class MonthlyReport
         End Set
     End Property
 
-    Public Property PeriodicAResult_NG() As Long                       '26 ADD 2023/08/31
+    Public Property PeriodicAResult_NG() As Long
         Get
             Return _PeriodicAResult_NG
         End Get
@@ -214,7 +214,7 @@ Public Class MonthlyReport
         End Set
     End Property
 
-    Public Property PeriodicAResult_None() As Long                       '26 ADD 2023/08/31
+    Public Property PeriodicAResult_None() As Long
         Get
             Return _PeriodicAResult_None
         End Get
@@ -392,7 +392,7 @@ Public Class MonthlyReport
         End Set
     End Property
 
-    Public Property StatusPeriodicOver() As Long '#24 ADD 2023/08/02
+    Public Property StatusPeriodicOver() As Long
         Get
             Return _StatusPeriodicOver
         End Get
@@ -401,7 +401,7 @@ Public Class MonthlyReport
         End Set
     End Property
 
-    Public Property StatusReturnOver() As Long '#24 ADD 2023/08/02
+    Public Property StatusReturnOver() As Long
         Get
             Return _StatusReturnOver
         End Get
@@ -482,7 +482,6 @@ Public Class MonthlyReport
         _StatusRenting = ADO.GetEquipCountByStatus(Definitions.enmステータス.貸出中)
         _StatusAbandon = ADO.GetEquipCountByStatus(Definitions.enmステータス.廃棄処分)
 
-        '#24 ADD BEGIN
         Dim ds As DataSet = Nothing
         ' The periodic-over count uses the default search parameters that
         ' SchParams_PeriodicOverEquips.Init sets.
@@ -500,7 +499,6 @@ Public Class MonthlyReport
         _StatusReturnOver = oResult
         ds = Nothing
 
-        '#24 ADD END
 
         _CreatedDate = Nothing
 

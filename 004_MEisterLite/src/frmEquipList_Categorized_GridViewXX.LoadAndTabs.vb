@@ -259,7 +259,7 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
         End If
 
     End Sub
-#Region "設計工程 84 20130107 タブページ動的追加機能"
+#Region "タブページ動的追加機能"
 
     Private Sub NewTabPage_Add()
         Dim TabCnt As Integer
@@ -382,7 +382,7 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
         fgList_Load()
 
     End Sub
-#End Region '//設計工程 84 20130107 タブページ動的追加機能
+#End Region
 #End Region
 
     Private Sub fgList_OwnerDrawCell(ByVal sender As Object, ByVal e As C1.Win.C1FlexGrid.OwnerDrawCellEventArgs)

@@ -326,7 +326,7 @@ Public Class CardsTests
         Assert.Equal(1, CInt(StartTests.Sql("SELECT count(*) FROM M_RelationalFile_Equipment WHERE EquipCode = @p0", no)))
     End Sub
 
-#Region "issue 16: the card commands"
+#Region "the card commands"
     <Fact>
     Public Sub EquipCard_ManagementPost_MovesAMachineNotInUseThere()
         Dim no As String = AddMachine()

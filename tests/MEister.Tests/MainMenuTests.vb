@@ -5,7 +5,7 @@ Imports MEisterLite
 Imports Xunit
 
 ''' <summary>
-''' 004 main menu (frmMainMenu) jobs J32–J44, J83 and J123: each through the menu's own buttons on
+''' 004 main menu (frmMainMenu): each through the menu's own buttons on
 ''' a machine the test adds first, after the start's own set-up and login (behind the licence gate).
 ''' </summary>
 Public Class MainMenuTests

@@ -5,7 +5,7 @@ Imports MEisterLite
 Imports Xunit
 
 ''' <summary>004 MEisterLite: the start's set-up behind the licence check, frmLogin and the main menu
-''' (J20–J31, J45, J46), against medb through the SQL Server stand-in (stubs/setup-local.sh).</summary>
+''' against medb through the SQL Server stand-in (stubs/setup-local.sh).</summary>
 Public Class StartTests
 
     ''' <summary>MyApplication_Startup's own set-up calls, in its order.</summary>

@@ -7,7 +7,7 @@ Imports MEisterLite
 Imports Xunit
 
 ''' <summary>
-''' 004 ledger, catalog, tools menu, master maintenance and settings (issue 9: J64–J82, J103–J131):
+''' 004 ledger, catalog, tools menu, master maintenance and settings:
 ''' each through the forms' own handlers, on machines, catalog entries and masters the test adds,
 ''' after the start's own set-up and login (behind the licence gate).
 ''' </summary>
@@ -182,7 +182,7 @@ Public Class ToolsTests
     End Sub
 #End Region
 
-#Region "ledger (J64–J82)"
+#Region "ledger"
 
 
     <Fact>
@@ -295,7 +295,7 @@ Public Class ToolsTests
     End Sub
 #End Region
 
-#Region "catalog (J103–J111, J125, J126)"
+#Region "catalog"
     ''' <summary>A catalog entry saved through the catalog card, as the list's 新規 opens it.</summary>
     Private Function AddCatalog(name As String, Optional memo As String = "") As Integer
         Dim list As New frmCatalogList3_GridView With {.SchParams = New SchCatalogListParams With {.MakerCode = -100, .CategoryCode = "-100"}}
@@ -431,7 +431,7 @@ Public Class ToolsTests
     End Sub
 #End Region
 
-#Region "tools menu, masters, parts, search, log, settings (J112–J124)"
+#Region "tools menu, masters, parts, search, log, settings"
     ''' <summary>Runs command on the tools menu (then closes it), the next windows going to steps.</summary>
     Private Shared Function ToolsMenu(command As Action(Of Form), ParamArray steps() As (Form As String, Act As Action(Of Form))) As List(Of String)
         Dim owner As New Form
@@ -588,7 +588,7 @@ Public Class ToolsTests
     End Sub
 #End Region
 
-#Region "tools menu's backup and masters, master lists, settings (issue 16)"
+#Region "tools menu's backup and masters, master lists, settings"
     ''' <summary>The list of the master the tools menu offers under name.</summary>
     Private Shared Function MasterList(name As String) As frmMasterMainte_List
         ToolsMenu(Sub(m)
