@@ -328,10 +328,10 @@ Partial Module ADO
                 Dim csh As StatusHistory = StatusHistory.GetCurrentStatusHistory(CurrentStatusHistory.EquipCode, tran)
                 csh.SetUnfinishedStatus(tran)
 
-                Dim hoge As New MEMachine
-                rtn = GetData2Class(csh.EquipCode, hoge, クラス名.装置明細データ, tran)
-                hoge.ステータス = csh.StatusCode
-                UpdateEquip(hoge, enm貸出記録の状態遷移.なし, False)
+                Dim machine As New MEMachine
+                rtn = GetData2Class(csh.EquipCode, machine, クラス名.装置明細データ, tran)
+                machine.ステータス = csh.StatusCode
+                UpdateEquip(machine, enm貸出記録の状態遷移.なし, False)
             ElseIf CurrentStatusHistoryId IsNot Nothing Then
                 ' 状態履歴を前に戻す
                 rtn = UpdateStatusHistory_AdjustToPrev(NextStatusHistoryId.HistoryID, PrevStatusHistoryId.DateOfEnd, tran)
@@ -593,12 +593,12 @@ Partial Module ADO
 
                 csh.SetUnfinishedStatus(tran)
 
-                Dim hoge As New MEMachine
-                rtn = GetData2Class(csh.EquipCode, hoge, クラス名.装置明細データ, tran)
+                Dim machine As New MEMachine
+                rtn = GetData2Class(csh.EquipCode, machine, クラス名.装置明細データ, tran)
 
-                hoge.ステータス = csh.StatusCode
+                machine.ステータス = csh.StatusCode
 
-                UpdateEquip(hoge, enm貸出記録の状態遷移.なし, False)
+                UpdateEquip(machine, enm貸出記録の状態遷移.なし, False)
             ElseIf CurrentStatusHistoryId IsNot Nothing Then
                 ' 状態履歴を前に戻す
                 rtn = UpdateStatusHistory_AdjustToPrev(NextStatusHistoryId.HistoryID, PrevStatusHistoryId.DateOfEnd, tran)
