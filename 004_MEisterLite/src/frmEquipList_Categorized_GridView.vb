@@ -28,7 +28,7 @@ Partial Public Class frmEquipList_Categorized_GridView
 #Region " Member variables "
 
     Private _IsFormLoaded As Boolean
-    Private _I As Integer
+    Private _NewTabCount As Integer
     Private _IsComboboxesLoaded As Boolean
 
     ''' <summary>

@@ -265,8 +265,8 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
         Dim TabCnt As Integer
         Dim MinusTabCnt As Integer
         Dim lTabPage As TabPage
-        ' _I only increases, so tab captions never reuse a number within one form instance.
-        _I += 1
+        ' _NewTabCount only increases, so tab captions never reuse a number within one form instance.
+        _NewTabCount += 1
         ' The new page is put in front of all existing pages by copying them out, removing them
         ' all and adding them back after it, so the newest tab is always at index 0 and the others
         ' keep their order. The array ends one slot longer than needed; only TabCnt entries are
@@ -283,7 +283,7 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
             tabMain.TabPages.RemoveAt(0)
         Next
         lTabPage = NewTabPage_Create()
-        lTabPage.Text = "新規タブ(" & _I.ToString & ")"
+        lTabPage.Text = "新規タブ(" & _NewTabCount.ToString & ")"
         tabMain.TabPages.Add(lTabPage)
         For i = 0 To TabCnt - 1
             tabMain.TabPages.Add(TabPageArray(i))

@@ -28,7 +28,7 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
     Friend WithEvents ToolStripSeparator20 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripSeparator21 As System.Windows.Forms.ToolStripSeparator
 
-    Private _I As Integer
+    Private _NewTabCount As Integer
 
     ''' <summary>
     ''' These three references are Nothing until assigned. Anything that reads them before a tab's
