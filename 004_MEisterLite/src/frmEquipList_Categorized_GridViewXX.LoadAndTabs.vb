@@ -57,7 +57,7 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
         _IsComboboxesLoaded = True
 
     End Sub
-    Private Sub frmEquipList_Categorized_GridView_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+    Private Sub frmEquipList_Categorized_GridViewXX_FormClosing(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
     End Sub
     ''' <summary>列名から列インデックスを取得します。</summary>
     ''' <param name="fg">FlexGridオブジェクト</param>
@@ -70,7 +70,7 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
         cindex = fg.Cols(Name).Index
         Return cindex
     End Function
-    Private Sub F_EquipList_Categorized_GridView_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
+    Private Sub frmEquipList_Categorized_GridViewXX_Load(sender As System.Object, e As System.EventArgs) Handles Me.Load
         _IsFormLoaded = True
         _IsComboboxesLoaded = False
         'コンボボックスデータソースをロード
