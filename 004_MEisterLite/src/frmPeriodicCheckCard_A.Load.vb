@@ -26,7 +26,7 @@ Partial Public Class frmPeriodicCheckCard_A
     Public Sub New()
         InitializeComponent()
         MEisterLite.Classes.UiUtil.InitializeForm(Me)
-        Proc_LoadPartsMaster2ListVew()
+        Proc_LoadPartsMaster2ListView()
         ' Each view menu item carries its View value in Tag, so the chosen view can be read from
         ' the item itself.
         tsmiDetails.Tag = View.Details

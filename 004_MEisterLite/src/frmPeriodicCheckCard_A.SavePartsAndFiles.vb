@@ -8,7 +8,7 @@ Partial Public Class frmPeriodicCheckCard_A
     ''' <summary>
     ''' 部品マスタを一覧に読み込む（ここから使用部品の一覧へドラッグして追加）
     ''' </summary>
-    Private Sub Proc_LoadPartsMaster2ListVew()
+    Private Sub Proc_LoadPartsMaster2ListView()
         ADO.GetMaster2ListView(lvPartsMaster, マスタテーブル.PartsList)
     End Sub
 

@@ -11,7 +11,7 @@ Partial Public Class frmPeriodicCheckCard_B
         InitializeComponent()
         ' InitializeComponent() 呼び出しの後で初期化を追加します。
         Call UiUtil.InitializeForm(Me)
-        Call Proc_LoadPartsMaster2ListVew()
+        Call Proc_LoadPartsMaster2ListView()
         ' Each view menu item carries its View value in Tag, so the target view can be read from
         ' the item itself.
         tsmiDetails.Tag = View.Details
