@@ -469,8 +469,7 @@ Partial Module ADO
                 .汎用項目 = _info
             End With
 
-            Dim intRtn As Integer = UpdateEquip(EquipInfo, enm貸出記録の状態遷移.遷移なし, False)
-            Return intRtn
+            Return UpdateEquip(EquipInfo, enm貸出記録の状態遷移.遷移なし, False)
 
         Catch ex As Exception
             Return -1

@@ -366,8 +366,7 @@ Partial Module ADO
 			or_da.Fill(dt)
 			' An unknown PostCode leaves no rows, so Rows(0) throws and the method returns an
 			' empty string, the same as on a database error.
-			Dim PhoneNo As String = Common.DBNull2ZeroStr(dt.Rows(0)(0))
-			Return PhoneNo
+			Return Common.DBNull2ZeroStr(dt.Rows(0)(0))
 
 		Catch exSQL As SqlException
 			AppendLogFile(System.Reflection.MethodBase.GetCurrentMethod().Name + " (SQLError)", Err.Number, Err.Description, exSQL.StackTrace, True)

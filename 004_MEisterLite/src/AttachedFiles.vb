@@ -22,8 +22,7 @@ Module AttachedFiles
         ' Loads the stored record for FileID into a fresh AttachedFile so the card opens with its
         ' current values.
         ADO.GetData2Class(FileID, cs, Definitions.クラス名.添付ファイル, Nothing)
-        Dim ret As DialogResult = FileListCard_ShowDialog(cs)
-        Return ret
+        Return FileListCard_ShowDialog(cs)
     End Function
 
     Public Function FileListCard_ShowDialog(ByVal CardSource As AttachedFile) As DialogResult

@@ -495,8 +495,7 @@ Public Class MonthlyReport
         schPrm = Nothing
 
         ' The return-over query takes no parameters. As above, only its return value is kept.
-        Dim oResult As Long = ADO.GetDatasetFromSPWithParams(ds, Definitions.enmStoredProcWithParams.returnOverEquips, Nothing)
-        _StatusReturnOver = oResult
+        _StatusReturnOver = ADO.GetDatasetFromSPWithParams(ds, Definitions.enmStoredProcWithParams.returnOverEquips, Nothing)
         ds = Nothing
 
 

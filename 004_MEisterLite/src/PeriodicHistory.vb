@@ -348,16 +348,14 @@ Public Class PeriodicHistory
         Using command As New SqlCommand(selectCommandText.ToString())
             command.Parameters.AddWithValue("@PeriodicCheckID", _PeriodicHistoryID)
 
-            Dim historyId As Long = CLng(ADO.ExecuteScalar(command, GdbTX))
-            Return historyId
+            Return CLng(ADO.ExecuteScalar(command, GdbTX))
         End Using
     End Function
 
     Private Function GetData(ByVal periodicCheckId As Long, tx As SqlTransaction) As DataTable
         Using cmd As New SqlCommand(GetSelectCommandText())
             cmd.Parameters.AddWithValue("@PeriodicCheckID", periodicCheckId)
-            Dim dt As DataTable = ADO.GetDataTable(cmd, tx)
-            Return dt
+            Return ADO.GetDataTable(cmd, tx)
         End Using
     End Function
 

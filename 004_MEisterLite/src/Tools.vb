@@ -119,8 +119,7 @@ Friend Module Tools
     End Function
 
     Public Function CatalogAdd() As DialogResult
-        Dim ret As DialogResult = Catalog.CatalogEntry_ShowDialog(-99, -99, (-99).ToString())
-        Return ret
+        Return Catalog.CatalogEntry_ShowDialog(-99, -99, (-99).ToString())
     End Function
 
     ''' <summary>

@@ -284,8 +284,7 @@ Partial Public Class frmEquipList_Categorized_GridViewXX
     End Function
 
     Private Function GetCurrentTabPage() As TabPage
-        Dim tp As TabPage = CType(_CurrentFlexGrid.Parent, TabPage)
-        Return tp
+        Return CType(_CurrentFlexGrid.Parent, TabPage)
     End Function
 
     Private Sub SelectedItem_ShowDetail()

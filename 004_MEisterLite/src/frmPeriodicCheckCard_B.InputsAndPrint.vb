@@ -242,12 +242,10 @@ Partial Public Class frmPeriodicCheckCard_B
     End Sub
 
     Private Function GetDateString_Start() As String
-        Dim ret As String = Common.GetDateString(txtCheckStartDateB.Text, nudStartHour.Value.ToString, nudStartMinute.Value.ToString)
-        Return ret
+        Return Common.GetDateString(txtCheckStartDateB.Text, nudStartHour.Value.ToString, nudStartMinute.Value.ToString)
     End Function
 
     Private Function GetDateString_End() As String
-        Dim ret As String = Common.GetDateString(txtCheckEndDateB.Text, nudEndHour.Value.ToString, nudEndMinute.Value.ToString)
-        Return ret
+        Return Common.GetDateString(txtCheckEndDateB.Text, nudEndHour.Value.ToString, nudEndMinute.Value.ToString)
     End Function
 End Class

@@ -142,8 +142,7 @@ Public Class SelectAnswerBox
     Private Sub btnRet_Click(ByVal sender As Object, ByVal e As EventArgs)
         ' The index is whatever follows the first underscore in the button name, so BTN_NAME must
         ' never contain an underscore.
-        Dim idx As Integer = CInt(DirectCast(sender, Button).Name.Split("_"c)(1))
-        _SelectedIndex = idx
+        _SelectedIndex = CInt(DirectCast(sender, Button).Name.Split("_"c)(1))
         Me._dlgRet = DialogResult.OK
         Me.Close()
     End Sub

@@ -622,8 +622,7 @@ Public Class StatusHistory
             ' The returned object then holds the defaults with HistoryID -1, unless a row with
             ' HistoryID 0 exists.
             Dim statusHistoryId As Long = CType(ADO.ExecuteScalar(cmd, tx), Long)
-            Dim history As StatusHistory = New StatusHistory(statusHistoryId, tx)
-            Return history
+            Return New StatusHistory(statusHistoryId, tx)
         End Using
 
     End Function
