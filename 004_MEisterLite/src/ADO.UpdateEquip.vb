@@ -372,7 +372,7 @@ Partial Module ADO
                         pResult = UpdateStatus(.管理No, .ステータス, Definitions.enmステータス.UnUsable, Now, -1, -1, _
                                .管理部署コード, .管理部署名, .配備部署コード, .配備部署名, -1, "", _
                                Definitions.LOGINInfo.UserCode, _
-                               "機器の新規登録", Definitions.enm履歴一覧.Equip, CType(-1, Definitions.enmEvaluation))
+                               "機器の新規登録", Definitions.enm履歴一覧.Equip, Definitions.enmEvaluation.None)
                         ' The cursor is reset here, before any status error message is shown.
                         Cursor.Current = Cursors.Default
                         If pResult <= 0 Then    '更新が失敗

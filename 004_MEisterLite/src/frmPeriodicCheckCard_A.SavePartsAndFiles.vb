@@ -149,11 +149,11 @@ Partial Public Class frmPeriodicCheckCard_A
             .NextHH = _CardSourceValue.点検時運転時間 + _CardSourceValue.機器情報.n時間運転毎点検
             .CheckDivision = _CardSourceValue.定期点検名
             .OperatorName = _CardSourceValue.登録者ユーザ名
-            .LabelWidth = CType(24, GlobalDefinitions.Definitions.PTouchLabel)
+            .LabelWidth = GlobalDefinitions.Definitions.PTouchLabel.Width24
             .HistoryId = _CardSourceValue.定期点検履歴ID
             .ShowOperationHours = True
         End With
-        ReportPrint.Report_LabelPrint(CType(1021, GlobalDefinitions.Definitions.enm印刷帳票), labelData, True)
+        ReportPrint.Report_LabelPrint(GlobalDefinitions.Definitions.enm印刷帳票.定期点検情報ラベル, labelData, True)
     End Sub
 
     Private Sub tsbATFCheckList_Click(ByVal sender As Object, ByVal e As EventArgs) Handles tsbATFCheckList.Click

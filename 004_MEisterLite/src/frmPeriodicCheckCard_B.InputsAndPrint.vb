@@ -46,7 +46,7 @@ Partial Public Class frmPeriodicCheckCard_B
             .NextHH = _CardSourceValue.点検時運転時間 + _CardSourceValue.機器情報.n時間運転毎点検
             .CheckDivision = _CardSourceValue.定期点検名
             .OperatorName = _CardSourceValue.登録者ユーザ名
-            .LabelWidth = CType(24, GlobalDefinitions.Definitions.PTouchLabel)
+            .LabelWidth = GlobalDefinitions.Definitions.PTouchLabel.Width24
             .HistoryId = _CardSourceValue.定期点検履歴ID
             ' A zero hour interval means the equipment is checked by calendar only, so running
             ' hours are left off the label.
@@ -56,7 +56,7 @@ Partial Public Class frmPeriodicCheckCard_B
                 .ShowOperationHours = True
             End If
         End With
-        ReportPrint.Report_LabelPrint(CType(1021, GlobalDefinitions.Definitions.enm印刷帳票), labelData, True)
+        ReportPrint.Report_LabelPrint(GlobalDefinitions.Definitions.enm印刷帳票.定期点検情報ラベル, labelData, True)
     End Sub
 
     Private Sub CheckList_Add()
@@ -117,7 +117,7 @@ Partial Public Class frmPeriodicCheckCard_B
     End Sub
 
     Private Sub Card_Print(ByVal Preview As Boolean)
-        ReportPrint.Report_Print(CType(551, GlobalDefinitions.Definitions.enm印刷帳票), _CardSourceValue, Preview, Modal, False)
+        ReportPrint.Report_Print(GlobalDefinitions.Definitions.enm印刷帳票.定期点検カード, _CardSourceValue, Preview, Modal, False)
     End Sub
 
     Private Sub lvCollaboration_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lvCollaboration.DoubleClick
@@ -204,7 +204,7 @@ Partial Public Class frmPeriodicCheckCard_B
         t_PI.管理No = _CardSourceValue.管理No
         ' The new PeriodicCheckInterval object is filled with the equipment's 管理No before the
         ' read, and the selected value is passed as the key.
-        Dim ret As Integer = ADO.GetData2Class(cboPeriodicCheckInterval.SelectedValue, t_PI, CType(90, GlobalDefinitions.Definitions.クラス名), Nothing)
+        Dim ret As Integer = ADO.GetData2Class(cboPeriodicCheckInterval.SelectedValue, t_PI, GlobalDefinitions.Definitions.クラス名.定期点検間隔クラス, Nothing)
         Cursor.Current = Cursors.Default
         ' A return of -1 means the read failed; the labels keep the values they showed for the
         ' previous selection.

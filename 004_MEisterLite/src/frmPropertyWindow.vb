@@ -353,7 +353,7 @@ Public Class frmPropertyWindow
         With SchParams
             .Init()
             .管理No = _EquipNo
-            .定期点検区分 = CType(-100, GlobalDefinitions.Definitions.定期点検)
+            .定期点検区分 = GlobalDefinitions.Definitions.定期点検.全て
         End With
 
         ' Unlike the other history views, this one leaves the dialog open.

@@ -31,7 +31,7 @@ Public Class LedgerTests
 
     ''' <summary>The ledger of the card's post and subcategory, as the main menu's 台帳 opens it, with the row of no selected.</summary>
     Private Shared Function Ledger(no As String) As frmEquipList_Categorized_GridViewXX
-        Equip.EquipListBySubcategory_GridView_Show(CType(0, Definitions.enm範囲), 1, "s88", -100, CType(-100, Definitions.enmステータス))
+        Equip.EquipListBySubcategory_GridView_Show(Definitions.enm範囲.管理部署の全て, 1, "s88", -100, Definitions.enmステータス.全て)
         Dim f = Application.OpenForms.OfType(Of frmEquipList_Categorized_GridViewXX)().Last()
         Dim fg = DirectCast(f.GetType().GetField("_CurrentFlexGrid", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(f), C1FlexGrid)
         For r As Integer = fg.Rows.Fixed To fg.Rows.Count - 1

@@ -162,9 +162,9 @@ Public Class ToolsTests
     End Sub
 
     ''' <summary>The ledger of a post and status, as the main menu's 台帳 opens it for subcategory s901.</summary>
-    Private Shared Function Ledger(post As Integer, Optional status As Definitions.enmステータス = CType(-100, Definitions.enmステータス)) As frmEquipList_Categorized_GridViewXX
+    Private Shared Function Ledger(post As Integer, Optional status As Definitions.enmステータス = Definitions.enmステータス.全て) As frmEquipList_Categorized_GridViewXX
         _Errors.Clear()
-        Equip.EquipListBySubcategory_GridView_Show(CType(0, Definitions.enm範囲), post, "s901", -100, status)
+        Equip.EquipListBySubcategory_GridView_Show(Definitions.enm範囲.管理部署の全て, post, "s901", -100, status)
         Assert.Empty(_Errors)
         Return OpenForm(Of frmEquipList_Categorized_GridViewXX)()
     End Function
