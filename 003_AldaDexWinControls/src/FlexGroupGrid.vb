@@ -684,7 +684,7 @@ Partial Public Class FlexGroupGrid
                         Dim rc As Rectangle = e.Bounds
                         ' The bottom line of an expanded node starts one indent further in, under
                         ' its children.
-                        OffsetLeft(rc, CType((level + 1) * indent + offset, Integer))
+                        OffsetLeft(rc, (level + 1) * indent + offset)
                         rc.Y = rc.Bottom - 1
                         rc.Height = 1
                         If rc.Width > 0 AndAlso rc.Height > 0 AndAlso Not IsNothing(e.Graphics) Then
@@ -1388,7 +1388,7 @@ Partial Public Class FlexGroupGrid
 
     Private Sub _flex_DataSourceChanged(sender As Object, e As EventArgs)
 
-        _CurrentDataSource = CType(_flex.DataSource, Object)
+        _CurrentDataSource = _flex.DataSource
 
         ' Starts at row 1, so row 0 of the row-header column is left as is.
         For i As Integer = 1 To _flex.Rows.Count - 1

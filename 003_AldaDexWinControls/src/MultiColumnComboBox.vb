@@ -224,7 +224,7 @@ Public Class MultiColumnComboBox
                             Else
                                 e.Graphics.DrawString(str, e.Font, System.Drawing.SystemBrushes.ControlText, re)
                             End If
-                            e.Graphics.DrawLine(System.Drawing.SystemPens.ControlDark, CSng(boxes(i)), CSng(e.Bounds.Top), CSng(boxes(i)), CSng(e.Bounds.Bottom))
+                            e.Graphics.DrawLine(System.Drawing.SystemPens.ControlDark, boxes(i), CSng(e.Bounds.Top), boxes(i), CSng(e.Bounds.Bottom))
                         Else
                             If i = 0 Then
                                 If (e.State And DrawItemState.Selected) <> 0 Then

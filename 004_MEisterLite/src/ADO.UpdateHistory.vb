@@ -340,16 +340,16 @@ Partial Module ADO
                     DateOfCheckStart.Value = .点検開始日
                     ' An end date equal to the unset Date value is sent as NULL, and the next
                     ' check date below follows the same rule.
-                    If CDate(.点検終了日) = CDate("0:00:00") Then
+                    If .点検終了日 = CDate("0:00:00") Then
                         DateOfCheckEnd.Value = DBNull.Value
                     Else
-                        DateOfCheckEnd.Value = CDate(.点検終了日)
+                        DateOfCheckEnd.Value = .点検終了日
                     End If
 
-                    If CDate(.次回点検年月日) = CDate("0:00:00") Then
+                    If .次回点検年月日 = CDate("0:00:00") Then
                         DateOfNextCheck.Value = DBNull.Value
                     Else
-                        DateOfNextCheck.Value = CDate(.次回点検年月日)
+                        DateOfNextCheck.Value = .次回点検年月日
                     End If
                     UserCode.Value = .登録者ユーザコード
                     OperationTime.Value = .点検時運転時間

@@ -288,7 +288,7 @@ Module AttachedFiles
         End If
         '出力ファイル
         Dim TargetFile As String
-        Dim Model As String = CStr(PeriodicCheckInfo.機器情報.型式)
+        Dim Model As String = PeriodicCheckInfo.機器情報.型式
         ' There is no separator between 管理No and 機器名称. ID 15, "A01", "Pump", "X1" and a ".xlsx"
         ' template give "[定期点検 #15]A01Pump(X1).xlsx".
         TargetFile = TargetDir & "[定期点検 #" & PeriodicCheckInfo.定期点検履歴ID.ToString & "]" _
@@ -340,7 +340,7 @@ Module AttachedFiles
         End If
         '出力ファイル
         Dim TargetFile As String
-        Dim Model As String = CStr(StatusCardInfo.EquipInfo.型式)
+        Dim Model As String = StatusCardInfo.EquipInfo.型式
         TargetFile = TargetDir & "[日常点検 #" & StatusCardInfo.HistoryID.ToString & "]" _
          & StatusCardInfo.EquipCode _
          & StatusCardInfo.EquipInfo.機器名称 & "(" & Model & ")" & System.IO.Path.GetExtension(TemplateFileName)

@@ -1124,7 +1124,7 @@ Public Class MEMachine
                 ' date.
                 _DateOfNextCheckB(0) = DateAdd(DateInterval.Month, _CheckCycleValueB, CType(_DateOfPurchaseValue, Date))
             Else
-                _DateOfNextCheckB(0) = DateAdd(DateInterval.Month, _CheckCycleValueB, CDate(_DateOfLastCheckedB(0)))
+                _DateOfNextCheckB(0) = DateAdd(DateInterval.Month, _CheckCycleValueB, _DateOfLastCheckedB(0))
             End If
         Else
             _DateOfNextCheckB(0) = _DateOfNextCheckB_SelfCheck

@@ -260,7 +260,7 @@ Partial Public Class frmPeriodicCheckCard_B
 
                 ' If 評価 matches none of the three values, this leaves the option buttons as they
                 ' are.
-                Select Case CType(.評価, 保守点検評価)
+                Select Case .評価
                     Case 保守点検評価.なし
                         optNone.Checked = True
                     Case 保守点検評価.ＯＫ

@@ -96,7 +96,7 @@ Partial Public Class frmPeriodicCheckCard_B
             .点検完了フラグ = (endStr <> "")
             If .点検完了フラグ Then
                 .点検終了日 = CDate(endStr)
-                .次回点検年月日 = DateAdd(DateInterval.Month, CDbl(Val(lblCheckIntervalB_Base.Text)), .点検終了日)
+                .次回点検年月日 = DateAdd(DateInterval.Month, Val(lblCheckIntervalB_Base.Text), .点検終了日)
             Else
                 .点検終了日 = Nothing
                 .次回点検年月日 = Nothing

@@ -209,7 +209,7 @@ SET_SKIP:
                 ' Each tile spans the list width less the margin on both sides. It is as tall as
                 ' one image plus one margin. For example, a 400-pixel list with 48-pixel images
                 ' and a margin of 3 gives 394 x 51 tiles.
-                lvParts_Used.TileSize = New System.Drawing.Size(CInt(lvParts_Used.Width - lvParts_Used.Margin.All * 2), CInt(lvParts_Used.Margin.All + imgParts48.ImageSize.Height))
+                lvParts_Used.TileSize = New System.Drawing.Size(lvParts_Used.Width - lvParts_Used.Margin.All * 2, lvParts_Used.Margin.All + imgParts48.ImageSize.Height)
 
                 ' Parts are read only for existing cards. A new card starts with an empty parts
                 ' list.
