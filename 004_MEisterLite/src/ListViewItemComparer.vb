@@ -104,14 +104,14 @@ Public Class ListViewItemComparer
       Case ComparerMode.[Integer]          '整数                                                           ↓小さいほうから
         ' Cell text must convert with CInt, or the call throws InvalidCastException. Empty cells
         ' throw too.
-        result = Integer.Parse(CType(CInt((DirectCast(x, ListViewItem).SubItems(Me.[_column]).Text)), String)).CompareTo(Integer.Parse(CType(CInt((DirectCast(y, ListViewItem).SubItems(Me.[_column]).Text)), String)))
+        result = CInt(DirectCast(x, ListViewItem).SubItems(Me.[_column]).Text).CompareTo(CInt(DirectCast(y, ListViewItem).SubItems(Me.[_column]).Text))
       Case ComparerMode.[Long]             '長い整数
-        result = Long.Parse(CType(CLng((DirectCast(x, ListViewItem).SubItems(Me.[_column]).Text)), String)).CompareTo(Long.Parse(CType(CLng((DirectCast(y, ListViewItem).SubItems(Me.[_column]).Text)), String)))
+        result = CLng(DirectCast(x, ListViewItem).SubItems(Me.[_column]).Text).CompareTo(CLng(DirectCast(y, ListViewItem).SubItems(Me.[_column]).Text))
       Case ComparerMode.DateTime         '日付時刻
         ' Cells must hold text that CDate accepts under the current culture. Blank cells throw.
         result = [DateTime].Compare([DateTime].Parse(CType(CDate((DirectCast(x, ListViewItem).SubItems(Me.[_column]).Text)), String)), [DateTime].Parse(CType(CDate((DirectCast(y, ListViewItem).SubItems(Me.[_column]).Text)), String)))
       Case ComparerMode.[Double]         '倍精度浮動小数                                                    ↓小さいほうから
-        result = [Double].Parse(CType(CDbl((DirectCast(x, ListViewItem).SubItems(Me.[_column]).Text)), String)).CompareTo([Double].Parse(CType(CDbl((DirectCast(y, ListViewItem).SubItems(Me.[_column]).Text)), String)))
+        result = CDbl(DirectCast(x, ListViewItem).SubItems(Me.[_column]).Text).CompareTo(CDbl(DirectCast(y, ListViewItem).SubItems(Me.[_column]).Text))
     End Select
     ' Descending only negates the result. None reports every pair as equal, so it imposes no
     ' order.
