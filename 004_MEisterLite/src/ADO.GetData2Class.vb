@@ -604,7 +604,7 @@ Partial Module ADO
                         ' A null evaluation is stored as -1 so that "not evaluated" is kept apart
                         ' from any real score. The periodic check history uses the same rule.
                         If IsDBNull(dstTemp.Tables(0).Rows(0)("点検結果評価")) Then
-                            .Evaluation = -1
+                            .Evaluation = enmEvaluation.None
                         Else
                             .Evaluation = CInt(dstTemp.Tables(0).Rows(0)("点検結果評価"))
                         End If
@@ -752,7 +752,7 @@ Partial Module ADO
                         .定期点検名 = DBNull2ZeroStr(dstTemp.Tables(0).Rows(0)("定期点検区分名"))
                         .保守費用 = DBNull2ZeroInt(dstTemp.Tables(0).Rows(0)("保守費用"))
                         If IsDBNull(dstTemp.Tables(0).Rows(0)("点検結果評価")) Then
-                            .評価 = -1
+                            .評価 = enmEvaluation.None
                         Else
                             .評価 = CInt(dstTemp.Tables(0).Rows(0)("点検結果評価"))
                         End If
@@ -1210,7 +1210,7 @@ Partial Module ADO
 
                             End If
                         Else
-                            .RelatedData = 1 '定期点検のファイル
+                            .RelatedData = RelationalMode.PeriodicCheckHistory '定期点検のファイル
                             .PeriodicCheckID = CLng(dstTemp.Tables(0).Rows(0)("PeriodicCheckID"))
                         End If
                     End With

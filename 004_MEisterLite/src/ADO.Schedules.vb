@@ -214,7 +214,7 @@ Partial Module ADO
 
 			Dim DispostionPostName As String
 			' The name is looked up once and written into every day's row.
-			DispostionPostName = GetNameByKey(params.DispositionPostCode, 103)
+			DispostionPostName = GetNameByKey(params.DispositionPostCode, enmマスタ.部署マスタ)
 			'-----------------------------------------------------------------------
 
 			'W_RentHistory_Analyze2のテーブルクリア

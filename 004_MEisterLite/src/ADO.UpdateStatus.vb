@@ -135,7 +135,7 @@ Partial Module ADO
     ''' status with a daily-check history only adds the check. Returns the rows affected by
     ''' SP_SetStatus, -1 when a lookup fails, or the daily-check ID in the same-status case.
     ''' </summary>
-    Public Function UpdateStatus(ByVal EquipCode As String, ByVal BeforeStatus As enmステータス, ByVal AfterStatus As enmステータス, DateOfStatusStart As DateTime, ByVal MaintenanceDivisionCode As Integer, ByVal AbandonmentReasonCode As Integer, ByVal ManagementPostCode As Integer, ByVal ManagementPostName As String, ByVal DispositionPostCode As Integer, ByVal DispositionPostName As String, ByVal DepartmentCode As Integer, ByVal DepartmentName As String, ByVal UserCode As Integer, ByVal Memo As String, Optional ByVal OptionalHistory As enm履歴一覧 = enm履歴一覧.履歴なし, Optional ByVal Evaluation As enmEvaluation = -1) As Integer
+    Public Function UpdateStatus(ByVal EquipCode As String, ByVal BeforeStatus As enmステータス, ByVal AfterStatus As enmステータス, DateOfStatusStart As DateTime, ByVal MaintenanceDivisionCode As Integer, ByVal AbandonmentReasonCode As Integer, ByVal ManagementPostCode As Integer, ByVal ManagementPostName As String, ByVal DispositionPostCode As Integer, ByVal DispositionPostName As String, ByVal DepartmentCode As Integer, ByVal DepartmentName As String, ByVal UserCode As Integer, ByVal Memo As String, Optional ByVal OptionalHistory As enm履歴一覧 = enm履歴一覧.履歴なし, Optional ByVal Evaluation As enmEvaluation = enmEvaluation.None) As Integer
         Dim Command As SqlCommand
         Dim strMsg As String
         Dim OutputValue As Long

@@ -341,8 +341,7 @@ Public Class SchRentHistoryParams
         Me._DateOfReturnValue = Date.MinValue
         Me._ManagementPostCodeValue = -100
         Me._DispositionPostCodeValue = -100
-        ' -100 is stored in the enum-typed field through implicit conversion.
-        Me._EndOfRentValue = -100
+        Me._EndOfRentValue = Definitions.enm完了区分.全件
         ' DiseaseCode resets to -1, not -100 like the post codes above it.
         Me._DiseaseCode = -1
     End Sub
@@ -1048,9 +1047,8 @@ Public Class SchStatusHistoryParams
         StandbyCode = -100
         SupplierName = ""
         MakerName = ""
-        ' -100 is stored into both enum-typed properties through implicit conversion.
-        StatusCode = -100
-        StatusEnd = -100
+        StatusCode = Definitions.enmステータス.全て
+        StatusEnd = Definitions.enm完了区分.全件
         PostName = ""
         DateOfRegistration = Date.MinValue
         DateOfModify = Date.MinValue
@@ -1429,8 +1427,7 @@ Public Class StatusCard
         DateOfModify = Date.MinValue
         UserCode = -1
         Memo = ""
-        ' -1 reaches the enum-typed property through implicit conversion.
-        Evaluation = -1
+        Evaluation = Definitions.enmEvaluation.None
     End Sub
 #End Region
 

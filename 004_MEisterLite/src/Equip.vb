@@ -112,7 +112,7 @@ Module Equip
     ''' <summary>
     ''' The list opens modeless, so this returns as soon as the form is shown.
     ''' </summary>
-    Public Sub EquipListBySubcategory_GridView_Show(StartUpEquipRange As GlobalDefinitions.Definitions.enm範囲, StartUpPostCode As Integer, StartUpCategoryCode As String, StartUpAssetCode As Integer, Optional StatusCode As GlobalDefinitions.Definitions.enmステータス = -100)
+    Public Sub EquipListBySubcategory_GridView_Show(StartUpEquipRange As GlobalDefinitions.Definitions.enm範囲, StartUpPostCode As Integer, StartUpCategoryCode As String, StartUpAssetCode As Integer, Optional StatusCode As GlobalDefinitions.Definitions.enmステータス = GlobalDefinitions.Definitions.enmステータス.全て)
 
         Cursor.Current = Cursors.WaitCursor
 

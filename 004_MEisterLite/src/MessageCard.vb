@@ -145,7 +145,7 @@ Public Class MessageCard
         _PostName = ""
         _UserCode = -1
         _UserName = ""
-        _MessageType = 0
+        _MessageType = Definitions.enmMessageType.RepairRequest
 
     End Sub
 #End Region

@@ -258,7 +258,7 @@ Public Class PeriodicHistory
         _Memo = ""
         _MemoID = -99
         _Cost = 0
-        _Evaluation = -1
+        _Evaluation = enmEvaluation.None
         _DateOfRegister = Nothing
         _DateOfUpdate = Nothing
         _Parts = ""

@@ -46,8 +46,7 @@ Public Class RequestCard
         HinNM = ""
         LotNo = ""
         Amount = 1
-        ' The integer is converted implicitly to the enm修理区分 value 1.
-        RepairDivisionCode = 1
+        RepairDivisionCode = enm修理区分.発注修理
         RepairDivisionName = ""
         SupplierCode = -1
         SupplierName = ""

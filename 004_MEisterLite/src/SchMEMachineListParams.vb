@@ -149,10 +149,8 @@ Public Class SchMEMachineListParams
     ''' </summary>
     Public Sub Init()
         _PostCode = -1
-        _EquipRange = 0
-        ' Raw numbers go into enum-typed fields here, so 0 and -100 depend on the numbering of
-        ' enm機器範囲 and enmステータス.
-        _StatusCode = -100
+        _EquipRange = enm機器範囲.管理機器
+        _StatusCode = enmステータス.全て
         _CategoryCode = ""
         _AssetCode = -100
         ToNarrow = False

@@ -339,9 +339,7 @@ Public Class SchMainteHistoryParams
         Me.CheckCode = -100
         Me.AbondonmentCode = -100
         Me.UserName = ""
-        ' MainteEnd holds an enm完了区分, so -100 goes in as a raw number regardless of whether that
-        ' enum names it.
-        Me.MainteEnd = -100
+        Me.MainteEnd = enm完了区分.全件
         Me.MakerRepair = -100
         Me.PartsName = ""
         Me.ClassDivCode = -100

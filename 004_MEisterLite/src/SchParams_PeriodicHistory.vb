@@ -216,9 +216,7 @@ Public Class SchParams_PeriodicHistory
     ''' </summary>
     Public Sub Init()
         _PeriodicHistoryID = -1
-        ' A raw number is stored in an enum-typed field. The reset mode follows the numbering of
-        ' 定期点検, so renumbering that enum changes it.
-        _PeriodicHistoryMode = 102
+        _PeriodicHistoryMode = 定期点検.一定期間毎点検
         _DateOfCheckStart = DateTime.MinValue
         _DateOfCheckStartE = DateTime.MinValue
         _DateOfCheckEnd = DateTime.MinValue
@@ -230,12 +228,11 @@ Public Class SchParams_PeriodicHistory
         _CategoryCode = (-100).ToString
         _CategoryCodeSub = (-100).ToString
         _ModelName = ""
-        ' -100 goes into this enum-typed field as a raw number, whether or not enm完了区分 names that
-        ' value. _Evaluation below is set the same way.
-        _Finished = -100
+        _Finished = enm完了区分.全件
         _MangPostCode = -100
         _UserName = ""
         _Memo = ""
+        ' enmEvaluation names no member of -100, so it goes in as a raw number.
         _Evaluation = -100
         _ClassDivCode = -100
         _EXMainteDivCode = -100

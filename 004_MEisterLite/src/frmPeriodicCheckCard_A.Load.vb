@@ -245,11 +245,11 @@ Partial Public Class frmPeriodicCheckCard_A
                 ' Only -1, 0 and 1 select a button (none, OK, NG). Any other value leaves the
                 ' buttons as designed.
                 Select Case .評価
-                    Case -1
+                    Case enmEvaluation.None
                         optNone.Checked = True
-                    Case 0
+                    Case enmEvaluation.OK
                         optOK.Checked = True
-                    Case 1
+                    Case enmEvaluation.NG
                         optNG.Checked = True
                 End Select
                 '

@@ -1053,14 +1053,14 @@ Public Class frmStart
     ' Example: "○×病院" gives "○×病院 MEセンター". A cancelled InputBox passes an empty string, which
     ' leaves " MEセンター" with a leading space.
     REPORTInfo.FooterText = HospitalName & " MEセンター"
-    REPORTInfo.RentReciept = 0
-    REPORTInfo.CheckLabel = 1
-    REPORTInfo.DailyCheckLabel = 1
-    REPORTInfo.AbandonedLabel = 1
+    REPORTInfo.RentReciept = 貸出伝票.なし
+    REPORTInfo.CheckLabel = 定期点検済ラベル.出力する
+    REPORTInfo.DailyCheckLabel = 日常点検済ラベル.出力する
+    REPORTInfo.AbandonedLabel = 廃棄済ラベル.出力する
 #End Region
 
 #Region "[初期設定] スタートアップ設定"
-    STARTUPInfo.StartUpWindow = 0
+    STARTUPInfo.StartUpWindow = スタートアップウィンドウ.なし
 #End Region
 
 #Region "[初期設定] インポート設定"
