@@ -1528,86 +1528,86 @@ Partial Public Class FlexGroupGrid
             pd = Nothing
             flex = Nothing
             Try
-            If asWindowsFormsApplication Then
-                pd = New AldaDex.Win.Controls.Forms.ProgressDialog("処理中...")
-                pd.MarqueeAnimationSpeed = 10
-                pd.MarqueeAnimationStep = 10
-                pd.TopMost = False
-                pd.Show()
-                pd.Message = "グリッドを準備しています..."
-            End If
+                If asWindowsFormsApplication Then
+                    pd = New AldaDex.Win.Controls.Forms.ProgressDialog("処理中...")
+                    pd.MarqueeAnimationSpeed = 10
+                    pd.MarqueeAnimationStep = 10
+                    pd.TopMost = False
+                    pd.Show()
+                    pd.Message = "グリッドを準備しています..."
+                End If
 
-            ' Export works on a copy, so removing fixed columns never touches the displayed grid.
-            flex = GenerateDummyGrid(flags, pd)
+                ' Export works on a copy, so removing fixed columns never touches the displayed grid.
+                flex = GenerateDummyGrid(flags, pd)
 
-            If asWindowsFormsApplication AndAlso Not IsNothing(pd) Then
-                pd.Message = "グリッドをエクスポートしています..."
-            End If
+                If asWindowsFormsApplication AndAlso Not IsNothing(pd) Then
+                    pd.Message = "グリッドをエクスポートしています..."
+                End If
 
-            Select Case ext.ToLowerInvariant()
-                Case ".xls"
-                    If IsNothing(ps) Then
-                        If CInt(flags) = -1 Then
-                            If String.IsNullOrEmpty(sheetName) Then
-                                flex.SaveExcel(fileName, C1.Win.C1FlexGrid.FileFlags.IncludeFixedCells)
+                Select Case ext.ToLowerInvariant()
+                    Case ".xls"
+                        If IsNothing(ps) Then
+                            If CInt(flags) = -1 Then
+                                If String.IsNullOrEmpty(sheetName) Then
+                                    flex.SaveExcel(fileName, C1.Win.C1FlexGrid.FileFlags.IncludeFixedCells)
+                                Else
+                                    flex.SaveExcel(fileName, sheetName, C1.Win.C1FlexGrid.FileFlags.IncludeFixedCells)
+                                End If
                             Else
-                                flex.SaveExcel(fileName, sheetName, C1.Win.C1FlexGrid.FileFlags.IncludeFixedCells)
+                                If String.IsNullOrEmpty(sheetName) Then
+                                    flex.SaveExcel(fileName, flags)
+                                Else
+                                    flex.SaveExcel(fileName, sheetName, flags)
+                                End If
                             End If
                         Else
-                            If String.IsNullOrEmpty(sheetName) Then
-                                flex.SaveExcel(fileName, flags)
-                            Else
-                                flex.SaveExcel(fileName, sheetName, flags)
-                            End If
+                            flex.SaveExcel(fileName, sheetName, flags, ps)
                         End If
-                    Else
-                        flex.SaveExcel(fileName, sheetName, flags, ps)
-                    End If
 
-                Case ".xlsx"
-                    If IsNothing(ps) Then
-                        If CInt(flags) = -1 Then
-                            If String.IsNullOrEmpty(sheetName) Then
-                                flex.SaveExcel(fileName, C1.Win.C1FlexGrid.FileFlags.OpenXml Or C1.Win.C1FlexGrid.FileFlags.IncludeFixedCells)
+                    Case ".xlsx"
+                        If IsNothing(ps) Then
+                            If CInt(flags) = -1 Then
+                                If String.IsNullOrEmpty(sheetName) Then
+                                    flex.SaveExcel(fileName, C1.Win.C1FlexGrid.FileFlags.OpenXml Or C1.Win.C1FlexGrid.FileFlags.IncludeFixedCells)
+                                Else
+                                    flex.SaveExcel(fileName, sheetName, C1.Win.C1FlexGrid.FileFlags.OpenXml Or C1.Win.C1FlexGrid.FileFlags.IncludeFixedCells)
+                                End If
                             Else
-                                flex.SaveExcel(fileName, sheetName, C1.Win.C1FlexGrid.FileFlags.OpenXml Or C1.Win.C1FlexGrid.FileFlags.IncludeFixedCells)
+                                If String.IsNullOrEmpty(sheetName) Then
+                                    flex.SaveExcel(fileName, C1.Win.C1FlexGrid.FileFlags.OpenXml Or flags)
+                                Else
+                                    flex.SaveExcel(fileName, sheetName, C1.Win.C1FlexGrid.FileFlags.OpenXml Or flags)
+                                End If
                             End If
                         Else
-                            If String.IsNullOrEmpty(sheetName) Then
-                                flex.SaveExcel(fileName, C1.Win.C1FlexGrid.FileFlags.OpenXml Or flags)
-                            Else
-                                flex.SaveExcel(fileName, sheetName, C1.Win.C1FlexGrid.FileFlags.OpenXml Or flags)
-                            End If
+                            flex.SaveExcel(fileName, sheetName, C1.Win.C1FlexGrid.FileFlags.OpenXml Or flags, ps)
                         End If
-                    Else
-                        flex.SaveExcel(fileName, sheetName, C1.Win.C1FlexGrid.FileFlags.OpenXml Or flags, ps)
-                    End If
 
-                Case ".csv"
-                    ' CSV always includes fixed cells and uses UTF-8; sheetName, flags and ps are
-                    ' ignored.
-                    flex.SaveGrid(fileName, FileFormatEnum.TextComma, C1.Win.C1FlexGrid.FileFlags.IncludeFixedCells, System.Text.Encoding.UTF8)
+                    Case ".csv"
+                        ' CSV always includes fixed cells and uses UTF-8; sheetName, flags and ps are
+                        ' ignored.
+                        flex.SaveGrid(fileName, FileFormatEnum.TextComma, C1.Win.C1FlexGrid.FileFlags.IncludeFixedCells, System.Text.Encoding.UTF8)
 
-                Case Else
-                    Cursor.Current = Cursors.Default
-                    MessageBox.Show("指定されたフォーマットにはエクスポートできません。", "データのエクスポート", MessageBoxButtons.OK, MessageBoxIcon.Hand)
-                    Return
+                    Case Else
+                        Cursor.Current = Cursors.Default
+                        MessageBox.Show("指定されたフォーマットにはエクスポートできません。", "データのエクスポート", MessageBoxButtons.OK, MessageBoxIcon.Hand)
+                        Return
 
-            End Select
+                End Select
 
             Catch ex As Exception
                 Cursor.Current = Cursors.Default
                 MessageBox.Show(ex.Message, "データのエクスポート", MessageBoxButtons.OK, MessageBoxIcon.Hand)
                 Return
             Finally
-            ' Closes the temporary host form made in GenerateDummyGrid.
-            If Not IsNothing(flex) AndAlso Not IsNothing(flex.FindForm()) Then
-                flex.FindForm().Close()
-            End If
+                ' Closes the temporary host form made in GenerateDummyGrid.
+                If Not IsNothing(flex) AndAlso Not IsNothing(flex.FindForm()) Then
+                    flex.FindForm().Close()
+                End If
 
-            If Not IsNothing(pd) Then
-                pd.Close()
-            End If
+                If Not IsNothing(pd) Then
+                    pd.Close()
+                End If
             End Try
 
             Cursor.Current = Cursors.Default

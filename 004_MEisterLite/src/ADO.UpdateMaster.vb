@@ -812,42 +812,42 @@ Partial Module ADO
         ' exception. It has no handler of its own, so an exception raised here goes to the
         ' caller. An update (IsAddNew False) leaves any existing colour row untouched.
         If succeeded Then
-        Select Case master
-            Case Definitions.enmマスタ.S_Category
-                ' S_Category and SubCategory both add to M_CategoryColor, keyed by the same
-                ' category code text that was sent to the procedure. A new entry starts with
-                ' colour 0, 0, 0.
-                If DirectCast(params, CodeNameMemo).IsAddNew = True Then
-                    Dim sqlStr = "INSERT INTO M_CategoryColor(CategoryCode, R, G, B) VALUES(@CategoryCode, 0, 0, 0)"
-                    cmd = New SqlCommand
-                    cmd.CommandType = CommandType.Text
-                    cmd.CommandText = sqlStr
-                    ' AddWithValue infers NVarChar from the string and sets no size limit. The key
-                    ' must still be the same text as the @CategoryCode sent to the procedure for
-                    ' the colour row to belong to that category.
-                    cmd.Parameters.AddWithValue("@CategoryCode", DirectCast(params, CodeNameMemo).Code.ToString)
-                    cmd.Connection = Definitions.GdbCONN
-                    Try
-                        cmd.ExecuteNonQuery()
-                    Finally
-                        cmd.Dispose()
-                    End Try
-                End If
-            Case Definitions.enmマスタ.SubCategory
-                If DirectCast(params, CategoryCard).IsAddNew = True Then
-                    Dim sqlStr = "INSERT INTO M_CategoryColor(CategoryCode, R, G, B) VALUES(@CategoryCode, 0, 0, 0)"
-                    cmd = New SqlCommand
-                    cmd.CommandType = CommandType.Text
-                    cmd.CommandText = sqlStr
-                    cmd.Parameters.AddWithValue("@CategoryCode", DirectCast(params, CategoryCard).CategoryCode.ToString)
-                    cmd.Connection = Definitions.GdbCONN
-                    Try
-                        cmd.ExecuteNonQuery()
-                    Finally
-                        cmd.Dispose()
-                    End Try
-                End If
-        End Select
+            Select Case master
+                Case Definitions.enmマスタ.S_Category
+                    ' S_Category and SubCategory both add to M_CategoryColor, keyed by the same
+                    ' category code text that was sent to the procedure. A new entry starts with
+                    ' colour 0, 0, 0.
+                    If DirectCast(params, CodeNameMemo).IsAddNew = True Then
+                        Dim sqlStr = "INSERT INTO M_CategoryColor(CategoryCode, R, G, B) VALUES(@CategoryCode, 0, 0, 0)"
+                        cmd = New SqlCommand
+                        cmd.CommandType = CommandType.Text
+                        cmd.CommandText = sqlStr
+                        ' AddWithValue infers NVarChar from the string and sets no size limit. The key
+                        ' must still be the same text as the @CategoryCode sent to the procedure for
+                        ' the colour row to belong to that category.
+                        cmd.Parameters.AddWithValue("@CategoryCode", DirectCast(params, CodeNameMemo).Code.ToString)
+                        cmd.Connection = Definitions.GdbCONN
+                        Try
+                            cmd.ExecuteNonQuery()
+                        Finally
+                            cmd.Dispose()
+                        End Try
+                    End If
+                Case Definitions.enmマスタ.SubCategory
+                    If DirectCast(params, CategoryCard).IsAddNew = True Then
+                        Dim sqlStr = "INSERT INTO M_CategoryColor(CategoryCode, R, G, B) VALUES(@CategoryCode, 0, 0, 0)"
+                        cmd = New SqlCommand
+                        cmd.CommandType = CommandType.Text
+                        cmd.CommandText = sqlStr
+                        cmd.Parameters.AddWithValue("@CategoryCode", DirectCast(params, CategoryCard).CategoryCode.ToString)
+                        cmd.Connection = Definitions.GdbCONN
+                        Try
+                            cmd.ExecuteNonQuery()
+                        Finally
+                            cmd.Dispose()
+                        End Try
+                    End If
+            End Select
         End If
         ' The count from the colour insert is not added in, so ret reflects only the stored
         ' procedure call.
