@@ -9,11 +9,12 @@ Partial Module ADO
 		Dim ConnectionString As String
 
 		If GlobalDefinitions.Definitions.DBInfo.AuthorizationMode = AuthoMode.SQL Then
-			ConnectionString = "Data Source=" & GlobalDefinitions.Definitions.DBInfo.Server & ";" &
-							   "Initial Catalog=" & GlobalDefinitions.Definitions.DBInfo.DataBase & ";" &
-							   "Persist Security Info=True;" &
-							   "User ID=" & GlobalDefinitions.Definitions.DBInfo.UID & ";" &
-							   "Password=" & GlobalDefinitions.Definitions.DBInfo.PWD
+			' The builder quotes each value, so a password holding ";" or "=" stays whole.
+			ConnectionString = New SqlConnectionStringBuilder With {.DataSource = If(GlobalDefinitions.Definitions.DBInfo.Server, ""),
+																	.InitialCatalog = If(GlobalDefinitions.Definitions.DBInfo.DataBase, ""),
+																	.PersistSecurityInfo = True,
+																	.UserID = If(GlobalDefinitions.Definitions.DBInfo.UID, ""),
+																	.Password = If(GlobalDefinitions.Definitions.DBInfo.PWD, "")}.ConnectionString
 		Else
 			ConnectionString = "SERVER=" & GlobalDefinitions.Definitions.DBInfo.Server & ";" &
 							   "DATABASE=" & GlobalDefinitions.Definitions.DBInfo.DataBase & ";" &
