@@ -473,9 +473,8 @@ Public Class CardsTests
         Assert.Equal(1, CInt(StartTests.Sql("SELECT count(*) FROM M_Maker WHERE MakerName = @p0", maker)))
     End Sub
 
-    <Fact>
-    Public Sub RepairCard_RefusedDelete_LeavesTheCardOpenAndTheRepair()
-        Dim no As String = AddMachine()
+    ''' a repair under way of the machine, saved from a new repair card; its MaintenanceID
+    Private Shared Function RepairSavedFromTheCard(no As String) As Long
         Dim mc As New MaintenanceCard
         ADO.GetData2Class(no, mc, クラス名.装置, Nothing)
         mc.AddNew = True
@@ -487,7 +486,13 @@ Public Class CardsTests
                         frm.tsbSave.PerformClick()
                         If frm.Visible Then frm.Close()
                     End Sub)
-        Dim id As Long = CLng(StartTests.Sql("SELECT max(MaintenanceID) FROM T_Maintenance WHERE EquipCode = @p0", no))
+        Return CLng(StartTests.Sql("SELECT max(MaintenanceID) FROM T_Maintenance WHERE EquipCode = @p0", no))
+    End Function
+
+    <Fact>
+    Public Sub RepairCard_RefusedDelete_LeavesTheCardOpenAndTheRepair()
+        Dim no As String = AddMachine()
+        Dim id As Long = RepairSavedFromTheCard(no)
         Dim open As Boolean
         Dim card As Form = Nothing
         MainMenuTests.Drive(Sub() History.MainteHistory_ShowDetail(id),
@@ -508,18 +513,7 @@ Public Class CardsTests
         Dim no As String = AddMachine()
         Definitions.GLOBALSETTINGSInfo.DeletePassword = "0000"
         Assert.Equal(0, Global.Configuration.ADO.GetGlobalSettings_Set())
-        Dim mc As New MaintenanceCard
-        ADO.GetData2Class(no, mc, クラス名.装置, Nothing)
-        mc.AddNew = True
-        Dim frm As New frmRepairCard With {.CardSource = mc}
-        WithDialogs(Sub() frm.ShowDialog(),
-                    Sub(f)
-                        frm.cboSource.SelectedIndex = frm.cboSource.Items.Count - 1
-                        frm.cboUser.SelectedIndex = MEisterLite.Common.GetSelectIndexFromSelectedValue(frm.cboUser, 1)
-                        frm.tsbSave.PerformClick()
-                        If frm.Visible Then frm.Close()
-                    End Sub)
-        Dim id As Long = CLng(StartTests.Sql("SELECT max(MaintenanceID) FROM T_Maintenance WHERE EquipCode = @p0", no))
+        Dim id As Long = RepairSavedFromTheCard(no)
         Dim card As Form = Nothing
         MainMenuTests.Drive(Sub() History.MainteHistory_ShowDetail(id),
                             ("frmRepairCard", Sub(f)
