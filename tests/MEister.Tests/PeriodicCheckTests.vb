@@ -56,6 +56,19 @@ Public Class PeriodicCheckTests
     End Sub
 
     <Fact>
+    Public Sub History_Delete_RemovesACheckUnderWay()
+        Dim no As String = WaitingMachine()
+        NewCheckB(no, Sub(card) card.tsbSave.PerformClick())
+        Dim id As Long = CLng(StartTests.Sql("SELECT PeriodicCheckID FROM T_PeriodicCheck WHERE EquipCode = @p0", no))
+        Definitions.GLOBALSETTINGSInfo.DeletePassword = "0000"
+        Assert.Equal(0, Global.Configuration.ADO.GetGlobalSettings_Set())
+        MainMenuTests.Drive(Sub() History.PeriodicHistory_Delete(id),
+                            ("MessageBoxForm", MainMenuTests.Yes), ("frmEnterPassword", MainMenuTests.Password("0000")),
+                            ("MessageBoxForm", MainMenuTests.Yes), ("MessageBoxForm", MainMenuTests.OK))
+        Assert.Equal(0, CInt(StartTests.Sql("SELECT count(*) FROM T_PeriodicCheck WHERE PeriodicCheckID = @p0", id)))
+    End Sub
+
+    <Fact>
     Public Sub CardB_ACostLeftAgainUnchanged_IsKeptAndSaved()
         Dim no As String = WaitingMachine()
         Dim leave = GetType(Control).GetMethod("OnLeave", BindingFlags.NonPublic Or BindingFlags.Instance)
