@@ -295,13 +295,6 @@ Partial Module ADO
                 Return -1
             End If
 
-            ' 消耗品を削除（T_PeriodicCheck_Parts)
-            rtn = DeleteMaster(PeriodicCheckID, enmマスタ.点検部品)
-            If rtn <> 0 Then
-                tran.Rollback()
-                Return -1
-            End If
-
             ' A check or repair that no status row names has no status row to delete.
             If CurrentStatusHistoryId IsNot Nothing Then
                 ' 状態履歴をバックアップ
@@ -555,13 +548,6 @@ Partial Module ADO
 
             ' 修理部品を削除(T_Maintenance_Parts)
             rtn = DeleteHistory(RepairID, enm履歴一覧.修理部品, tran)
-            If rtn <> 0 Then
-                tran.Rollback()
-                Return -1
-            End If
-
-            ' 消耗品を削除（T_Maintenance_Parts)
-            rtn = DeleteMaster(RepairID, enmマスタ.修理部品)
             If rtn <> 0 Then
                 tran.Rollback()
                 Return -1

@@ -328,17 +328,6 @@ Partial Module ADO
                     SPName = "DELETE FROM M_AttachedFileList WHERE PeriodicCheckID = @PeriodicCheckID"
                     tmpComm.Parameters.AddWithValue("@PeriodicCheckID", key)
 
-                Case enmマスタ.修理部品
-
-                    SPName = "SP_DeleteHistory_Maintenance_Parts"
-                    tmpComm.Parameters.AddWithValue("@MaintenanceID", key)
-
-                Case enmマスタ.点検部品
-
-                    tmpComm.CommandType = CommandType.Text
-                    SPName = "DELETE FROM T_PeriodicCheck_Parts WHERE PeriodicCheckID = @PeriodicCheckID"
-                    tmpComm.Parameters.AddWithValue("@PeriodicCheckID", key)
-
                 Case Else
 
                     ' Return leaves through Finally and skips the cursor reset after End Try, so
