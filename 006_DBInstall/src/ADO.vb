@@ -27,9 +27,7 @@ Module ADO
 			' SQL authentication uses UID and PWD. Any other mode connects with the current
 			' Windows account through a trusted connection.
 			If AuthoMode = Definitions.AuthoMode.SQLAuthorize Then
-				Dim csb As New SqlConnectionStringBuilder()
-				csb.DataSource = ServerName : csb.InitialCatalog = "master" : csb.UserID = UID : csb.Password = PWD
-				con = New SqlConnection(csb.ConnectionString)
+				con = New SqlConnection(MasterConnectionString(ServerName, UID, PWD))
 			Else
 				con = New SqlConnection( _
 				  "SERVER=" & ServerName & ";" & _
@@ -121,6 +119,14 @@ Module ADO
 	End Function
 
 	''' <summary>
+	''' The connection string for master with SQL authentication. The builder quotes each value,
+	''' so a password holding ";" or "=" stays whole.
+	''' </summary>
+	Private Function MasterConnectionString(ByVal ServerName As String, ByVal UID As String, ByVal PWD As String) As String
+		Return New SqlConnectionStringBuilder With {.DataSource = ServerName, .InitialCatalog = "master", .UserID = UID, .Password = PWD}.ConnectionString
+	End Function
+
+	''' <summary>
 	''' データベースのファイル位置を返す
 	''' </summary>
 	''' <param name="ServerName"></param>
@@ -136,9 +142,7 @@ Module ADO
 
 		Try
 			'マスターのパスを取得
-			Dim csb As New SqlConnectionStringBuilder()
-			csb.DataSource = ServerName : csb.InitialCatalog = "master" : csb.UserID = UID : csb.Password = PWD
-			sqlconn = New SqlConnection(csb.ConnectionString)
+			sqlconn = New SqlConnection(MasterConnectionString(ServerName, UID, PWD))
 			sqlconn.Open()
 
 			'テーブルを選択するSQL文を生成  
