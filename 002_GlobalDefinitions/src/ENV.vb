@@ -17,8 +17,8 @@ Public Module ENV
       With DBInfo
         .SPDServer = "(local)"
         .SPDDataBase = "spddb"
-        .SPDUID = "sa"
-        .SPDPWD = "sa"
+        .SPDUID = ""
+        .SPDPWD = ""
         .SPDAuthorizationMode = AuthoMode.SQLAuthorize
       End With
     End If

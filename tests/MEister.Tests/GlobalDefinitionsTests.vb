@@ -45,6 +45,27 @@ Public Class GlobalDefinitionsTests
     End Sub
 
     <Fact>
+    Public Sub SettingFile_Missing_IsWrittenWithTheDefaults_AndNoBuiltInSPDLogin()
+        Dim db As Definitions.typMEDB = Definitions.DBInfo
+        WithSettingFileKept(
+            Sub()
+                Try
+                    File.Delete(Definitions.SETTINGFILE)
+                    Definitions.DBInfo.Server = ""
+                    Assert.Equal(-9, XML.Deserialize(New EnvironmentSetting))
+                    Assert.True(File.Exists(Definitions.SETTINGFILE))
+                    Assert.Equal("(local)", Definitions.DBInfo.SPDServer)
+                    Assert.Equal("", Definitions.DBInfo.SPDUID)
+                    Assert.Equal("", Definitions.DBInfo.SPDPWD)
+                Finally
+                    Definitions.GNotSetting = False
+                    Definitions.DBInfo = db
+                End Try
+            End Sub)
+        Definitions.Definitions_Load()
+    End Sub
+
+    <Fact>
     Public Sub SettingFile_ThatFailsToLoad_CanBeSavedAgain()
         WithSettingFileKept(
             Sub()
