@@ -361,8 +361,15 @@ Public Module Backup
         End If
 
         ' The restored data files go into the same directory as master's files. This is read
-        ' before the drop.
+        ' before the drop. GetDatabaseDir answers the system folder when it fails, and then
+        ' medb is left as it is.
         Dim DatabaseDir As String = GetDatabaseDir()
+        If DatabaseDir = Environment.GetFolderPath(Environment.SpecialFolder.System) Then
+            Cursor.Current = Cursors.Default
+            MessageBox.Show("データベースに接続できません。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            DB_Close(DB.master)
+            Exit Sub
+        End If
 
         ' From here until RestoreDatabase succeeds there is no medb database. If the restore
         ' fails, none is left.
