@@ -470,14 +470,15 @@ Public Class DummyFlexGrid
 
 
 	''' <summary>
-	''' The grid's font, not the wrapper's, is what this returns and sets.
+	''' The grid has no font of its own and inherits the wrapper's, so this returns and sets the
+	''' font the grid shows; asking the grid would ask this property again without end.
 	''' </summary>
 	Public Overrides Property Font() As Font
 		Get
-			Return Me.FlexGridBase1.Font
+			Return MyBase.Font
 		End Get
 		Set(value As Font)
-			Me.FlexGridBase1.Font = value
+			MyBase.Font = value
 		End Set
 	End Property
 

@@ -127,6 +127,19 @@ Public Class ControlsTests
         File.Delete(xlsx)
     End Sub
 
+    <Fact>
+    Public Sub DummyFlexGrid_FontIsTheOneTheGridShows()
+        Dim dg As New DummyFlexGrid()
+        OnForm(Sub()
+                   ' the grid has no font of its own and inherits the form's
+                   Assert.Equal(dg.FindForm().Font, dg.Font)
+                   Dim big As New Font(dg.Font.FontFamily, 14)
+                   dg.Font = big
+                   Assert.Equal(big, dg.Font)
+                   Assert.Equal(big, dg.BaseControl.Font)
+               End Sub, dg)
+    End Sub
+
     ''' <summary>Shows the dialog modally; when shown it clicks the named button, or closes when none is named.</summary>
     Private Shared Function ShowAndPress(dlg As Form, button As String) As DialogResult
         AddHandler dlg.Shown, Sub()
