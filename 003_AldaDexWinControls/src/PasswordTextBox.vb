@@ -92,11 +92,11 @@ Public Class PasswordTextBox
         End Get
     End Property
 
-    Public Property CharacterCasing() As Boolean
+    Public Property CharacterCasing() As System.Windows.Forms.CharacterCasing
         Get
             Return txtPassword.CharacterCasing
         End Get
-        Set(ByVal Value As Boolean)
+        Set(ByVal Value As System.Windows.Forms.CharacterCasing)
             txtPassword.CharacterCasing = Value
         End Set
     End Property

@@ -196,6 +196,8 @@ Public Class ControlsTests
         Using plain As New PasswordTextBox()
             ' without AllowShowPlaneText the icon cannot be pressed
             Assert.False(plain.Controls.OfType(Of PictureBox)().Single().Enabled)
+            plain.CharacterCasing = CharacterCasing.Upper
+            Assert.Equal(CharacterCasing.Upper, plain.CharacterCasing)
         End Using
         Dim pwd As New PasswordTextBox() With {.PasswordChar = "*"c, .AllowShowPlaneText = True}
         OnForm(Sub()
