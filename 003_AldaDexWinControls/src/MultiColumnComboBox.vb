@@ -297,8 +297,9 @@ Public Class MultiColumnComboBox
                     AddHandler Validating, AddressOf Me.MultiColumnComboBox_Validating
                     AddHandler Validated, AddressOf Me.MultiColumnComboBox_Validated
                     _IsSelectedIndexNone = False
-                    ' Returning here means no listener sees the change to index 0. This
-                    ' includes a choice made on purpose straight after index -1.
+                    ' Returning here means no listener sees the change to index 0. The mark is
+                    ' cleared once the change to -1 has been raised, so a later choice of index 0
+                    ' is not reverted.
                     Return
                 End If
             Else
