@@ -536,8 +536,8 @@ CatchErr:
                 ' When the procedure returns no rows, the cause and maintenance fields keep
                 ' CurrentStatusInfo's defaults.
                 If .Rows.Count > 0 Then
-                    csi.CauseOfGenerationCode = .Rows(0).Item("ステータス履歴保守区分コード")
-                    csi.CauseOfGenerationName = .Rows(0).Item("ステータス履歴区分名")
+                    csi.CauseOfGenerationCode = DBNull2Selectval_None(.Rows(0).Item("発生原因コード"))
+                    csi.CauseOfGenerationName = DBNull2ZeroStr(.Rows(0).Item("発生原因"))
 
                     ' A NULL maintenance code becomes -1 with an empty name.
                     If IsDBNull(.Rows(0).Item("ステータス履歴保守区分コード")) Then

@@ -275,6 +275,17 @@ Public Class ToolsTests
     End Sub
 
     <Fact>
+    Public Sub Ledger_Property_StandbyOfANewMachine_SaysItIsInStandby()
+        ' a new machine starts in 準備中, its status row without a maintenance division
+        Dim no As String = AddMachine("台帳準備中機", 1, Definitions.enmステータス.準備中)
+        Dim f = Ledger(1)
+        SelectRow(LedgerGrid(f), "管理コード", no)
+        Click(f, "cmiProperty")
+        Dim texts = Drive(Sub() Click(OpenForm(Of frmPropertyWindow)(), "cmdChangeStatus_DailyCheck"), ("MessageBoxForm", Yes))
+        Assert.Contains("この機器は 準備中 です。", String.Join("", texts))
+    End Sub
+
+    <Fact>
     Public Sub Ledger_MakeCatalog_SavesACatalogOfTheMachineAndLinksIt()
         Dim no As String = AddMachine("カタログ元機" & _Tag)
         Dim f = Ledger(1)
