@@ -102,9 +102,9 @@ Partial Module ADO
         End Try
     End Function
     ''' <summary>
-    ''' Rewrites the history row, deletes all of its parts, then inserts the given parts again.
-    ''' Nothing here wraps these steps in a transaction, so if the re-insert fails the old parts are
-    ''' already gone. Returns 0 on success, -2 when AddPeriodicCheckParts returns less than 1, and
+    ''' Rewrites the history row, then AddPeriodicCheckParts deletes all of its parts and inserts the
+    ''' given parts again in one transaction, so if the re-insert fails the old parts stay. Returns 0
+    ''' on success, -2 when AddPeriodicCheckParts returns less than 1, and
     ''' -1 on an exception.
     ''' </summary>
     Public Function UpdateHistoryOnly_PeriodicCheckHistory(Params As PeriodicHistory) As Integer
@@ -132,15 +132,6 @@ Partial Module ADO
                 End With
             End Using
 
-            '既存の部品を削除
-            Using CMD As New SqlCommand
-                With CMD
-                    .CommandType = CommandType.Text
-                    .CommandText = "DELETE FROM T_PeriodicCheck_Parts WHERE PeriodicCheckID = " & Params.定期点検履歴ID
-                    .Connection = GdbCONN
-                    .ExecuteNonQuery()
-                End With
-            End Using
             '部品データ更新
             iRet = AddPeriodicCheckParts(Params.定期点検履歴ID, Params.使用部品)
             If iRet < 1 Then

@@ -209,17 +209,8 @@ Partial Module ADO
 			End Using
 
 			' The parts list is replaced by deleting every parts row for this ID and adding the
-			' new list. These are separate commands, so a result of -2 means the old parts are
-			' already gone.
-			Using MyComm As New SqlCommand
-				With MyComm
-					.CommandType = CommandType.Text
-					.CommandText = "DELETE FROM T_Maintenance_Parts WHERE MaintenanceID = " & Params.保守履歴ID
-					.Connection = GdbCONN
-					.ExecuteNonQuery()
-				End With
-			End Using
-
+			' new list. AddMaintenanceParts does both in one transaction, so a result of -2 leaves
+			' the old parts.
 			' Unlike the insert, this runs even when the parts text is empty.
 			' AddMaintenanceParts's result for empty input then decides between 0 and -2.
 			ret = AddMaintenanceParts(Params.保守履歴ID, Params.使用部品)

@@ -845,22 +845,10 @@ Partial Module ADO
                 .Dispose()
             End With
 
-            ' For maintenance and repair, the used-parts rows are rewritten. All rows for the
-            ' maintenance ID are deleted first and the card's list is added again, so parts
-            ' dropped in the edit disappear and kept ones are not duplicated.
+            ' For maintenance and repair, the used-parts rows are rewritten. AddMaintenanceParts
+            ' deletes all rows for the maintenance ID and adds the card's list again in one
+            ' transaction, so parts dropped in the edit disappear and kept ones are not duplicated.
             If HistoryType = enm履歴一覧.保守履歴 Or HistoryType = enm履歴一覧.修理履歴 Then
-                With mySqlCmd
-                    .CommandText = "DELETE FROM T_Maintenance_Parts WHERE MaintenanceID = @PartsMaintenanceID"
-                    ' The command must switch to Text here, or the DELETE statement would be taken
-                    ' as a procedure name.
-                    .CommandType = CommandType.Text
-                    ' The parameters of the procedure call are cleared so that they are not sent
-                    ' along with the DELETE.
-                    .Parameters.Clear()
-                    .Parameters.AddWithValue("@PartsMaintenanceID", CType(pParams, MaintenanceCard).保守履歴ID)
-                    .Connection = GdbCONN
-                    i = .ExecuteNonQuery
-                End With
                 i = AddMaintenanceParts(CType(pParams, MaintenanceCard).保守履歴ID, CType(pParams, MaintenanceCard).使用部品)
                 ' The parts result replaces the procedure's row count. Any value below 1 is
                 ' reported as -2, and anything else as 0.
@@ -870,16 +858,8 @@ Partial Module ADO
                     i = 0
                 End If
             ElseIf HistoryType = 5 Then
-                With mySqlCmd
-                    ' The parts used in a periodic inspection are rewritten the same way, with a
-                    ' delete followed by a fresh add.
-                    .CommandText = "DELETE FROM T_PeriodicCheck_Parts WHERE PeriodicCheckID = @PartsPeriodicCheckID"
-                    .CommandType = CommandType.Text
-                    .Parameters.Clear()
-                    .Parameters.AddWithValue("@PartsPeriodicCheckID", CType(pParams, PeriodicHistory).定期点検履歴ID)
-                    .Connection = GdbCONN
-                    i = .ExecuteNonQuery
-                End With
+                ' The parts used in a periodic inspection are rewritten the same way, by
+                ' AddPeriodicCheckParts.
                 i = AddPeriodicCheckParts(CType(pParams, PeriodicHistory).定期点検履歴ID, CType(pParams, PeriodicHistory).使用部品)
                 If i < 1 Then
                     i = -2

@@ -46,6 +46,18 @@ Partial Module ADO
             If rtn = 0 Then
                 rtn = 1
             End If
+            ' The parts saved before for this ID go in the same transaction, so a failed add
+            ' keeps them.
+            mComm = New SqlCommand
+            With mComm
+                .CommandText = "DELETE FROM T_Maintenance_Parts WHERE MaintenanceID = @MaintenanceID"
+                .Parameters.AddWithValue("@MaintenanceID", pMaintenanceID)
+                .Transaction = mTrans
+                .CommandType = CommandType.Text
+                .Connection = GdbCONN
+                .ExecuteNonQuery()
+                .Dispose()
+            End With
 
             If Not IsNothing(pParts) And pParts <> "" Then
                 ' Every element must pass CLng. An input such as "5,,9", or any non-number,
@@ -159,6 +171,17 @@ Partial Module ADO
             If rtn = 0 Then
                 rtn = 1
             End If
+            ' As in AddMaintenanceParts, the parts saved before go in the same transaction.
+            mComm = New SqlCommand
+            With mComm
+                .CommandText = "DELETE FROM T_PeriodicCheck_Parts WHERE PeriodicCheckID = @PeriodicCheckID"
+                .Parameters.AddWithValue("@PeriodicCheckID", pHistoryID)
+                .Transaction = mTrans
+                .CommandType = CommandType.Text
+                .Connection = GdbCONN
+                .ExecuteNonQuery()
+                .Dispose()
+            End With
 
             If Not IsNothing(pParts) And pParts <> "" Then
                 Dim mParts() As String = Split(pParts, ",")
