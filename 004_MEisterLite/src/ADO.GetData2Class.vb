@@ -925,9 +925,9 @@ Partial Module ADO
                         Else
                             .DateOfRent = DateTime.MinValue
                         End If
-                        ' Unlike the 貸出情報 case, this date has no null check. The view must always
-                        ' supply it, or the call returns -1.
-                        .DateOfReturnExp = CDate(dstTemp.Tables(0).Rows(0)("返却予定日"))
+                        ' As in the 貸出情報 case, a rental without a planned return date reads as
+                        ' DateTime.MinValue.
+                        .DateOfReturnExp = DBNull2ZeroDt(dstTemp.Tables(0).Rows(0)("返却予定日"))
                         If IsDBNull(dstTemp.Tables(0).Rows(0)("返却日")) Then
                             .DateOfReturn = DateTime.MinValue
                         Else
