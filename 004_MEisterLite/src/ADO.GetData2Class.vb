@@ -901,7 +901,7 @@ Partial Module ADO
                         .BihinNo = DBNull2ZeroStr(dstTemp.Tables(0).Rows(0)("備品No"))
                         .SPD_CommodityCode = DBNull2ZeroStr(dstTemp.Tables(0).Rows(0)("SPD商品コード"))
                         .CategoryCode = CStr(dstTemp.Tables(0).Rows(0)("カテゴリコード"))
-                        .CategoryName = CStr(dstTemp.Tables(0).Rows(0)("カテゴリコード"))
+                        .CategoryName = CStr(dstTemp.Tables(0).Rows(0)("カテゴリ名"))
                         .ModelCode = CStr(dstTemp.Tables(0).Rows(0)("型式コード"))
                         .Model = CStr(dstTemp.Tables(0).Rows(0)("型式名"))
                         .LotNo = CStr(dstTemp.Tables(0).Rows(0)("製造番号"))

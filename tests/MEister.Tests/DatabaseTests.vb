@@ -300,11 +300,12 @@ Public Class DatabaseTests
                     End Function
         Assert.Equal(1, rents(enm完了区分.未完了))
         Assert.Equal(0, rents(enm完了区分.完了))
-        ' the unreturned rental, which has no planned return date, loads by its machine
+        ' the unreturned rental, which has no planned return date, loads by its machine and names its category
         Dim rent As New Params_RentHistory
         Using answer As New StartTests.MessageBoxAnswer(DialogResult.OK)
             Assert.Equal(1, ADO.GetData2Class(no, rent, クラス名.貸出情報_未返却, Nothing))
         End Using
+        Assert.Equal("試験", rent.CategoryName)
         Dim a As New SchParams_AvailabilityList With {.SubCategoryCode = "", .EquipName = "試験モニタ", .ModelName = ""}
         Dim av As New DataSet
         ADO.GetDatasetFromSPWithParams(av, enmStoredProcWithParams.enmAvailabilityList, a)
