@@ -81,7 +81,7 @@ Partial Module ADO
 #End Region
 
 #Region "プリファレンス"
-	Public Function GetRrelatedDataFromFileID(ByVal FileID As Long) As RelationalMode
+	Public Function GetRrelatedDataFromFileID(ByVal FileID As Long, Optional ByVal tx As SqlClient.SqlTransaction = Nothing) As RelationalMode
 
 		Dim SQL As String
 
@@ -91,6 +91,8 @@ Partial Module ADO
 		Try
 			SQL = "SELECT * FROM QM_AttachedFileList WHERE FileID = " & FileID.ToString
 			da = New SqlClient.SqlDataAdapter(SQL, GdbCONN)
+			' A transaction pending on GdbCONN must be attached, or SqlClient refuses the query.
+			da.SelectCommand.Transaction = tx
 
 			' Fill opens GdbCONN itself when it is closed and closes it again afterwards, so this
 			' method needs no explicit Open.

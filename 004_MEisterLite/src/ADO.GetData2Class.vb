@@ -1186,11 +1186,14 @@ Partial Module ADO
                         ' its category lookup is skipped. Other files get their related data from
                         ' the helper plus their linked categories.
                         If IsDBNull(dstTemp.Tables(0).Rows(0)("PeriodicCheckID")) Then
-                            .RelatedData = GetRrelatedDataFromFileID(CLng(pKey))
+                            .RelatedData = GetRrelatedDataFromFileID(CLng(pKey), tx)
                             strSQL = "SELECT CategoryCode FROM M_RelationalCategory WHERE FileID = @Key"
                             'データコマンドの設定
                             Adp = New SqlDataAdapter(strSQL, gdbCONN)
                             Adp.SelectCommand.Parameters.AddWithValue("@Key", pKey & "")
+                            If Not IsNothing(tx) Then
+                                Adp.SelectCommand.Transaction = tx
+                            End If
                             Dim dstRelationalCategory As New DataSet
                             Dim strRC As String = ""
                             'データセットの作成

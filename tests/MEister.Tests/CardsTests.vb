@@ -324,6 +324,12 @@ Public Class CardsTests
         Assert.Equal(1, listed)
         Assert.Equal("取扱説明書|" & Path.GetFileName(doc), opened)
         Assert.Equal(1, CInt(StartTests.Sql("SELECT count(*) FROM M_RelationalFile_Equipment WHERE EquipCode = @p0", no)))
+        ' the same file loaded while a transaction is pending on the shared connection
+        Dim id As Object = StartTests.Sql("SELECT FileID FROM M_RelationalFile_Equipment WHERE EquipCode = @p0", no)
+        Using tx = GdbCONN.BeginTransaction(), answer As New StartTests.MessageBoxAnswer(DialogResult.OK)
+            Assert.Equal(1, ADO.GetData2Class(id, New AttachedFile, クラス名.AttachedFile, tx))
+            Assert.Empty(answer.Texts)
+        End Using
     End Sub
 
 #Region "the card commands"
