@@ -294,6 +294,12 @@ Module AttachedFiles
         TargetFile = TargetDir & "[定期点検 #" & PeriodicCheckInfo.定期点検履歴ID.ToString & "]" _
          & PeriodicCheckInfo.管理No _
          & PeriodicCheckInfo.機器情報.機器名称 & "(" & Model & ")" & System.IO.Path.GetExtension(TemplateFileName)
+        If System.IO.File.Exists(TargetFile) Then
+            ' The checklist of this history was made before: it is opened again, not copied or
+            ' registered a second time.
+            System.Diagnostics.Process.Start(TargetFile)
+            Return Nothing
+        End If
         If TemplateFileName <> "" Then
             ' File.Copy without overwrite throws if the target already exists.
             System.IO.File.Copy(PATHInfo.CheckListDir & "Templates\" & TemplateFileName, TargetFile)
@@ -344,6 +350,12 @@ Module AttachedFiles
         TargetFile = TargetDir & "[日常点検 #" & StatusCardInfo.HistoryID.ToString & "]" _
          & StatusCardInfo.EquipCode _
          & StatusCardInfo.EquipInfo.機器名称 & "(" & Model & ")" & System.IO.Path.GetExtension(TemplateFileName)
+        If System.IO.File.Exists(TargetFile) Then
+            ' The checklist of this history was made before: it is opened again, not copied or
+            ' registered a second time.
+            System.Diagnostics.Process.Start(TargetFile)
+            Return Nothing
+        End If
         If TemplateFileName <> "" Then
             System.IO.File.Copy(PATHInfo.CheckListDir & "Templates\" & TemplateFileName, TargetFile)
         End If

@@ -99,4 +99,31 @@ Public Class PeriodicCheckTests
         Assert.Equal(CInt(Definitions.enmステータス.待機中), Status(no))
     End Sub
 
+    <Fact>
+    Public Sub CardB_CheckListOpenedAgain_IsNeitherCopiedNorRegisteredTwice()
+        Dim no As String = WaitingMachine()
+        ' a periodic check template on the machine's model (CardsTests' 8801), saved as the model card saves it
+        Dim model As New ModelCard
+        model.Init()
+        model.ModelCode = "8801" : model.ModelName = "TP-1" : model.MakerCode = 8801
+        model.Template_PeriodicCheck = "試験定期点検.xlsx"
+        Assert.True(ADO.UpdateMaster(model, Definitions.enmマスタ.From機種マスタ) >= 0)
+        IO.Directory.CreateDirectory(IO.Path.Combine(Definitions.PATHInfo.CheckListDir, "Templates"))
+        IO.File.WriteAllText(IO.Path.Combine(Definitions.PATHInfo.CheckListDir, "Templates", model.Template_PeriodicCheck), "")
+        NewCheckB(no, Sub(card) card.tsbSave.PerformClick())
+        Dim id As Long = CLng(StartTests.Sql("SELECT PeriodicCheckID FROM T_PeriodicCheck WHERE EquipCode = @p0", no))
+        MainMenuTests.Drive(Sub() History.PeriodicHistory_ShowDetail(id),
+                            ("frmPeriodicCheckCard_B", Sub(f)
+                                                           For i As Integer = 1 To 2
+                                                               ' Mono has no program here to open the checklist with
+                                                               Try
+                                                                   DirectCast(f, frmPeriodicCheckCard_B).tsbATFCheckList.PerformClick()
+                                                               Catch ex As ComponentModel.Win32Exception
+                                                               End Try
+                                                           Next
+                                                           f.Close()
+                                                       End Sub))
+        Assert.Equal(1, CInt(StartTests.Sql("SELECT count(*) FROM M_AttachedFileList WHERE PeriodicCheckID = @p0", id)))
+    End Sub
+
 End Class
