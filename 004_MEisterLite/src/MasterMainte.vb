@@ -550,6 +550,9 @@ Module MasterMainte
             MessageBox.Show("この施設は初期設定で使用されているために削除できません。", "エラー", MessageBoxButtons.OK, MessageBoxIcon.Error)
             Return False
         End If
+        ' 最後にユーザーの意思を確認
+        If MessageBox.Show("[" & FacilityCode.ToString & "]" & vbCrLf & vbCrLf & "この情報を削除しますか？", "確認", MessageBoxButtons.YesNo, MessageBoxIcon.Warning) <> DialogResult.Yes Then Return False
+        Return True
     End Function
     Public Function CanDelete_Disease(ByVal DiseaseCode As Integer) As Boolean
         ' A disease is blocked only by lending history rows that carry its code.

@@ -506,6 +506,25 @@ Public Class ToolsTests
     End Sub
 
     <Fact>
+    Public Sub MasterList_Delete_DeletesAFacilitySavedFromItsCard()
+        Dim card As New CodeNameMemo
+        card.Init()
+        card.IsAddNew = True
+        card.Code = ADO.GetNewKey(Definitions.enmマスタ.医療施設マスタ, "")
+        Using f As New frmMasterMainte_Card With {.SelectedMaster = Definitions.enmマスタ.医療施設マスタ, .CardSource = card}
+            Drive(Sub() f.ShowDialog(), ("frmMasterMainte_Card", Sub(c)
+                                                                   Field(Of TextBox)(c, "txtName").Text = "試験施設" & _Tag
+                                                                   Click(c, "cmdOK")
+                                                               End Sub))
+        End Using
+        MasterMainte.MasterMainteList_Show(Definitions.enmマスタ.医療施設マスタ)
+        Dim list = OpenForm(Of frmMasterMainte_List)()
+        SelectRow(Member(Of C1FlexGrid)(list, "fgList"), "FacilityCode", CStr(card.Code))
+        Drive(Sub() Click(list, "cmdDelete"), ("MessageBoxForm", Yes), ("frmEnterPassword", Password), ("MessageBoxForm", Yes))
+        Assert.Equal(0, CInt(StartTests.Sql("SELECT COUNT(*) FROM M_Facilities WHERE FacilityCode = @p0", card.Code)))
+    End Sub
+
+    <Fact>
     Public Sub ToolsMenu_MasterList_AddsACategory()
         ToolsMenu(Sub(m) Click(m, "cmdMasterList"))
         Dim list = OpenForm(Of frmMasterMainte_List)()
