@@ -175,20 +175,20 @@ Friend Module History
 
     ''' <summary>
     ''' Deletes one daily check record only after the user confirms and then enters the data
-    ''' password. Returns 0 when the delete succeeds and -1 when it fails.
+    ''' password. Returns 0 when the delete succeeds and -1 otherwise.
     ''' </summary>
     Public Function DailyCheckHistory_Delete(ByVal ID As Long) As Integer
         Dim res As DialogResult
 
         res = MessageBox.Show("選択されたレコードを削除しますか？" & vbNewLine & "日常点検履歴ID : " & ID.ToString & vbNewLine & vbNewLine & "※ 削除したデータを元に戻すことはできません。", "確認", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
         If res <> DialogResult.Yes Then
-            Exit Function
+            Return -1
         End If
 
         ' Asking for the password after the confirmation means no password prompt appears when
         ' the user answers No.
         If EnterPassword("データ操作用パスワードを入力してください。", Nothing, False, False) = False Then
-            Exit Function
+            Return -1
         End If
 
         Cursor.Current = Cursors.WaitCursor

@@ -220,6 +220,10 @@ Public Class MainMenuTests
     <Fact>
     Public Sub DailyCheckHistory_Delete_AsksThePasswordAndRemovesTheRow()
         Dim id As Long = ADO.AddNewDailyCheckHistory(_EquipNo, 0, Now, "", Definitions.LOGINInfo.UserCode, Definitions.enmEvaluation.OK)
+        ' answered No: not reported deleted
+        Dim answer As Integer
+        Drive(Sub() answer = History.DailyCheckHistory_Delete(id), ("MessageBoxForm", Sub(f) Press(f, "No", "いいえ")))
+        Assert.Equal(-1, answer)
         Click("btnDailyCheckHistory")
         Drive(Sub() Press(OpenForm(Of frmDailyCheckHistory)(), "削除"),
               ("MessageBoxForm", Yes), ("frmEnterPassword", Password(DataPassword)), ("MessageBoxForm", Yes), ("MessageBoxForm", OK))
