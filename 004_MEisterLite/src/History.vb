@@ -222,11 +222,11 @@ Friend Module History
 
         res = MessageBox.Show("選択されたレコードを削除しますか？" & vbNewLine & "定期点検履歴ID : " & ID.ToString & vbNewLine & vbNewLine & "※ 削除したデータを元に戻すことはできません。", "確認", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation)
         If res <> DialogResult.Yes Then
-            Exit Function
+            Return -1
         End If
 
         If EnterPassword("データ操作用パスワードを入力してください。", Nothing, False, False) = False Then
-            Exit Function
+            Return -1
         End If
 
         Cursor.Current = Cursors.WaitCursor

@@ -62,6 +62,10 @@ Public Class PeriodicCheckTests
         Dim id As Long = CLng(StartTests.Sql("SELECT PeriodicCheckID FROM T_PeriodicCheck WHERE EquipCode = @p0", no))
         Definitions.GLOBALSETTINGSInfo.DeletePassword = "0000"
         Assert.Equal(0, Global.Configuration.ADO.GetGlobalSettings_Set())
+        ' answered No: not reported deleted
+        Dim answer As Integer
+        MainMenuTests.Drive(Sub() answer = History.PeriodicHistory_Delete(id), ("MessageBoxForm", Sub(f) MainMenuTests.Press(f, "No", "いいえ")))
+        Assert.Equal(-1, answer)
         MainMenuTests.Drive(Sub() History.PeriodicHistory_Delete(id),
                             ("MessageBoxForm", MainMenuTests.Yes), ("frmEnterPassword", MainMenuTests.Password("0000")),
                             ("MessageBoxForm", MainMenuTests.Yes), ("MessageBoxForm", MainMenuTests.OK))
