@@ -91,12 +91,13 @@ Public Class ListViewItemComparer
   '戻り値は x が y より前なら負の数、x が y より後なら正の数、同じなら 0
   Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer.Compare
     Dim result As Integer = 0
-    ' A matching entry in the column-mode table overwrites Mode, and Mode keeps that value after
-    ' the call, so later reads of Mode show the last column's mode.
+    ' A matching entry in the column-mode table gives this column's mode; Mode itself is left as
+    ' set, so a column past the end of the table still falls back to it.
+    Dim columnMode As ComparerMode = Me.[_mode]
     If Me.[_columnModes] IsNot Nothing AndAlso Me.[_columnModes].Length > Me.[_column] Then
-      Me.[_mode] = Me.[_columnModes](Me.[_column])
+      columnMode = Me.[_columnModes](Me.[_column])
     End If
-    Select Case Me.[_mode]
+    Select Case columnMode
       Case ComparerMode.[String]           '文字列
         ' Both x and y must be ListViewItem objects with at least _column + 1 subitems. Otherwise
         ' the cast or the index throws. Text is compared under the current culture.
